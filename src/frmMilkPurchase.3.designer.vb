@@ -1,0 +1,4 @@
+Partial Class frmMilkPurchase
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,363 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmReceiptRegister
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmReceiptRegister))
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.chkSelectAll = New System.Windows.Forms.CheckBox()
+        Me.cmdDelete = New System.Windows.Forms.Button()
+        Me.lblTotalAmtName = New System.Windows.Forms.Label()
+        Me.txtBalance = New System.Windows.Forms.TextBox()
+        Me.lblAccountName = New System.Windows.Forms.Label()
+        Me.lblCodeName = New System.Windows.Forms.Label()
+        Me.txtSearch1 = New System.Windows.Forms.TextBox()
+        Me.txtSearch = New System.Windows.Forms.TextBox()
+        Me.Lv1 = New System.Windows.Forms.ListView()
+        Me.lblToDateName = New System.Windows.Forms.Label()
+        Me.lblFromDate = New System.Windows.Forms.Label()
+        Me.cmdClose = New System.Windows.Forms.Button()
+        Me.cmdPrint = New System.Windows.Forms.Button()
+        Me.cmdOK = New System.Windows.Forms.Button()
+        Me.dtpToDate = New System.Windows.Forms.DateTimePicker()
+        Me.dtpFromDate = New System.Windows.Forms.DateTimePicker()
+        Me.lblHeader = New System.Windows.Forms.Label()
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox()
+        Me.ShapeContainer1 = New Microsoft.VisualBasic.PowerPacks.ShapeContainer()
+        Me.LineShape3 = New Microsoft.VisualBasic.PowerPacks.LineShape()
+        Me.LineShape1 = New Microsoft.VisualBasic.PowerPacks.LineShape()
+        Me.LineShape2 = New Microsoft.VisualBasic.PowerPacks.LineShape()
+        Me.Panel1.SuspendLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.chkSelectAll)
+        Me.Panel1.Controls.Add(Me.cmdDelete)
+        Me.Panel1.Controls.Add(Me.lblTotalAmtName)
+        Me.Panel1.Controls.Add(Me.txtBalance)
+        Me.Panel1.Controls.Add(Me.lblAccountName)
+        Me.Panel1.Controls.Add(Me.lblCodeName)
+        Me.Panel1.Controls.Add(Me.txtSearch1)
+        Me.Panel1.Controls.Add(Me.txtSearch)
+        Me.Panel1.Controls.Add(Me.Lv1)
+        Me.Panel1.Controls.Add(Me.lblToDateName)
+        Me.Panel1.Controls.Add(Me.lblFromDate)
+        Me.Panel1.Controls.Add(Me.cmdClose)
+        Me.Panel1.Controls.Add(Me.cmdPrint)
+        Me.Panel1.Controls.Add(Me.cmdOK)
+        Me.Panel1.Controls.Add(Me.dtpToDate)
+        Me.Panel1.Controls.Add(Me.dtpFromDate)
+        Me.Panel1.Controls.Add(Me.lblHeader)
+        Me.Panel1.Controls.Add(Me.PictureBox1)
+        Me.Panel1.Controls.Add(Me.ShapeContainer1)
+        Me.Panel1.Location = New System.Drawing.Point(0, 2)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(1044, 559)
+        Me.Panel1.TabIndex = 2
+        '
+        'chkSelectAll
+        '
+        Me.chkSelectAll.AutoSize = True
+        Me.chkSelectAll.Font = New System.Drawing.Font("Trebuchet MS", 9.0!, CType((System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic), System.Drawing.FontStyle), System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkSelectAll.Location = New System.Drawing.Point(14, 82)
+        Me.chkSelectAll.Name = "chkSelectAll"
+        Me.chkSelectAll.Size = New System.Drawing.Size(42, 22)
+        Me.chkSelectAll.TabIndex = 87
+        Me.chkSelectAll.Text = "&All"
+        Me.chkSelectAll.UseVisualStyleBackColor = True
+        '
+        'cmdDelete
+        '
+        Me.cmdDelete.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.cmdDelete.FlatAppearance.BorderColor = System.Drawing.Color.Black
+        Me.cmdDelete.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.cmdDelete.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdDelete.ForeColor = System.Drawing.Color.White
+        Me.cmdDelete.Location = New System.Drawing.Point(12, 521)
+        Me.cmdDelete.Name = "cmdDelete"
+        Me.cmdDelete.Size = New System.Drawing.Size(113, 32)
+        Me.cmdDelete.TabIndex = 62
+        Me.cmdDelete.Text = "Bulk De&lete"
+        Me.cmdDelete.UseVisualStyleBackColor = False
+        '
+        'lblTotalAmtName
+        '
+        Me.lblTotalAmtName.AutoSize = True
+        Me.lblTotalAmtName.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTotalAmtName.Location = New System.Drawing.Point(726, 527)
+        Me.lblTotalAmtName.Name = "lblTotalAmtName"
+        Me.lblTotalAmtName.Size = New System.Drawing.Size(84, 13)
+        Me.lblTotalAmtName.TabIndex = 60
+        Me.lblTotalAmtName.Text = "Total Amount"
+        '
+        'txtBalance
+        '
+        Me.txtBalance.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.txtBalance.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txtBalance.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtBalance.Location = New System.Drawing.Point(826, 521)
+        Me.txtBalance.Name = "txtBalance"
+        Me.txtBalance.Size = New System.Drawing.Size(206, 27)
+        Me.txtBalance.TabIndex = 59
+        Me.txtBalance.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'lblAccountName
+        '
+        Me.lblAccountName.AutoSize = True
+        Me.lblAccountName.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblAccountName.Location = New System.Drawing.Point(539, 58)
+        Me.lblAccountName.Name = "lblAccountName"
+        Me.lblAccountName.Size = New System.Drawing.Size(76, 13)
+        Me.lblAccountName.TabIndex = 58
+        Me.lblAccountName.Text = "Account Name"
+        '
+        'lblCodeName
+        '
+        Me.lblCodeName.AutoSize = True
+        Me.lblCodeName.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblCodeName.Location = New System.Drawing.Point(366, 56)
+        Me.lblCodeName.Name = "lblCodeName"
+        Me.lblCodeName.Size = New System.Drawing.Size(32, 13)
+        Me.lblCodeName.TabIndex = 57
+        Me.lblCodeName.Text = "Code"
+        '
+        'txtSearch1
+        '
+        Me.txtSearch1.BackColor = System.Drawing.Color.FromArgb(CType(CType(243, Byte), Integer), CType(CType(247, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.txtSearch1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txtSearch1.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtSearch1.Location = New System.Drawing.Point(472, 72)
+        Me.txtSearch1.Name = "txtSearch1"
+        Me.txtSearch1.Size = New System.Drawing.Size(224, 27)
+        Me.txtSearch1.TabIndex = 29
+        Me.txtSearch1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'txtSearch
+        '
+        Me.txtSearch.BackColor = System.Drawing.Color.FromArgb(CType(CType(243, Byte), Integer), CType(CType(247, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.txtSearch.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.txtSearch.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtSearch.Location = New System.Drawing.Point(304, 72)
+        Me.txtSearch.Name = "txtSearch"
+        Me.txtSearch.Size = New System.Drawing.Size(162, 27)
+        Me.txtSearch.TabIndex = 28
+        Me.txtSearch.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'Lv1
+        '
+        Me.Lv1.CheckBoxes = True
+        Me.Lv1.Font = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Lv1.ForeColor = System.Drawing.Color.DarkBlue
+        Me.Lv1.FullRowSelect = True
+        Me.Lv1.GridLines = True
+        Me.Lv1.Location = New System.Drawing.Point(12, 105)
+        Me.Lv1.Name = "Lv1"
+        Me.Lv1.Size = New System.Drawing.Size(1020, 410)
+        Me.Lv1.TabIndex = 3
+        Me.Lv1.UseCompatibleStateImageBehavior = False
+        Me.Lv1.View = System.Windows.Forms.View.Details
+        '
+        'lblToDateName
+        '
+        Me.lblToDateName.AutoSize = True
+        Me.lblToDateName.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblToDateName.Location = New System.Drawing.Point(513, 26)
+        Me.lblToDateName.Name = "lblToDateName"
+        Me.lblToDateName.Size = New System.Drawing.Size(21, 13)
+        Me.lblToDateName.TabIndex = 27
+        Me.lblToDateName.Text = "To"
+        '
+        'lblFromDate
+        '
+        Me.lblFromDate.AutoSize = True
+        Me.lblFromDate.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblFromDate.Location = New System.Drawing.Point(336, 23)
+        Me.lblFromDate.Name = "lblFromDate"
+        Me.lblFromDate.Size = New System.Drawing.Size(36, 13)
+        Me.lblFromDate.TabIndex = 26
+        Me.lblFromDate.Text = "From"
+        '
+        'cmdClose
+        '
+        Me.cmdClose.BackColor = System.Drawing.Color.Gray
+        Me.cmdClose.FlatAppearance.BorderColor = System.Drawing.Color.Black
+        Me.cmdClose.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.cmdClose.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdClose.ForeColor = System.Drawing.Color.White
+        Me.cmdClose.Location = New System.Drawing.Point(938, 15)
+        Me.cmdClose.Name = "cmdClose"
+        Me.cmdClose.Size = New System.Drawing.Size(94, 32)
+        Me.cmdClose.TabIndex = 9
+        Me.cmdClose.Text = "&Close"
+        Me.cmdClose.UseVisualStyleBackColor = False
+        '
+        'cmdPrint
+        '
+        Me.cmdPrint.BackColor = System.Drawing.Color.Green
+        Me.cmdPrint.FlatAppearance.BorderColor = System.Drawing.Color.Black
+        Me.cmdPrint.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.cmdPrint.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdPrint.ForeColor = System.Drawing.Color.White
+        Me.cmdPrint.Location = New System.Drawing.Point(838, 15)
+        Me.cmdPrint.Name = "cmdPrint"
+        Me.cmdPrint.Size = New System.Drawing.Size(94, 32)
+        Me.cmdPrint.TabIndex = 8
+        Me.cmdPrint.Text = "&Print"
+        Me.cmdPrint.UseVisualStyleBackColor = False
+        '
+        'cmdOK
+        '
+        Me.cmdOK.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.cmdOK.FlatAppearance.BorderColor = System.Drawing.Color.Black
+        Me.cmdOK.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.cmdOK.Font = New System.Drawing.Font("Calibri", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdOK.ForeColor = System.Drawing.Color.White
+        Me.cmdOK.Location = New System.Drawing.Point(738, 15)
+        Me.cmdOK.Name = "cmdOK"
+        Me.cmdOK.Size = New System.Drawing.Size(94, 32)
+        Me.cmdOK.TabIndex = 2
+        Me.cmdOK.Text = "&OK"
+        Me.cmdOK.UseVisualStyleBackColor = False
+        '
+        'dtpToDate
+        '
+        Me.dtpToDate.CalendarFont = New System.Drawing.Font("Trebuchet MS", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dtpToDate.CustomFormat = "dd-MM-yyyy"
+        Me.dtpToDate.Font = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dtpToDate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtpToDate.Location = New System.Drawing.Point(542, 17)
+        Me.dtpToDate.Name = "dtpToDate"
+        Me.dtpToDate.Size = New System.Drawing.Size(154, 26)
+        Me.dtpToDate.TabIndex = 1
+        '
+        'dtpFromDate
+        '
+        Me.dtpFromDate.CalendarFont = New System.Drawing.Font("Trebuchet MS", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dtpFromDate.CustomFormat = "dd-MM-yyyy"
+        Me.dtpFromDate.Font = New System.Drawing.Font("Calibri", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dtpFromDate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtpFromDate.Location = New System.Drawing.Point(378, 17)
+        Me.dtpFromDate.Name = "dtpFromDate"
+        Me.dtpFromDate.Size = New System.Drawing.Size(129, 26)
+        Me.dtpFromDate.TabIndex = 0
+        '
+        'lblHeader
+        '
+        Me.lblHeader.AutoSize = True
+        Me.lblHeader.BackColor = System.Drawing.Color.White
+        Me.lblHeader.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.lblHeader.Font = New System.Drawing.Font("Franklin Gothic Heavy", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblHeader.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.lblHeader.Location = New System.Drawing.Point(72, 11)
+        Me.lblHeader.Name = "lblHeader"
+        Me.lblHeader.Size = New System.Drawing.Size(178, 30)
+        Me.lblHeader.TabIndex = 5
+        Me.lblHeader.Text = "RECEIPT BOOK"
+        Me.lblHeader.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(12, 20)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(45, 40)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox1.TabIndex = 4
+        Me.PictureBox1.TabStop = False
+        '
+        'ShapeContainer1
+        '
+        Me.ShapeContainer1.Location = New System.Drawing.Point(0, 0)
+        Me.ShapeContainer1.Margin = New System.Windows.Forms.Padding(0)
+        Me.ShapeContainer1.Name = "ShapeContainer1"
+        Me.ShapeContainer1.Shapes.AddRange(New Microsoft.VisualBasic.PowerPacks.Shape() {Me.LineShape3, Me.LineShape1, Me.LineShape2})
+        Me.ShapeContainer1.Size = New System.Drawing.Size(1044, 559)
+        Me.ShapeContainer1.TabIndex = 6
+        Me.ShapeContainer1.TabStop = False
+        '
+        'LineShape3
+        '
+        Me.LineShape3.Name = "LineShape3"
+        Me.LineShape3.X1 = 69
+        Me.LineShape3.X2 = 212
+        Me.LineShape3.Y1 = 58
+        Me.LineShape3.Y2 = 58
+        '
+        'LineShape1
+        '
+        Me.LineShape1.Name = "LineShape1"
+        Me.LineShape1.X1 = 69
+        Me.LineShape1.X2 = 213
+        Me.LineShape1.Y1 = 50
+        Me.LineShape1.Y2 = 50
+        '
+        'LineShape2
+        '
+        Me.LineShape2.Name = "LineShape2"
+        Me.LineShape2.X1 = 69
+        Me.LineShape2.X2 = 270
+        Me.LineShape2.Y1 = 42
+        Me.LineShape2.Y2 = 42
+        '
+        'frmReceiptRegister
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(1044, 562)
+        Me.Controls.Add(Me.Panel1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.KeyPreview = True
+        Me.Name = "frmReceiptRegister"
+        Me.Text = "frmReceiptRegister"
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel1.PerformLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents lblTotalAmtName As System.Windows.Forms.Label
+    Friend WithEvents txtBalance As System.Windows.Forms.TextBox
+    Friend WithEvents lblAccountName As System.Windows.Forms.Label
+    Friend WithEvents lblCodeName As System.Windows.Forms.Label
+    Friend WithEvents txtSearch1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtSearch As System.Windows.Forms.TextBox
+    Friend WithEvents Lv1 As System.Windows.Forms.ListView
+    Friend WithEvents lblToDateName As System.Windows.Forms.Label
+    Friend WithEvents lblFromDate As System.Windows.Forms.Label
+    Friend WithEvents cmdClose As System.Windows.Forms.Button
+    Friend WithEvents cmdPrint As System.Windows.Forms.Button
+    Friend WithEvents cmdOK As System.Windows.Forms.Button
+    Friend WithEvents dtpToDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dtpFromDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblHeader As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents ShapeContainer1 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents LineShape3 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape1 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape2 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents cmdDelete As System.Windows.Forms.Button
+    Friend WithEvents chkSelectAll As System.Windows.Forms.CheckBox
+End Class

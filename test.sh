@@ -1,0 +1,7 @@
+#!/bin/bash
+# Builds the program, its stand-ins and the tests, then runs the tests under Mono.
+set -euo pipefail
+cd "$(dirname "$0")"
+dotnet build tests/Tests.vbproj
+cd tests/bin/Debug/net48
+MONO_IOMAP=all LANG=en_GB.UTF-8 xvfb-run -a mono xunit.console.exe Tests.dll -parallel none -noshadow

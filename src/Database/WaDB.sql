@@ -1,0 +1,2 @@
+-- wa\WaDB.mdb: messages queued for wa.exe
+CREATE TABLE wa (T1 TEXT COLLATE NOCASE, wanumber TEXT COLLATE NOCASE, M1 TEXT COLLATE NOCASE, msg TEXT COLLATE NOCASE);

@@ -1,6 +1,0 @@
-Public Class BalanceTests
-    <Fact>
-    Public Sub Placeholder()
-        Assert.Equal(" Dr.", " Dr.")
-    End Sub
-End Class

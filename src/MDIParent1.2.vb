@@ -1,6 +1,6 @@
 Imports DAO
 
-Public Class MDIParent1
+Partial Public Class MDIParent1
 
 
     ''' <summary>
@@ -38,15 +38,6 @@ Public Class MDIParent1
         ' Resets Err so the error skipped under On Error Resume Next is not left in Err after this
         ' handler.
         Err.Clear()
-    End Sub
-    Private Sub MDIParent1_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
-        ' The designer captions are English. Only other languages are read from the language
-        ' table, and the ignored result means a failed lookup leaves the English captions in
-        ' place.
-        If GetLaguageName <> "English" Then GetlblUnicode()
-        ' Set at load, so it overrides the Blue theme chosen in the designer.
-        Ribbon1.ThemeColor = RibbonTheme.Blue_2010
-
     End Sub
     ''' <summary>
     ''' Loads the MainPicture blob from the first row of Develop in Package.mdb in the startup
@@ -364,8 +355,8 @@ Public Class MDIParent1
     End Sub
 
     Private Sub mnuCompanyInfo_Click(sender As System.Object, e As System.EventArgs) Handles mnuCompanyInfo.Click
-        frmCompanyInfo.MdiParent = Me
-        frmCompanyInfo.Show()
+        frmCompany.MdiParent = Me
+        frmCompany.Show()
     End Sub
 
     Private Sub mnuPassBook_Click(sender As System.Object, e As System.EventArgs) Handles mnuPassBook.Click

@@ -247,7 +247,7 @@ Partial Class MDIParent1
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()
-
+        InitializeRibbon()
     End Sub
     Public WithEvents PictureBox1 As System.Windows.Forms.PictureBox
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip

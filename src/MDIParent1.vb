@@ -11,7 +11,12 @@ Public Class MDIParent1
 
         LedgerBalance()
         DeleteCashflow()
-
+        ' The designer captions are English. Only other languages are read from the language
+        ' table, and the ignored result means a failed lookup leaves the English captions in
+        ' place.
+        If GetLaguageName <> "English" Then GetlblUnicode()
+        ' Set at load, so it overrides the Blue theme chosen in the designer.
+        Ribbon1.ThemeColor = RibbonTheme.Blue_2010
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick

@@ -185,4 +185,11 @@ err:
     Public GetLoginUserName As String
     Public GetPosition As String
     Public GetCustomerID As String
+    Public GetFinancialStartDate As Date
+    Public GetFinancialEndDate As Date
+    Public GetBackupAsk As String
+    Public getBackupDateWise As String
+    Public Function GetDatabasePath() As String
+        GetDatabasePath = filepath
+    End Function
 End Module

@@ -128,7 +128,7 @@ Public Class frmDefineLanguage
         Rs.Close()
         MsgBox("New Language has been Saved", MsgBoxStyle.Information)
         Me.Close()
-        Call frmSplash1.GetLoadAllLanguage()
+        Call frmSplash.GetLoadAllLanguage()
     End Sub
 
 #End Region

@@ -1,6 +1,8 @@
 Partial Public Class frmFarmerPassBook
     Inherits System.Windows.Forms.Form
 
+    Dim Crystal As CRAXDDRT.Application
+    Dim Report As CRAXDRT.Report
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents lblToDate As System.Windows.Forms.Label

@@ -50,4 +50,13 @@ Partial Public Class frmMilkPurchaseRegister
     Dim Crystal As CRAXDDRT.Application
     Dim Report As CRAXDRT.Report
 
+    Function ida()
+        Dim rs As DAO.Recordset
+        rs = cnDao.OpenRecordset("select Max(VoucherID) From [Voucher]")
+        If rs.EOF = False Then
+            txtVoucherID.Text = IIf(rs.Fields(0).Value Is NULL, 0, rs.Fields(0).Value) + 1
+        End If
+        rs.Close()
+    End Function
+
 End Class

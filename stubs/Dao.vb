@@ -256,6 +256,7 @@ Namespace Microsoft.Office.Interop.Access.Dao
         Private Db As Database
         Private Table As String
         Private Names As New List(Of String)
+        Private Types As New List(Of String)
         Private Rows As New List(Of Object())
         Private Pos As Integer
         Private Buffer As Object()
@@ -268,7 +269,7 @@ Namespace Microsoft.Office.Interop.Access.Dao
             Table = Sql.Table
             mFields = New Fields(Me)
             Using cmd = Db.Command(Sql, Values), r = cmd.ExecuteReader()
-                For i = 0 To r.FieldCount - 1 : Names.Add(r.GetName(i)) : Next
+                For i = 0 To r.FieldCount - 1 : Names.Add(r.GetName(i)) : Types.Add(r.GetDataTypeName(i).ToUpperInvariant()) : Next
                 While r.Read()
                     Dim row(r.FieldCount - 1) As Object
                     For i = 0 To r.FieldCount - 1 : row(i) = Database.FromDb(r.GetValue(i)) : Next
@@ -363,6 +364,18 @@ Namespace Microsoft.Office.Interop.Access.Dao
             Return Names(i)
         End Function
 
+        Friend ReadOnly Property FieldCount As Integer
+            Get
+                Return Names.Count - If(Table Is Nothing, 0, 1)
+            End Get
+        End Property
+
+        ' DAO's type number: dbLong 4, dbDouble 7, dbDate 8, dbText 10.
+        Friend Function FieldType(ByVal i As Integer) As Integer
+            Dim t = Types(i)
+            Return If(t.Contains("INT"), 4, If(t.Contains("DOUB") OrElse t.Contains("REAL"), 7, If(t.Contains("DATE"), 8, 10)))
+        End Function
+
         Friend Function GetValue(ByVal i As Integer) As Object
             If Buffer IsNot Nothing Then Return Buffer(i)
             If EOF Then Throw New InvalidOperationException("No current record.")
@@ -389,6 +402,12 @@ Namespace Microsoft.Office.Interop.Access.Dao
                 Return New Field(Rs, Rs.IndexOf(Index))
             End Get
         End Property
+
+        Public ReadOnly Property Count As Integer
+            Get
+                Return Rs.FieldCount
+            End Get
+        End Property
     End Class
 
     ' A field of the current record; used as a value, it acts as its value.
@@ -405,6 +424,12 @@ Namespace Microsoft.Office.Interop.Access.Dao
         Public ReadOnly Property Name As String
             Get
                 Return Rs.GetName(Index)
+            End Get
+        End Property
+
+        Public ReadOnly Property Type As Integer
+            Get
+                Return Rs.FieldType(Index)
             End Get
         End Property
 

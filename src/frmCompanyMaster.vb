@@ -3,7 +3,7 @@ Imports Microsoft.VisualBasic.Interaction
 Imports Microsoft.VisualBasic.Financial
 Imports Microsoft.VisualBasic.Conversion
 Imports Microsoft.VisualBasic.Strings
-Imports Microsoft.VisualBasic.MsgBoxResult
+Imports MsgBoxResult = Microsoft.VisualBasic.MsgBoxResult
 Imports MilkDiaryManagement.modEncryptLic
 Imports MilkDiaryManagement.modDatabaseUpdate
 Public Class frmCompanyMaster

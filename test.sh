@@ -2,6 +2,6 @@
 # Builds the program, its stand-ins and the tests, then runs the tests under Mono.
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build tests/Tests.vbproj
+dotnet build tests/Tests.vbproj -nologo -clp:ErrorsOnly
 cd tests/bin/Debug/net48
 MONO_IOMAP=all LANG=en_GB.UTF-8 xvfb-run -a mono xunit.console.exe Tests.dll -parallel none -noshadow

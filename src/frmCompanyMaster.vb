@@ -65,7 +65,7 @@ Public Class frmCompanyMaster
                     Do While Not Rs.EOF
                         ITM = Lv1.Items.Add(Rs.Fields("CompanyName").Value)
                         ITM.SubItems.Add(f)
-                        ITM.SubItems.Add(Replace(f, "\Accountant12.accdb", ""))
+                        ITM.SubItems.Add(IO.Path.GetDirectoryName(f))
                         ITM.SubItems.Add(Rs.Fields("City").Value)
                         Rs1 = cnDAO.OpenRecordset("Select * From [FinancialYear]")
                         If Not Rs1.EOF Then

@@ -49,6 +49,7 @@ Public Class frmCreateCompany
         Do Until rsPath.EOF()
             lblDataPath.Text = "Current Database Path = " & rsPath("Defaultpath").Value & ""
             txtPath.Text = "" & rsPath("Defaultpath").Value & ""
+            If txtPath.Text = "Data" Then txtPath.Text = Application.StartupPath & "\Data"
             rsPath.MoveNext()
         Loop
 

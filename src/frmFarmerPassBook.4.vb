@@ -47,6 +47,15 @@ Partial Public Class frmFarmerPassBook
     Private Sub cmdPrint_Click(sender As Object, e As EventArgs) Handles cmdPrint.Click
         Call GetPrintRecord()
     End Sub
+    Private Sub cmdPrintSlips_Click(sender As Object, e As EventArgs) Handles cmdPrintSlips.Click
+        Call GetPrintRecordSlip()
+    End Sub
+    Private Sub LvAccount_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LvAccount.SelectedIndexChanged
+
+    End Sub
+    Private Sub Panel1_Paint(sender As Object, e As PaintEventArgs) Handles Panel1.Paint
+
+    End Sub
 
 
 End Class

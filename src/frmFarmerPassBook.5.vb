@@ -14,7 +14,7 @@ Partial Public Class frmFarmerPassBook
     ''' one per Grid2 row. It then prints directly or starts Print.exe. The return value is always
     ''' Nothing.
     ''' </summary>
-    Function GetPrintRecord()
+    Function GetPrintRecord(Optional Rpt As String = "\FarmerPassBook.rpt")
 
         ' Clears the previous statement first. Otherwise its rows would print together with this
         ' farmer's rows.
@@ -370,12 +370,12 @@ Partial Public Class frmFarmerPassBook
         Next
         ' Has no Where clause, so every Path row gets the report name and mobile number. Each
         ' single quote in the mobile text is doubled so the SQL literal stays closed.
-        cnDAOPrinting.Execute("Update Path Set OT7='\FarmerPassBook.rpt',OT11='" & Replace(lblMobile.Text, "'", "''") & "'")
+        cnDAOPrinting.Execute("Update Path Set OT7='" & Rpt & "',OT11='" & Replace(lblMobile.Text, "'", "''") & "'")
         If chkDirectPrint.Checked = True Then
             ' Reopened only after all Update calls, so it reads every record written above.
             rs2 = cnDAOPrinting.OpenRecordset("SELECT * FROM Printing")
             Crystal = New CRAXDRT.Application
-            Report = Crystal.OpenReport(System.Windows.Forms.Application.StartupPath & "\FarmerPassBook.rpt")
+            Report = Crystal.OpenReport(System.Windows.Forms.Application.StartupPath & Rpt)
             Report.Database.SetDataSource(rs2)
             ' Makes the report use rs2 instead of any data saved inside the .rpt file.
             Report.DiscardSavedData()
@@ -389,6 +389,9 @@ Partial Public Class frmFarmerPassBook
             Process.Start(System.Windows.Forms.Application.StartupPath & "\Print.exe")
         End If
         GetPrintRecord = Nothing
+    End Function
+    Function GetPrintRecordSlip()
+        Return GetPrintRecord("\FarmerPassBookSlip.rpt")
     End Function
 
 End Class

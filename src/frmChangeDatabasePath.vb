@@ -23,12 +23,6 @@ Public Class frmChangeDatabasePath
     End Sub
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        ' 'Data' is the folder beside the program, as frmCompanyMaster.GetLoadCompany reads it.
-        If txtPath.Text <> "Data" And Not IO.Directory.Exists(txtPath.Text) Then
-            MsgBox("Pls Enter a Valid Database Path", MsgBoxStyle.Information, "")
-            txtPath.Focus()
-            Exit Sub
-        End If
         Dim Qd As DAO.QueryDef
         Qd = cnDAOPrinting.CreateQueryDef("", "PARAMETERS pPath Text ( 255 ); Update Path Set Defaultpath=[pPath]")
         Qd.Parameters("pPath").Value = txtPath.Text

@@ -33,15 +33,9 @@ Public Class frmLogin
             GetFinancialEndDate = Rs.Fields("EndDate").Value
         End If
         Rs.Close()
-        MDIParent1.tssUser.Text = "User ID : " & GetLoginUserName
-        MDIParent1.tsCurrentFinancialYear.Text = "Financial Year : " & Format(GetFinancialStartDate, "dd-MM-yyyy") & " To " & Format(GetFinancialEndDate, "dd-MM-yyyy")
-        MDIParent1.tssLoginDate.Text = "Login Date : " & FormatDateTime(Now, DateFormat.LongDate)
-        MDIParent1.tssLoginTime.Text = "Login Time : " & FormatDateTime(Now, DateFormat.ShortTime)
         MDIParent1.Timer3.Enabled = True
         MDIParent1.lblVideos.Visible = True
         MDIParent1.Ribbon1.Visible = True
         Me.Close()
-        frmHome.MdiParent = MDIParent1
-        frmHome.Show()
     End Sub
 End Class

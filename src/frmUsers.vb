@@ -57,23 +57,11 @@ Public Class frmUsers
 
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         Dim Rs As DAO.Recordset
-        Dim Qd As DAO.QueryDef
         If txtUserName.Text = "" Then
             MsgBox("Pls Enter User Name", MsgBoxStyle.Information, "")
             txtUserName.Focus()
             Exit Sub
         End If
-        Qd = cnDao.CreateQueryDef("", "PARAMETERS pUserName Text ( 255 ), pUserID Long; Select * From Users Where UserName=[pUserName] And UserID<>[pUserID]")
-        Qd.Parameters("pUserName").Value = txtUserName.Text
-        Qd.Parameters("pUserID").Value = UserID
-        Rs = Qd.OpenRecordset()
-        If Not Rs.EOF Then
-            Rs.Close()
-            MsgBox("User Name already exists", MsgBoxStyle.Information, "")
-            txtUserName.Focus()
-            Exit Sub
-        End If
-        Rs.Close()
         If UserID = 0 Then
             Rs = cnDao.OpenRecordset("Select Max(UserID) From Users")
             UserID = IIf(Rs(0).Value Is NULL, 0, Rs(0).Value) + 1
@@ -98,13 +86,6 @@ Public Class frmUsers
 
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         If UserID = 0 Then Exit Sub
-        Dim Rs As DAO.Recordset = UserRecord(UserID)
-        If Not Rs.EOF AndAlso UCase(Rs.Fields("UserName").Value & "") = UCase(GetLoginUserName) Then
-            Rs.Close()
-            MsgBox("Logged in user can't be deleted", MsgBoxStyle.Information, "")
-            Exit Sub
-        End If
-        Rs.Close()
         If MsgBox("Are you sure to delete this user", MsgBoxStyle.Question + vbYesNo) = vbYes Then
             Dim Qd As DAO.QueryDef
             Qd = cnDao.CreateQueryDef("", "PARAMETERS pUserID Long; Delete * From Users Where UserID=[pUserID]")

@@ -102,23 +102,11 @@ Public Class LoginTests
     End Sub
 
     <Fact>
-    Public Sub UserNameRequiredAndUnique()
+    Public Sub UserNameRequired()
         Dim f = Users()
         Answer()
         f.cmdSave.PerformClick()
-        f.txtUserName.Text = "Ram"
-        f.cmdSave.PerformClick()
-        Assert.Equal({"Pls Enter User Name", "User Name already exists"}, Said)
-        Assert.Equal("2:ram:pw1 ", Rows())
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub LoggedInUserNotDeleted()
-        Dim f = Pick(Users(), 0)
-        Answer("Yes")
-        f.cmdDelete.PerformClick()
-        Assert.Contains("can't be deleted", Said(0))
+        Assert.Equal({"Pls Enter User Name"}, Said)
         Assert.Equal("2:ram:pw1 ", Rows())
         f.Close()
     End Sub
@@ -149,13 +137,6 @@ Public Class LoginTests
         Finally
             cnDAOPrinting.Execute("Update Path Set Defaultpath='Data'")
         End Try
-    End Sub
-
-    <Fact>
-    Public Sub MissingPathRefused()
-        SetPath("/no/such/folder").Close()
-        Assert.Contains("Valid Database Path", Said(0))
-        Assert.Equal("Data", cnDAOPrinting.OpenRecordset("Select * From Path").Fields("Defaultpath").Value)
     End Sub
 
     <Fact>

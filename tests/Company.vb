@@ -9,3 +9,17 @@ Module Company
         Return dir
     End Function
 End Module
+
+' The main window shown behind the checks, with a new company open and its first user logged in.
+Module Main
+    Function OpenMain() As MDIParent1
+        NewCompany()
+        cnDao.Execute("Insert Into Company (CompanyName, city, mobile) Values ('Gopal Dairy', 'Pune', '9876543210')")
+        GetLoginUserName = "admin"
+        GetCompanyName = "Gopal Dairy"
+        Dim m = MilkDiaryManagement.My.MyProject.Forms.MDIParent1
+        m.Show()
+        m.Ribbon1.Visible = True
+        Return m
+    End Function
+End Module

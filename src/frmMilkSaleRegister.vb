@@ -405,6 +405,19 @@ ErrorHandler:
             fraSMS.Visible = True
         End If
     End Sub
+    Private Sub cmdSendSMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSendSMS.Click
+        Dim Qd As QueryDef, Rs As Recordset, i As Integer
+        Qd = cnDao.CreateQueryDef("", "PARAMETERS pID Long; Select mobile From Account Where AccountID In (Select AccountID From Voucher Where VoucherID=[pID])")
+        For i = 0 To Lv1.Items.Count - 1
+            If Lv1.Items(i).Checked = True Then
+                Qd.Parameters("pID").Value = Val(Lv1.Items(i).Text)
+                Rs = Qd.OpenRecordset()
+                If Rs.EOF = False Then postdata(SMSAPIPart1 & SMSAPIPart2 & Rs.Fields("mobile").Value & SMSAPIPart3 & txtMessage.Text, "")
+                Rs.Close()
+            End If
+        Next i
+        Qd.Close()
+    End Sub
     Private Sub Timer1_Timer()
         Dim cmbo1 As Integer
         lblSMS.Text = 0

@@ -33,7 +33,6 @@ Public Class frmAutoPayment
             ' here.
             .ColumnCount = 6
             .Columns(1).HeaderText = "ID"
-            .Columns(1).Width = 0
             .Columns(1).Visible = False
 
             .Columns(2).HeaderText = "Code"

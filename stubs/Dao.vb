@@ -175,6 +175,7 @@ Namespace Microsoft.Office.Interop.Access.Dao
                             Dim p = Regex.Match(Sql.Substring(i), "^\s*\*")
                             If p.Success Then i += p.Length
                         Case "LIKE" : b.Append(w) : likeMode = True
+                        Case "ISNULL" : b.Append("NULL IS ")
                         Case Else
                             If j.Names.Contains(w, StringComparer.OrdinalIgnoreCase) Then b.Append("@" & w) Else b.Append(w)
                     End Select

@@ -94,7 +94,7 @@ Public Class frmFarmerBill2
         Next
     End Sub
 
-    Private Sub cmdClose_Click(sender As Object, e As EventArgs)
+    Private Sub cmdClose_Click(sender As Object, e As EventArgs) Handles cmdClose.Click
         Me.Close()
     End Sub
 
@@ -228,7 +228,7 @@ Err_:
         Call Lv1Load()
     End Sub
 
-    Private Sub Lv1_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub Lv1_DoubleClick(sender As Object, e As EventArgs) Handles Lv1.DoubleClick
         If Val(Lv1.Items.Count) > 0 Then
             frmLedger.txtPartyCode.Text = Lv1.SelectedItems(0).SubItems(0).Text
             frmLedger.GetPickAccountID()
@@ -239,7 +239,7 @@ Err_:
         End If
     End Sub
 
-    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
         Dim rs As DAO.Recordset
         Dim rsrs As DAO.Recordset
 
@@ -258,9 +258,6 @@ Err_:
                 rsrs.Fields("T4").Value = Lv1.Items(I).SubItems(4).Text
                 rsrs.Fields("T5").Value = Lv1.Items(I).SubItems(5).Text
                 rsrs.Fields("T6").Value = Lv1.Items(I).SubItems(9).Text
-                rsrs.Fields("T7").Value = Lv1.Items(I).SubItems(10).Text
-                rsrs.Fields("T8").Value = Lv1.Items(I).SubItems(11).Text
-                rsrs.Fields("T9").Value = Lv1.Items(I).SubItems(12).Text
                 rsrs.Fields("T11").Value = txtV1.Text
                 rsrs.Fields("T12").Value = txtV2.Text
                 rsrs.Fields("T13").Value = txtV3.Text
@@ -290,7 +287,7 @@ Err_:
         Me.Close()
     End Sub
 
-    Private Sub chkSelectAll_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkSelectAll_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSelectAll.CheckedChanged
 
     End Sub
 

@@ -175,6 +175,9 @@ Namespace Microsoft.Office.Interop.Access.Dao
                             Dim p = Regex.Match(Sql.Substring(i), "^\s*\*")
                             If p.Success Then i += p.Length
                         Case "LIKE" : b.Append(w) : likeMode = True
+                        Case "ISNULL"
+                            Dim p = Regex.Match(Sql.Substring(i), "^\s*\(([^()]*)\)")
+                            Sql = Sql.Substring(0, i) & "((" & p.Groups(1).Value & ") IS NULL)" & Sql.Substring(i + p.Length)
                         Case Else
                             If j.Names.Contains(w, StringComparer.OrdinalIgnoreCase) Then b.Append("@" & w) Else b.Append(w)
                     End Select

@@ -20,13 +20,13 @@ Public Class frmAutoBackup
 
         Dim drv, upload, fname, rfname, sfname As String
         ' Temp and AutoBKP are created at the root of the drive the program runs from, taken as
-        ' the first character of StartupPath.
-        drv = Mid(Application.StartupPath, 1, 1)
-        If Not Fso.FolderExists(drv & ":\Temp") Then
-            Fso.CreateFolder(drv & ":\Temp")
+        ' the root of StartupPath.
+        drv = IO.Path.GetPathRoot(Application.StartupPath)
+        If Not Fso.FolderExists(drv & "Temp") Then
+            Fso.CreateFolder(drv & "Temp")
         End If
-        If Not Fso.FolderExists(drv & ":\AutoBKP") Then
-            Fso.CreateFolder(drv & ":\AutoBKP")
+        If Not Fso.FolderExists(drv & "AutoBKP") Then
+            Fso.CreateFolder(drv & "AutoBKP")
         End If
 
         v_dm = txtPath.Text
@@ -34,9 +34,9 @@ Public Class frmAutoBackup
         ' gives "05_97". Different times on the same day can produce the same name.
         v_filename = Format(Now(), "dd") & "_" & Format(Now(), "hm")
 
-        Fso1.CopyFile(filepath & "\Accountant12.accdb", drv & ":\Temp\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename & ".accdb")
-        v_path = drv & ":\Temp\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename & ".accdb"
-        fname = drv & ":\AutoBKP\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename
+        Fso1.CopyFile(filepath & "\Accountant12.accdb", drv & "Temp\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename & ".accdb")
+        v_path = drv & "Temp\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename & ".accdb"
+        fname = drv & "AutoBKP\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename
         rfname = Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename
         ' Each path is quoted so spaces survive the command line. "a" tells WinRAR to add the
         ' database copy to the archive.
@@ -66,7 +66,7 @@ Err_Handler:
         Dim x As Object
         Dim y As Object
         ' Any running WinRAR.exe counts, not only the one started by this form.
-        For Each x In GetObject("winmgmts:").ExecQuery("Select Name from Win32_Process Where Name = 'WinRAR.exe'")
+        For Each x In Process.GetProcessesByName("WinRAR")
             y = x
             Return True
         Next
@@ -120,20 +120,20 @@ Err_Handler:
         rs.Close()
 
         Dim drv, upload, fname, rfname, sfname As String
-        drv = Mid(Application.StartupPath, 1, 1)
-        If Not Fso.FolderExists(drv & ":\Temp") Then
-            Fso.CreateFolder(drv & ":\Temp")
+        drv = IO.Path.GetPathRoot(Application.StartupPath)
+        If Not Fso.FolderExists(drv & "Temp") Then
+            Fso.CreateFolder(drv & "Temp")
         End If
-        If Not Fso.FolderExists(drv & ":\AutoBKP") Then
-            Fso.CreateFolder(drv & ":\AutoBKP")
+        If Not Fso.FolderExists(drv & "AutoBKP") Then
+            Fso.CreateFolder(drv & "AutoBKP")
         End If
 
         v_dm = txtPath.Text
         v_filename = Format(Now(), "dd") & "_" & Format(Now(), "hm")
 
-        Fso1.CopyFile(filepath & "\Accountant12.accdb", drv & ":\Temp\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename & ".accdb")
-        v_path = drv & ":\Temp\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename & ".accdb"
-        fname = drv & ":\AutoBKP\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename
+        Fso1.CopyFile(filepath & "\Accountant12.accdb", drv & "Temp\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename & ".accdb")
+        v_path = drv & "Temp\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename & ".accdb"
+        fname = drv & "AutoBKP\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename
         rfname = Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename
         sfname = Chr(34) & Application.StartupPath & "\Tool\WinRAR.exe" & Chr(34) & " a " & Chr(34) & fname & ".rar" & Chr(34) & " " & Chr(34) & v_path & Chr(34)
         Call Shell(sfname, vbMaximizedFocus, False, -1)
@@ -158,7 +158,7 @@ Err_Handler:
 
         frmEmailBackup.Show()
         frmEmailBackup.txtSubject.Text = "Backup Date : " & Format(Now(), "dd-MM-yyyy")
-        frmEmailBackup.txtAttachment.Text = drv & ":\AutoBKP\" & rfname & ".rar"
+        frmEmailBackup.txtAttachment.Text = drv & "AutoBKP\" & rfname & ".rar"
         Exit Sub
 Err_Handler:
         MsgBox("Error " & Err.Number & Chr(13) & " " & Err.Description, MsgBoxStyle.Information, "")

@@ -4,6 +4,8 @@ Module Dialogs
     Private Answers As New Queue(Of String)
     Private Poller As Threading.Timer
     Private Busy As Integer
+    ' While Hold() is true, boxes wait unanswered (a user still reading them).
+    Public Hold As Func(Of Boolean)
 
     ' Each answer is a button's text ("Yes", "No", "OK"), or the text typed into an input box before OK.
     ' A box with no answer left gets OK, or else its last button.
@@ -15,6 +17,7 @@ Module Dialogs
     End Sub
 
     Private Sub Poll(ByVal State As Object)
+        If Hold IsNot Nothing AndAlso Hold() Then Exit Sub
         If Threading.Interlocked.Exchange(Busy, 1) = 1 Then Exit Sub
         Try
             For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()

@@ -40,11 +40,7 @@ Public Class LicenceTests
 
     <Fact>
     Public Sub EmailBackupSendsAttachment()
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start()
-        Dim Mail = Threading.Tasks.Task.Run(Function() Smtp(l))
-        MilkDiaryManagement.My.MySettings.Default.SmtpServer = "127.0.0.1"
-        MilkDiaryManagement.My.MySettings.Default.SmtpPort = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        Dim Mail = StartSmtp()
         Dim file = Path.Combine(Path.GetTempPath(), "bk" & Guid.NewGuid().ToString("N") & ".rar")
         IO.File.WriteAllText(file, "backup")
         Dim f = MilkDiaryManagement.My.MyProject.Forms.frmEmailBackup
@@ -55,7 +51,6 @@ Public Class LicenceTests
         Answer("OK")
         f.cmdSend.PerformClick()
         Assert.True(Mail.Wait(10000))
-        l.Stop()
         Assert.Contains("RCPT TO:<owner@example.com>", Mail.Result)
         Assert.Contains(Path.GetFileName(file), Mail.Result)
         Assert.Contains("YmFja3Vw", Mail.Result)
@@ -72,24 +67,4 @@ Public Class LicenceTests
         Assert.Contains("Enter the email address", Said.Single())
         f.Close()
     End Sub
-
-    ' Just enough SMTP for one mail; returns all the client sent.
-    Private Function Smtp(ByVal l As Net.Sockets.TcpListener) As String
-        Using c = l.AcceptTcpClient(), r As New StreamReader(c.GetStream()), w As New StreamWriter(c.GetStream())
-            w.AutoFlush = True
-            w.Write("220 test" & vbCrLf)
-            Dim s = "", line = r.ReadLine()
-            Do Until line Is Nothing
-                s &= line & vbLf
-                If line = "DATA" Then
-                    w.Write("354 go" & vbCrLf)
-                    Do : line = r.ReadLine() : s &= line & vbLf : Loop Until line Is Nothing OrElse line = "."
-                End If
-                w.Write(If(line = "QUIT", "221 bye", "250 ok") & vbCrLf)
-                If line = "QUIT" Then Exit Do
-                line = r.ReadLine()
-            Loop
-            Return s
-        End Using
-    End Function
 End Class

@@ -215,4 +215,51 @@ Err:
             cmdOK.Focus()
         End If
     End Sub
+    Public Function Lv1Load()
+        On Error GoTo ErrorHandler
+        Dim Qd As DAO.QueryDef, rs As DAO.Recordset, lvItem As ListViewItem, c As String, j As Integer
+        Qd = cnDao.CreateQueryDef("", "PARAMETERS pFrom DateTime, pTo DateTime, pMilk Text (255), pShift Text (255), pCode Text (255), pName Text (255), pMobile Text (255); Select * From Transaction1 Where TransactionType='Milk Purchase' And Date Between [pFrom] And [pTo] And (MilkType=[pMilk] Or [pMilk]='') And (Shift=[pShift] Or [pShift]='') And (PartyCode=[pCode] Or [pCode]='') And AccountName Like [pName] & '*' And ([pMobile]='' Or AccountID In (Select AccountID From Account Where Mobile Like [pMobile] & '*')) Order By Date,Shift Desc")
+        Qd.Parameters("pFrom").Value = dtpFromDate.Value.Date
+        Qd.Parameters("pTo").Value = dtpToDate.Value.Date
+        ' Index order as in the designer: 0 both, 1 BM / Morning, 2 CM / Evening.
+        Qd.Parameters("pMilk").Value = Choose(cboMilkType.SelectedIndex + 1, "", "Buffalo", "Cow")
+        Qd.Parameters("pShift").Value = Choose(cboShift.SelectedIndex + 1, "", "Morning", "Evening")
+        Qd.Parameters("pCode").Value = txtSearch.Text
+        Qd.Parameters("pName").Value = txtSearch1.Text
+        Qd.Parameters("pMobile").Value = txtSearch2.Text
+        rs = Qd.OpenRecordset()
+        Lv1.Items.Clear()
+        Do While Not rs.EOF
+            ' Column 0 holds the VoucherID and the last column the AccountID.
+            lvItem = Lv1.Items.Add(rs.Fields("VoucherID").Value & "")
+            lvItem.SubItems.Add(Format(rs.Fields("Date").Value, "dd-MM-yyyy"))
+            lvItem.SubItems.Add(rs.Fields("VchNo").Value & "")
+            lvItem.SubItems.Add(Mid(rs.Fields("Shift").Value & "", 1, 1))
+            lvItem.SubItems.Add(IIf(rs.Fields("MilkType").Value & "" = "Buffalo", "BM", "CM"))
+            lvItem.SubItems.Add(rs.Fields("PartyCode").Value & "")
+            lvItem.SubItems.Add(rs.Fields("AccountName").Value & "")
+            For Each c In {"Qty|0.00", "FatPercentage|0.00", "FatKg|0.000", "CLRPercentage|0.00", "SNFPercentage|0.00", "SNFKg|0.000", "MilkRate|0.00", "FatAmt|0.00", "SNFAmt|0.00", "Subtotal|0.00"}
+                lvItem.SubItems.Add(Format(IIf(IsDBNull(rs.Fields(Split(c, "|")(0)).Value), 0, rs.Fields(Split(c, "|")(0)).Value), Split(c, "|")(1)))
+            Next
+            lvItem.SubItems.Add(rs.Fields("AccountID").Value & "")
+            rs.MoveNext()
+        Loop
+        rs.Close()
+        SetAlternateColor(Lv1, Color.White, Color.AliceBlue)
+        txtQty.Text = 0 : txtV1.Text = 0 : txtV2.Text = 0 : txtV3.Text = 0 : txtV4.Text = 0 : txtSubtotal.Text = 0
+        ' Sub-items: 7 Qty, 9 Fat Kg, 12 SNF Kg, 16 Net Amt.
+        For j = 0 To Lv1.Items.Count - 1
+            txtQty.Text = Val(txtQty.Text) + Val(Lv1.Items(j).SubItems(7).Text)
+            txtV2.Text = Val(txtV2.Text) + Val(Lv1.Items(j).SubItems(9).Text)
+            txtV3.Text = Val(txtV3.Text) + Val(Lv1.Items(j).SubItems(12).Text)
+            txtSubtotal.Text = Val(txtSubtotal.Text) + Val(Lv1.Items(j).SubItems(16).Text)
+        Next
+        If Val(txtQty.Text) <> 0 Then
+            txtV1.Text = Format(Val(txtV2.Text) / Val(txtQty.Text) * 100, "0.00")
+            txtV4.Text = Format(Val(txtV3.Text) / Val(txtQty.Text) * 100, "0.00")
+        End If
+        Exit Function
+ErrorHandler:
+        MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, vbInformation, "")
+    End Function
 End Class

@@ -645,4 +645,15 @@ ErrHandler:
             End If
         Next
     End Sub
+
+    Private Sub txtMessage_TextChanged(sender As Object, e As EventArgs) Handles txtMessage.TextChanged
+        lblLength.Text = Str(Len(txtMessage.Text))
+        lblSMS.Text = Math.Min(Len(txtMessage.Text) \ 160 + 1, 10)
+    End Sub
+
+    Private Sub cmdSendSMS_Click(sender As Object, e As EventArgs) Handles cmdSendSMS.Click
+        For i As Integer = 0 To Lv1.Items.Count - 1
+            If Lv1.Items(i).Checked And Lv1.Items(i).SubItems(3).Text <> "" Then postdata(SMSAPIPart1 & SMSAPIPart2 & Lv1.Items(i).SubItems(3).Text & SMSAPIPart3 & txtMessage.Text, "")
+        Next
+    End Sub
 End Class

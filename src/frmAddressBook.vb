@@ -470,7 +470,9 @@ Public Class frmAddressBook
     End Sub
 
     Private Sub cmdSendSMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSendSMS.Click
-
+        For I As Integer = 0 To Lv1.Items.Count - 1
+            If Lv1.Items(I).Checked And Lv1.Items(I).SubItems(5).Text <> "" Then postdata(SMSAPIPart1 & SMSAPIPart2 & Lv1.Items(I).SubItems(5).Text & SMSAPIPart3 & txtMessage.Text, "")
+        Next
     End Sub
     Private Sub chkSelectAll_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSelectAll.CheckedChanged
 

@@ -51,6 +51,7 @@ Public Class frmMilkRates
         Next
 
         With Grid
+            .CurrentCell = Nothing
             .Columns.Clear()
             ' Column 0 holds the fat value of each row; columns 1 to Rcnt are SNF steps. Their
             ' names are the SNF values that load and save read back.
@@ -99,6 +100,7 @@ Public Class frmMilkRates
                     .Rows(i).Cells(0).Value = VarFR
                 End If
             Next
+            .CancelEdit()
         End With
 
         Dim Row As Integer, Col As Integer
@@ -239,6 +241,10 @@ PROC_ERR:
 
     End Sub
 
+
+    Private Sub lblClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblClose.Click
+        fraImport.Visible = False
+    End Sub
 
     Private Sub cmdSelectExcelFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSelectExcelFile.Click
         OpenFileDialog1.FileName = String.Empty

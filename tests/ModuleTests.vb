@@ -18,4 +18,33 @@ Public Class ModuleTests
         cnDao.Execute("Update Options Set OT26='+/-'")
         Assert.Equal(" (-)", GetBalancePrint("c"))
     End Sub
+
+    <Fact>
+    Public Sub OpenedCompanyGetsTheTemplatesTablesAndColumns()
+        NewCompany()
+        cnDao.Execute("Alter Table Account Drop Column DC")
+        cnDao.Execute("Drop Table Ledger")
+        DatabseUpdate()
+        Assert.True(cnDao.OpenRecordset("Select DC From Account").EOF)
+        Assert.True(cnDao.OpenRecordset("Select Op1, OT1 From Ledger").EOF)
+    End Sub
+
+    <Fact>
+    Public Sub AmcTrialDateIsKeptEncrypted()
+        Dim f = MilkDiaryManagement.My.MyProject.Forms.frmCompanyMaster
+        Dim check = GetType(frmCompanyMaster).GetMethod("GetCheckAMCRecord", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Try
+            cnDAODbInfo.Execute("Update [Function] Set OT8=''")
+            check.Invoke(f, Nothing)
+            Dim kept = cnDAODbInfo.OpenRecordset("Select OT8 From [Function]")!OT8.Value
+            Assert.NotEqual(Format(Today.AddDays(20), "dd-MM-yyyy"), kept)
+            Assert.Equal(Today.AddDays(20), DecryptDate(kept, 11))
+            f.dtpAMCDate.Value = Today
+            check.Invoke(f, Nothing)
+            Assert.Equal(Today.AddDays(20), f.dtpAMCDate.Value.Date)
+        Finally
+            cnDAODbInfo.Execute("Update [Function] Set OT8=''")
+            f.Close()
+        End Try
+    End Sub
 End Class

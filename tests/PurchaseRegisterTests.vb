@@ -88,6 +88,8 @@ Public Class PurchaseRegisterTests
         Assert.True(f.fraSummary.Visible)
         Raise(f.Label1, "OnClick", EventArgs.Empty)
         Assert.False(f.fraSummary.Visible)
+        Raise(f, "OnKeyDown", New KeyEventArgs(Keys.F3))
+        Assert.True(MyProject.Forms.frmBounsReport.Visible)
     End Sub
 
     <Fact>

@@ -30,24 +30,13 @@ Public Class BillTests
         cnDao.Execute(String.Format("Insert Into Transaction1 (Date, VoucherID, TransactionType, VchNo, AccountID, AccountName, Qty, Subtotal, Shift, MilkType, PartyCode, FatPercentage, FatKg, MilkRate, OT16) Values (#{1}#, {0}, 'Milk Purchase', {0}, {2}, '{3}', {6}, {8}, '{4}', '{5}', '{2}', {7}, {9}, {10}, 'N')", Id, D, Acc, n, Shift, Type, Qty, Fat, Amt, Qty * Fat / 100, Amt / Qty))
     End Sub
 
-    Private Function Rows(ByVal Sql As String, Optional ByVal Db As Database = Nothing) As String()
-        Dim l As New List(Of String)
-        With If(Db, cnDao).OpenRecordset(Sql)
-            Do While Not .EOF
-                l.Add(String.Join("|", Enumerable.Range(0, .Fields.Count).Select(Function(i) .Fields(i).Value & "")))
-                .MoveNext()
-            Loop
-        End With
-        Return l.ToArray()
-    End Function
-
     Private Function Items(ByVal Lv As ListView) As String()
         Return Lv.Items.Cast(Of ListViewItem).Select(Function(x) String.Join("|", x.SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(s) s.Text))).ToArray()
     End Function
 
     ' Path.OT7 names the report; Print.exe, started beside the program, writes what it took to Print.txt.
     Private Sub Handed(ByVal Report As String, ByVal ParamArray Want() As String)
-        Assert.Equal({Report}, Rows("Select OT7 From Path", cnDAOPrinting))
+        Assert.Equal(Report, Rows("Select OT7 From Path", cnDAOPrinting))
         Dim t = Windows.Forms.Application.StartupPath & "/Print.txt", s = ""
         For i = 1 To 100
             If File.Exists(t) Then s = File.ReadAllText(t)
@@ -56,10 +45,6 @@ Public Class BillTests
         Next
         Assert.StartsWith(Report, s)
         Assert.All(Want, Sub(w) Assert.Contains(w, s))
-    End Sub
-
-    Private Sub Raise(ByVal c As Control, ByVal Name As String)
-        GetType(Control).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
     Private Function Bills() As frmFarmerBill
@@ -78,12 +63,12 @@ Public Class BillTests
         Dim n = Crystal.Count
         Dim f = Bills()
         Assert.Equal({"Bill Generate Sucessfully"}, Said)
-        Assert.Equal({"5|1|1|18|0.92|640|01-12-2026|31-12-2026", "6|2|2|5|0.35|250|01-12-2026|31-12-2026"}, Rows("Select VoucherID, VchNo, AccountID, ItemsAmount, BillSundryAmount, TotalAmount, OT1, OT2 From Voucher Where TransactionType='Bill'"))
-        Assert.Equal({"5|1|-640|C|Bill No. : 1, From Date : 01-12-2026 To : 31-12-2026", "6|2|-250|C|Bill No. : 2, From Date : 01-12-2026 To : 31-12-2026"}, Rows("Select VoucherID, AccountID, Amount1, DC, ShortNarration From Tran"))
-        Assert.Equal({"5|1|10|400", "5|2|8|240", "6|3|5|250"}, Rows("Select VoucherID, ON1, Qty, Subtotal From [Transaction]"))
-        Assert.Equal({"Y", "Y", "Y", "N"}, Rows("Select OT16 From Transaction1 Order By VoucherID"))
-        Assert.Equal({"1|Ram|Buffalo|400|(Bal. = 640.00 Cr.)", "1|Ram|Cow|240|(Bal. = 640.00 Cr.)", "2|Shyam|Buffalo|250|(Bal. = 250.00 Cr.)"}, Rows("Select T2, T4, T9, N9, T20 From Printing", cnDAOPrinting))
-        Assert.Equal({"\FarmerBill.rpt"}, Rows("Select OT7 From Path", cnDAOPrinting))
+        Assert.Equal("5|1|1|18|0.92|640|01-12-2026|31-12-2026;6|2|2|5|0.35|250|01-12-2026|31-12-2026", Rows("Select VoucherID, VchNo, AccountID, ItemsAmount, BillSundryAmount, TotalAmount, OT1, OT2 From Voucher Where TransactionType='Bill'"))
+        Assert.Equal("5|1|-640|C|Bill No. : 1, From Date : 01-12-2026 To : 31-12-2026;6|2|-250|C|Bill No. : 2, From Date : 01-12-2026 To : 31-12-2026", Rows("Select VoucherID, AccountID, Amount1, DC, ShortNarration From Tran"))
+        Assert.Equal("5|1|10|400;5|2|8|240;6|3|5|250", Rows("Select VoucherID, ON1, Qty, Subtotal From [Transaction]"))
+        Assert.Equal("Y;Y;Y;N", Rows("Select OT16 From Transaction1 Order By VoucherID"))
+        Assert.Equal("1|Ram|Buffalo|400|(Bal. = 640.00 Cr.);1|Ram|Cow|240|(Bal. = 640.00 Cr.);2|Shyam|Buffalo|250|(Bal. = 250.00 Cr.)", Rows("Select T2, T4, T9, N9, T20 From Printing", cnDAOPrinting))
+        Assert.Equal("\FarmerBill.rpt", Rows("Select OT7 From Path", cnDAOPrinting))
         Assert.Equal(n + 1, Crystal.Count)
         Assert.EndsWith("\FarmerBill.rpt", Crystal.Last().Path)
         f.cmdOK.PerformClick()
@@ -144,7 +129,7 @@ Public Class BillTests
         Dim n = Crystal.Count
         b.cmdPrint.PerformClick()
         Assert.Equal(n + 1, Crystal.Count)
-        Assert.Equal({"1|Ram|Morning|400|(Bal. = 640.00 Cr.)"}, Rows("Select T2, T4, T7, N9, T20 From Printing", cnDAOPrinting))
+        Assert.Equal("1|Ram|Morning|400|(Bal. = 640.00 Cr.)", Rows("Select T2, T4, T7, N9, T20 From Printing", cnDAOPrinting))
         b.cmdDirectPrint.PerformClick()
         Handed("\FarmerBill.rpt", "T2=1	T3=1	T4=Ram	T5=98765	T6=01-12-2026	T7=Morning")
     End Sub
@@ -155,9 +140,9 @@ Public Class BillTests
         Answer("Yes", "OK")
         b.cmdDelete.PerformClick()
         Assert.Equal({"Are you sure to delete this entry", "Voucher Deleted."}, Said)
-        Assert.Equal({"6"}, Rows("Select VoucherID From Voucher Where TransactionType='Bill' Union All Select VoucherID From Tran Union All Select Distinct VoucherID From [Transaction]").Distinct())
-        Assert.Equal({"N", "N", "Y", "N"}, Rows("Select OT16 From Transaction1 Order By VoucherID"))
-        Assert.Equal({"N|0", "N|0", "Y|1", "N|"}, Rows("Select OT16, ON16 From Voucher Where TransactionType='Milk Purchase' Order By VoucherID"))
+        Assert.Equal({"6"}, Rows("Select VoucherID From Voucher Where TransactionType='Bill' Union All Select VoucherID From Tran Union All Select Distinct VoucherID From [Transaction]").Split(";"c).Distinct())
+        Assert.Equal("N;N;Y;N", Rows("Select OT16 From Transaction1 Order By VoucherID"))
+        Assert.Equal("N|0;N|0;Y|1;N|", Rows("Select OT16, ON16 From Voucher Where TransactionType='Milk Purchase' Order By VoucherID"))
     End Sub
 
     <Fact>
@@ -167,15 +152,15 @@ Public Class BillTests
         Dim n = Crystal.Count
         r.cmdPrint1.PerformClick()
         Assert.Equal(n + 2, Crystal.Count)
-        Assert.Equal({"2|Shyam|250"}, Rows("Select T2, T4, N9 From Printing", cnDAOPrinting))
+        Assert.Equal("2|Shyam|250", Rows("Select T2, T4, N9 From Printing", cnDAOPrinting))
         Answer("Yes", "12345")
         r.cmdBulkDelete.PerformClick()
-        Assert.Equal(2, Rows("Select * From Tran").Length)
+        Assert.Equal("2", Rows("Select Count(*) From Tran"))
         Answer("Yes", "123456789", "OK")
         r.cmdBulkDelete.PerformClick()
         Assert.Equal("Selected voucher are Deleted Sucessfully", Said.Last())
         Assert.Empty(Rows("Select VoucherID From Voucher Where TransactionType='Bill' Union All Select VoucherID From Tran Union All Select VoucherID From [Transaction]"))
-        Assert.Equal({"N", "N", "N", "N"}, Rows("Select OT16 From Transaction1"))
+        Assert.Equal("N;N;N;N", Rows("Select OT16 From Transaction1"))
         Assert.Equal(0, r.Lv1.Items.Count)
     End Sub
 
@@ -193,8 +178,8 @@ Public Class BillTests
         Answer("OK")
         f.cmdPOST.PerformClick()
         Assert.Equal({"All Selected Post Entries Sucessfully"}, Said)
-        Assert.Equal({"5|1|BM|456|31/12/2026|BM Qty : 10, Avg Fat : 6", "6|2|BM|266|31/12/2026|BM Qty : 5, Avg Fat : 7"}, Rows("Select VoucherID, AccountID, MilkType, TotalAmount, Date, LongNarration From Voucher Where TransactionType='Farmer Bill'"))
-        Assert.Equal({"5|1|456|-456|C|Farmer Bill", "6|2|266|-266|C|Farmer Bill"}, Rows("Select VoucherID, AccountID, Amount, Amount1, DC, TranType From Tran"))
+        Assert.Equal("5|1|BM|456|31/12/2026|BM Qty : 10, Avg Fat : 6;6|2|BM|266|31/12/2026|BM Qty : 5, Avg Fat : 7", Rows("Select VoucherID, AccountID, MilkType, TotalAmount, Date, LongNarration From Voucher Where TransactionType='Farmer Bill'"))
+        Assert.Equal("5|1|456|-456|C|Farmer Bill;6|2|266|-266|C|Farmer Bill", Rows("Select VoucherID, AccountID, Amount, Amount1, DC, TranType From Tran"))
         f.cmdPrint.PerformClick()
         Handed("\FarmerSummary.rpt", "T1=1	T2=Ram	T4=BM	T5=10.00	T6=456.00	T11=3", "T1=2	T2=Shyam")
         f.Lv1.Items(2).Selected = True
@@ -228,8 +213,8 @@ Public Class BillTests
         f.cmdPost.PerformClick()
         f.cmdPost.PerformClick()
         Assert.Equal({"Selected Entries Post", "Selected Entries Post"}, Said)
-        Assert.Equal({"6|1|31/12/2026|6.4|From 01-12-26 To 31-12-26", "7|2|31/12/2026|2.5|From 01-12-26 To 31-12-26"}, Rows("Select VoucherID, AccountID, Date, TotalAmount, LongNarration From Voucher Where TransactionType='Journal'"))
-        Assert.Equal({"6|1|-6.4|C|Bouns", "7|2|-2.5|C|Bouns"}, Rows("Select VoucherID, AccountID, Amount1, DC, OT20 From Tran"))
+        Assert.Equal("6|1|31/12/2026|6.4|From 01-12-26 To 31-12-26;7|2|31/12/2026|2.5|From 01-12-26 To 31-12-26", Rows("Select VoucherID, AccountID, Date, TotalAmount, LongNarration From Voucher Where TransactionType='Journal'"))
+        Assert.Equal("6|1|-6.4|C|Bouns;7|2|-2.5|C|Bouns", Rows("Select VoucherID, AccountID, Amount1, DC, OT20 From Tran"))
         f.cmdPrint.PerformClick()
         Handed("\Reports\BounsReport.rpt", "T1=1	T2=Ram	T3=18	T4=640.00	T5=6.40	T6=1", "T2=Gopal")
     End Sub
@@ -253,10 +238,10 @@ Public Class BillTests
         r.Lv1.Items(0).Checked = True
         Answer("Yes", "1")
         r.cmdDelete.PerformClick()
-        Assert.Equal(2, Rows("Select * From Tran").Length)
+        Assert.Equal("2", Rows("Select Count(*) From Tran"))
         Answer("Yes", "123456789", "OK")
         r.cmdDelete.PerformClick()
-        Assert.Equal({"6", "6"}, Rows("Select VoucherID From Voucher Where TransactionType='Journal' Union All Select VoucherID From Tran"))
+        Assert.Equal("6;6", Rows("Select VoucherID From Voucher Where TransactionType='Journal' Union All Select VoucherID From Tran"))
         Assert.Equal(1, r.Lv1.Items.Count)
     End Sub
 End Class

@@ -8,6 +8,16 @@ Module Company
         cnDao = de.OpenDatabase(dir & "\Accountant12.accdb")
         Return dir
     End Function
+
+    ' A recordset's rows as "a|b|c", joined with ";".
+    Function Rows(Sql As String, Optional Db As Database = Nothing) As String
+        Dim l As New List(Of String), rs = If(Db, cnDao).OpenRecordset(Sql)
+        Do While Not rs.EOF
+            l.Add(String.Join("|", Enumerable.Range(0, rs.Fields.Count).Select(Function(i) rs.Fields(i).Value & "")))
+            rs.MoveNext()
+        Loop
+        Return String.Join(";", l)
+    End Function
 End Module
 
 ' The main window shown behind the checks, with a new company open and its first user logged in.

@@ -2,10 +2,6 @@
 Public Class FarmerBookTests
     Private Frm As MilkDiaryManagement.My.MyProject.MyForms = MilkDiaryManagement.My.MyProject.Forms
 
-    Private Sub Raise(c As Control, Name As String, e As EventArgs)
-        GetType(Control).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
     Private Sub Farmer(Id As Integer, Name As String, Code As String, Mobile As String, Optional Off As Integer = 0)
         cnDao.Execute("Insert Into Account (AccountID, AccountName, PrintName, PartyCode, mobile, city, OpBal, ON1, ON2, ON3, ON4, ON5, ON7) Values (" & Id & ", '" & Name & "', '', '" & Code & "', '" & Mobile & "', 'Pune', 10, 0, 0, 0, 0, 0, " & Off & ")")
     End Sub
@@ -104,11 +100,7 @@ Public Class FarmerBookTests
             End With
             Assert.Equal({"1|Ram|98765|(Bal. = 10.00 Dr.)|Gopal Dairy", "10|Shyam|12345|(Bal. = 10.00 Dr.)|Gopal Dairy"}, l)
             Assert.Equal("\AddressBook.rpt", cnDAOPrinting.OpenRecordset("Select OT7 From Path").Fields("OT7").Value)
-            For i = 1 To 100
-                If File.Exists(txt) AndAlso New FileInfo(txt).Length > 0 Then Exit For
-                Threading.Thread.Sleep(100)
-            Next
-            Assert.StartsWith("\AddressBook.rpt", File.ReadAllText(txt))
+            Assert.StartsWith("\AddressBook.rpt", Written())
         Finally
             cnDAOPrinting.Execute("Delete * From Printing")
             cnDAOPrinting.Execute("Update Path Set OT7=''")

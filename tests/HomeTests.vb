@@ -22,10 +22,6 @@ Public Class HomeTests
         MyProject.Forms.frmAutoBackup.Close()
     End Sub
 
-    Private Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod("On" & name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
     Private Function Milk(ByVal Type As String, ByVal Qty As Double, ByVal Day As Date) As String
         Return "Insert Into Transaction1 (TransactionType, MilkType, Qty, [Date]) Values ('Milk Purchase', '" & Type & "', " & Qty & ", #" & Format(Day, "dd-MMM-yy") & "#)"
     End Function

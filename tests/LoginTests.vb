@@ -5,10 +5,6 @@ Public Class LoginTests
         cnDao.Execute("Insert Into Company (CompanyName, city) Values ('Gopal Dairy', 'Pune')")
     End Sub
 
-    Private Sub Raise(ByVal c As Control, ByVal name As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod("On" & name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
     Private Function Login(ByVal user As String, ByVal pwd As String) As frmLogin
         NewCompany()
         AddUser()

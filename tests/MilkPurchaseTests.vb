@@ -17,10 +17,6 @@ Public Class MilkPurchaseTests
         F = MilkDiaryManagement.My.MyProject.Forms.frmMilkPurchase
     End Sub
 
-    Private Sub Raise(ByVal c As Control, ByVal name As String, Optional ByVal e As EventArgs = Nothing)
-        GetType(Control).GetMethod("On" & name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
-    End Sub
-
     Private Sub Key(ByVal c As Control, ByVal k As Keys)
         Raise(c, "KeyDown", New KeyEventArgs(k))
         Raise(c, "KeyUp", New KeyEventArgs(k))
@@ -50,17 +46,6 @@ Public Class MilkPurchaseTests
         If Rate <> "" Then F.txtMilkRate.Text = Rate
         Key(F.txtMilkRate, Keys.Return)
     End Sub
-
-    Private Function Rows(ByVal Sql As String) As String
-        Dim l As New List(Of String)
-        With cnDao.OpenRecordset(Sql)
-            Do While Not .EOF
-                l.Add(String.Join("|", Enumerable.Range(0, .Fields.Count).Select(Function(i) .Fields(i).Value & "")))
-                .MoveNext()
-            Loop
-        End With
-        Return String.Join(";", l)
-    End Function
 
     <Fact>
     Public Sub SaveWritesVoucherTransactionAndLedgerAndListsTheShift()
@@ -190,15 +175,10 @@ Public Class MilkPurchaseTests
                 Assert.EndsWith("\MilkSlip.rpt", CRAXDRT.Report.Printed(n).Path)
             Else
                 Assert.Equal("\MilkSlip.rpt|98765", cnDAOPrinting.OpenRecordset("Select OT7 & '|' & OT11 From Path").Fields(0).Value)
-                For i = 1 To 100
-                    If File.Exists(txt) AndAlso New FileInfo(txt).Length > 0 Then Exit For
-                    Threading.Thread.Sleep(100)
-                Next
-                Assert.StartsWith("\MilkSlip.rpt", File.ReadAllText(txt))
+                Assert.StartsWith("\MilkSlip.rpt", Written())
             End If
         Finally
-            cnDAOPrinting.Execute("Update Path Set OT7='', OT11=''")
-            cnDAOPrinting.Execute("Delete From Printing")
+            Unprint()
         End Try
     End Sub
 

@@ -3,28 +3,6 @@ Imports MilkDiaryManagement.My
 Public Class MilkSaleTests
     Private Shared ReadOnly Dir As String = Windows.Forms.Application.StartupPath
 
-    Private Sub Raise(c As Control, ev As String, Optional k As Keys = Keys.Return)
-        GetType(Control).GetMethod("On" & ev, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {If(ev.StartsWith("Key"), New KeyEventArgs(k), EventArgs.Empty)})
-    End Sub
-
-    Private Function Rows(sql As String, Optional db As Microsoft.Office.Interop.Access.Dao.Database = Nothing) As String
-        Dim l As New List(Of String), rs = If(db, cnDao).OpenRecordset(sql)
-        Do While Not rs.EOF
-            l.Add(String.Join("|", Enumerable.Range(0, rs.Fields.Count).Select(Function(i) rs.Fields(i).Value & "")))
-            rs.MoveNext()
-        Loop
-        Return String.Join(";", l)
-    End Function
-
-    Private Function Printed(name As String) As String
-        For i = 1 To 100
-            If File.Exists(Dir & name) AndAlso New FileInfo(Dir & name).Length > 0 Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Threading.Thread.Sleep(200)
-        Return File.ReadAllText(Dir & name)
-    End Function
-
     ' A customer and a buffalo rate list, then the given SQL; the entry form opened by Ctrl+D on the home screen.
     Private Function Entry(ParamArray sql() As String) As MilkDiaryManagement.frmMilkSale
         MyProject.Forms.frmMilkSale = Nothing
@@ -42,11 +20,11 @@ Public Class MilkSaleTests
     Private Sub SaveOne(f As MilkDiaryManagement.frmMilkSale, ParamArray answers() As String)
         f.txtPartyCode.Text = "R1"
         Answer()
-        Raise(f.txtPartyCode, "KeyDown")
+        Raise(f.txtPartyCode, "KeyDown", Keys.Return)
         f.txtQty.Text = "10" : f.txtFatPercentage.Text = "6.5"
         Raise(f.txtFatPercentage, "KeyUp", Keys.D5)
         f.txtSNFPercentage.Text = "9"
-        Raise(f.cboMilkType, "KeyUp")
+        Raise(f.cboMilkType, "KeyUp", Keys.Return)
         Raise(f.txtVchNo, "GotFocus")
         Answer(answers)
         f.cmdSave.PerformClick()
@@ -58,7 +36,7 @@ Public Class MilkSaleTests
         f.dtpDate.Value = #12/10/2026#
         f.txtPartyCode.Text = "Ra"
         Raise(f.txtPartyCode, "KeyDown", Keys.Down)
-        Raise(f.LvAccount, "KeyDown")
+        Raise(f.LvAccount, "KeyDown", Keys.Return)
         Assert.Equal({"1", "Ram", "R1", "98765"}, {f.txtAccountID.Text, f.lblFarmerName.Text, f.txtPartyCode.Text, f.lblMobile.Text})
         SaveOne(f)
         Assert.Empty(Said)
@@ -79,8 +57,8 @@ Public Class MilkSaleTests
         SaveOne(f, "Yes", "Yes")
         Assert.Equal({"Do you want to send Whatsapp this Number : 98765", "Do you wish to print Slip"}, Said)
         Assert.Equal({"/sms?key=k&to=98765&text=Ram 10 L Rs 500.00 Bal 500.00 Dr."}, Requests)
-        Assert.Matches("^\\MilkSlip.rpt\s+C1=Gopal Dairy.*T1=Ram\tT2=Ram P.*T16=10.000\tT17=6.500\tT18=9.000\tT19=50.000.*T27=500.000", Printed("/Print.txt"))
-        Assert.Matches("To 9198765 \(N/A\)\s+Bill has been Genrated to\s+WA Ram 500.00", Printed("/wa/sent.txt"))
+        Assert.Matches("^\\MilkSlip.rpt\s+C1=Gopal Dairy.*T1=Ram\tT2=Ram P.*T16=10.000\tT17=6.500\tT18=9.000\tT19=50.000.*T27=500.000", Written())
+        Assert.Matches("To 9198765 \(N/A\)\s+Bill has been Genrated to\s+WA Ram 500.00", Written("/wa/sent.txt"))
         de.OpenDatabase(Dir & "\wa\WaDB.mdb").Execute("Delete * From wa")
         cnDAOPrinting.Execute("Update Path Set OT7='', OT11=''")
     End Sub
@@ -121,12 +99,12 @@ Public Class MilkSaleTests
         Dim f = Entry("Update Options Set OT15='FAT/CLR', OT11='Set Wise', BuffaloMilkPurchaseSet='Set 28', ON1=60, DefaultSNFAddition=0.5, OT12='Account Wise'")
         Assert.True(f.txtCLRPercentage.Visible)
         f.txtPartyCode.Text = "R1"
-        Raise(f.txtPartyCode, "KeyDown")
+        Raise(f.txtPartyCode, "KeyDown", Keys.Return)
         f.txtQty.Text = "10" : f.txtFatPercentage.Text = "6.5" : f.txtCLRPercentage.Text = "28"
         Raise(f.txtCLRPercentage, "KeyUp", Keys.D8)
         Assert.Equal({"60.00", "39.00", "8.800"}, {f.txtMilkRate.Text, f.txtSubtotal.Text, f.txtSNFPercentage.Text})
         f.cboMilkType.SelectedIndex = 1
-        Raise(f.cboMilkType, "KeyUp")
+        Raise(f.cboMilkType, "KeyUp", Keys.Return)
         Assert.Equal({"45", "450.00"}, {f.txtMilkRate.Text, f.txtSubtotal.Text})
     End Sub
 
@@ -136,14 +114,14 @@ Public Class MilkSaleTests
         Answer("OK", "OK", "OK")
         f.cmdSave.PerformClick()
         f.txtPartyCode.Text = "ZZ"
-        Raise(f.txtPartyCode, "KeyDown")
+        Raise(f.txtPartyCode, "KeyDown", Keys.Return)
         f.txtPartyCode.Text = "R1" : f.txtVchNo.Text = ""
         f.cmdSave.PerformClick()
         Assert.Equal({"Enter Party Code", "Enter Party Code", "Enter No. can't be BlankPls Input Entry No."}, Said.Select(Function(s) s.Replace(vbCr, "").Replace(vbLf, "")))
         Assert.Equal("", Rows("Select VoucherID From Voucher"))
         SaveOne(f)
         f.txtPartyCode.Text = "R1"
-        Raise(f.txtPartyCode, "KeyDown")
+        Raise(f.txtPartyCode, "KeyDown", Keys.Return)
         Assert.True(f.lblMsg.Visible)
     End Sub
 
@@ -187,7 +165,7 @@ Public Class MilkSaleTests
         File.Delete(Dir & "/Print.txt")
         f.cmdPrint.PerformClick()
         Assert.Equal("10-12-2026|1|R1|Ram|10|500|Gopal Dairy;10-12-2026|1|S2|Shyam|5|150|Gopal Dairy;11-12-2026|1|R1|Ram|2|100|Gopal Dairy", Rows("Select T1, T2, T5, T6, N2, N11, c1 From Printing", cnDAOPrinting))
-        Assert.StartsWith("\Reports\MilkPurchaseRegisterDetail.rpt", Printed("/Print.txt"))
+        Assert.StartsWith("\Reports\MilkPurchaseRegisterDetail.rpt", Written())
         cnDAOPrinting.Execute("Update Path Set OT7=''")
     End Sub
 

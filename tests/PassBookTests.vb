@@ -63,11 +63,7 @@ Public Class PassBookTests
         f.cmdPrint.PerformClick()
         Assert.Equal({"MILK PURCHASE DETAILS|BM|10|Dairy", "MILK SALE DETAILS|CM|2|Dairy"}, Printed())
         Assert.Equal("\FarmerPassBook.rpt", PathOT7())
-        For i = 1 To 100
-            If File.Exists(txt) AndAlso New FileInfo(txt).Length > 0 Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Assert.StartsWith("\FarmerPassBook.rpt", File.ReadAllText(txt))
+        Assert.StartsWith("\FarmerPassBook.rpt", Written())
     End Sub
 
     <Fact>
@@ -82,10 +78,6 @@ Public Class PassBookTests
         Assert.EndsWith("\FarmerPassBookSlip.rpt", CRAXDRT.Report.Printed.Last().Path)
     End Sub
 
-    Private Sub Key(c As Control, k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {New KeyEventArgs(k)})
-    End Sub
-
     <Fact>
     Public Sub FarmerIsPickedFromTheList()
         Dim f = Fresh()
@@ -93,8 +85,8 @@ Public Class PassBookTests
         f.Show()
         f.txtPartyCode.Text = "Ra"
         Assert.True(f.fraLv.Visible)
-        Key(f.txtPartyCode, Keys.Down)
-        Key(f.LvAccount, Keys.Return)
+        Raise(f.txtPartyCode, "KeyDown", Keys.Down)
+        Raise(f.LvAccount, "KeyDown", Keys.Return)
         Assert.Equal({"7", "Ram", "R1", "98765"}, {f.txtAccountID.Text, f.lblFarmerName.Text, f.txtPartyCode.Text, f.lblMobile.Text})
         Assert.False(f.fraLv.Visible)
     End Sub
@@ -105,7 +97,7 @@ Public Class PassBookTests
         f.Show()
         f.txtPartyCode.Text = "ZZ"
         Answer("OK")
-        Key(f.txtPartyCode, Keys.Return)
+        Raise(f.txtPartyCode, "KeyDown", Keys.Return)
         Assert.Equal({"Enter Party Code"}, Said)
         Assert.Equal("", f.txtAccountID.Text)
     End Sub

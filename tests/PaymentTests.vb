@@ -5,19 +5,6 @@ Public Class PaymentTests
     Const V = "Select VoucherID, TransactionType, VchNo, AccountID, AccountName, PartyCode, TotalAmount, LongNarration From Voucher"
     Const T = "Select VoucherID, TranType, AccountID, Amount, Amount1, DC, ShortNarration, ON6, OT20 From Tran"
     Const P1 = "1, 'Payment', 1, #01-Jan-20#, 1, 'R1', 20, 'a'", P2 = "2, 'Payment', 2, #02-Jan-20#, 2, 'S2', 30, 'b'"
-    Private Sub Raise(c As Control, ev As String, a As EventArgs)
-        GetType(Control).GetMethod(ev, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {a})
-    End Sub
-
-    Private Function Rows(sql As String, Optional db As Database = Nothing) As String
-        Dim l As New List(Of String), rs = If(db, cnDao).OpenRecordset(sql)
-        Do While Not rs.EOF
-            l.Add(String.Join("|", Enumerable.Range(0, rs.Fields.Count).Select(Function(i) rs.Fields(i).Value & "")))
-            rs.MoveNext()
-        Loop
-        Return String.Join(";", l)
-    End Function
-
     Private Function Items(lv As ListView) As String
         Return String.Join(";", lv.Items.Cast(Of ListViewItem)().Select(Function(it) String.Join("|", it.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Skip(1).Select(Function(s) s.Text))))
     End Function

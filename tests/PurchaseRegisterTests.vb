@@ -38,10 +38,6 @@ Public Class PurchaseRegisterTests
         Return String.Join(",", f.Lv1.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(5).Text))
     End Function
 
-    Private Sub Raise(ByVal c As Control, ByVal Name As String, ByVal e As EventArgs)
-        GetType(Control).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
     Private Sub Check(ByVal f As frmMilkPurchaseRegister, ParamArray Rows() As Integer)
         For Each i In Rows : f.Lv1.Items(i).Checked = True : Next
     End Sub
@@ -55,15 +51,6 @@ Public Class PurchaseRegisterTests
             Loop
         End With
         Return String.Join(",", l)
-    End Function
-
-    Private Function PrintTxt() As String
-        Dim txt = Windows.Forms.Application.StartupPath & "/Print.txt"
-        For i = 1 To 100
-            If File.Exists(txt) AndAlso New FileInfo(txt).Length > 0 Then Return File.ReadAllText(txt)
-            Threading.Thread.Sleep(100)
-        Next
-        Return ""
     End Function
 
     <Fact>
@@ -130,7 +117,7 @@ Public Class PurchaseRegisterTests
         Assert.Equal("Ram,Shyam,Mohan", Printed("T6"))
         Assert.Equal("400,300,150", Printed("N11"))
         Assert.Equal("Gopal Dairy,Gopal Dairy,Gopal Dairy", Printed("C1"))
-        Assert.StartsWith("\Reports\MilkPurchaseRegisterDetail.rpt", PrintTxt())
+        Assert.StartsWith("\Reports\MilkPurchaseRegisterDetail.rpt", Written())
     End Sub
 
     <Fact>
@@ -143,7 +130,7 @@ Public Class PurchaseRegisterTests
         Assert.Equal("98765,", Printed("T3"))
         Assert.Equal("Buffalo,Cow", Printed("T10"))
         Assert.Equal("400.00,150.00", Printed("T27"))
-        Assert.StartsWith("\MilkSlip.rpt", PrintTxt())
+        Assert.StartsWith("\MilkSlip.rpt", Written())
     End Sub
 
     <Fact>

@@ -1,23 +1,10 @@
 Imports MilkDiaryManagement.My
 ' Rate chart, settings, SMS gateway and templates, company info: opened from the ribbon, driven through their handlers.
 Public Class SettingsTests
-    Private Sub Raise(ByVal c As Control, ByVal Name As String)
-        GetType(Control).GetMethod(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     Private Function Rates() As frmMilkRates
         Answer()
         OpenMain().mnuRateList.PerformClick()
         Return MyProject.Forms.frmMilkRates
-    End Function
-
-    Private Function Rows(ByVal Sql As String) As String
-        Dim rs = cnDao.OpenRecordset(Sql), l As New List(Of String)
-        Do While Not rs.EOF
-            l.Add(String.Join("|", Enumerable.Range(0, rs.Fields.Count).Select(Function(i) rs.Fields(i).Value & "")))
-            rs.MoveNext()
-        Loop
-        Return String.Join(";", l)
     End Function
 
     <Fact>

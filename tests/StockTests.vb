@@ -9,19 +9,6 @@ Public Class StockTests
         Return F.Controls.Find(n, True)(0)
     End Function
 
-    Private Sub Raise(x As Object, ev As String, Optional k As Keys = Keys.Return)
-        GetType(Control).GetMethod("On" & ev, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(x, {If(ev.StartsWith("Key"), New KeyEventArgs(k), EventArgs.Empty)})
-    End Sub
-
-    Private Function Rows(sql As String, Optional db As Database = Nothing) As String
-        Dim l As New List(Of String), rs = If(db, cnDao).OpenRecordset(sql)
-        Do While Not rs.EOF
-            l.Add(String.Join("|", Enumerable.Range(0, rs.Fields.Count).Select(Function(i) rs.Fields(i).Value & "")))
-            rs.MoveNext()
-        Loop
-        Return String.Join(";", l)
-    End Function
-
     Private Function Listed() As String
         Return String.Join(",", CType(C("Lv1"), ListView).Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
     End Function
@@ -48,13 +35,13 @@ Public Class StockTests
     Private Sub Save(d As Date, qty As String, ParamArray answers() As String)
         C("dtpDate").Value = d
         C("cboShift").SelectedIndex = 0
-        Raise(C("cboShift"), "KeyDown")
+        Raise(C("cboShift"), "KeyDown", Keys.Return)
         Raise(C("txtVchNo"), "GotFocus")
         C("txtPartyCode").Text = "R1"
-        Raise(C("txtPartyCode"), "KeyDown")
+        Raise(C("txtPartyCode"), "KeyDown", Keys.Return)
         Raise(C("cboItemName"), "LostFocus")
         C("txtQty").Text = qty
-        Raise(C("txtQty"), "KeyUp")
+        Raise(C("txtQty"), "KeyUp", Keys.Return)
         Answer(answers)
         C("cmdSave").PerformClick()
     End Sub
@@ -72,25 +59,14 @@ Public Class StockTests
         Next
     End Sub
 
-    ' What the print program was handed: the report named in Path.OT7, then the Printing rows.
-    Private Function Handed() As String
-        For i = 1 To 100
-            If File.Exists(Dir & "/Print.txt") AndAlso New FileInfo(Dir & "/Print.txt").Length > 0 Then Exit For
-            Threading.Thread.Sleep(100)
-        Next
-        Threading.Thread.Sleep(200)
-        Return File.ReadAllText(Dir & "/Print.txt")
-    End Function
-
     Private Function Print() As String
         File.Delete(Dir & "/Print.txt")
         C("cmdPrint").PerformClick()
-        Return Handed()
+        Return Written()
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        cnDAOPrinting.Execute("Update Path Set OT7='', OT11=''")
-        cnDAOPrinting.Execute("Delete From Printing")
+        Unprint()
         de.OpenDatabase(Dir & "\wa\WaDB.mdb").Execute("Delete From wa")
     End Sub
 
@@ -110,7 +86,7 @@ Public Class StockTests
         Assert.Equal("2", C("txtVchNo").Text)
         C("txtPartyCode").Text = "R"
         Raise(C("txtPartyCode"), "KeyDown", Keys.Down)
-        Raise(C("LvAccount"), "KeyDown")
+        Raise(C("LvAccount"), "KeyDown", Keys.Return)
         Assert.Equal($"1 Ram R1 (Bal. = {p(1)}.00 {If(p(3) = "C", "Cr", "Dr")}.)", String.Join(" ", C("txtAccountID").Text, C("lblFarmerName").Text, C("txtPartyCode").Text, C("lblBalance").Text))
     End Sub
 
@@ -124,7 +100,7 @@ Public Class StockTests
         Assert.Equal({"Enter Party Code"}, Said)
         C("txtPartyCode").Text = "ZZ"
         Answer("OK")
-        Raise(C("txtPartyCode"), "KeyDown")
+        Raise(C("txtPartyCode"), "KeyDown", Keys.Return)
         Assert.Equal({"Enter Party Code"}, Said)
         C("txtPartyCode").Text = "R1"
         Answer("OK")
@@ -147,7 +123,7 @@ Public Class StockTests
         Raise(C("Lv1"), "DoubleClick")
         Assert.Equal("&Update 3 1", C("cmdSave").Text & " " & C("txtQty").Text & " " & C("txtVoucherID").Text)
         C("txtQty").Text = "4"
-        Raise(C("txtQty"), "KeyUp")
+        Raise(C("txtQty"), "KeyUp", Keys.Return)
         Answer("OK")
         C("cmdSave").PerformClick()
         Assert.Equal($"1|1|4|{4 * Math.Abs(price)}", Rows("Select VoucherID, VchNo, Qty, Subtotal From [Transaction]"))
@@ -188,7 +164,7 @@ Public Class StockTests
             Assert.EndsWith("\" & kind & "Slip.rpt", CRAXDRT.Report.Printed(n).Path)
         Else
             Assert.Equal("\" & kind & "Slip.rpt|98765", Rows("Select OT7, OT11 From Path", cnDAOPrinting))
-            Assert.StartsWith("\" & kind & "Slip.rpt", Handed())
+            Assert.StartsWith("\" & kind & "Slip.rpt", Written())
         End If
     End Sub
 

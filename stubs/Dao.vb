@@ -29,11 +29,11 @@ Namespace Microsoft.Office.Interop.Access.Dao
         End Sub
 
         Public Function OpenRecordset(ByVal Name As String, Optional ByVal Type As Object = Nothing, Optional ByVal Options As Object = Nothing, Optional ByVal LockEdit As Object = Nothing) As Recordset
-            Return New Recordset(Me, JetSql.Translate(Name, Nothing), Nothing)
+            Return New Recordset(Me, JetSql.Translate(Name), Nothing)
         End Function
 
         Public Sub Execute(ByVal Query As String, Optional ByVal Options As Object = Nothing)
-            Run(JetSql.Translate(Query, Nothing), Nothing)
+            Run(JetSql.Translate(Query), Nothing)
         End Sub
 
         Public Function CreateQueryDef(ByVal Name As String, ByVal SQLText As String) As QueryDef
@@ -116,7 +116,7 @@ Namespace Microsoft.Office.Interop.Access.Dao
         Friend Names As New List(Of String)
         Friend Table As String
 
-        Friend Shared Function Translate(ByVal Sql As String, ByVal Declared As List(Of String)) As JetSql
+        Friend Shared Function Translate(ByVal Sql As String) As JetSql
             Dim j As New JetSql
             Dim m = Regex.Match(Sql, "^\s*PARAMETERS\s+([^;]*);", RegexOptions.IgnoreCase)
             If m.Success Then
@@ -212,7 +212,7 @@ Namespace Microsoft.Office.Interop.Access.Dao
 
         Friend Sub New(ByVal Db As Database, ByVal Text As String)
             Me.Db = Db
-            Sql = JetSql.Translate(Text, Nothing)
+            Sql = JetSql.Translate(Text)
             For Each n In Sql.Names : mParameters.Add(n) : Next
         End Sub
 

@@ -12,6 +12,8 @@ Public Class FarmerBookTests
 
     ' Answers the next file dialog with a file name, as a user types it and presses Open.
     Private Sub PickFile(Name As String)
+        ' Mono's file dialog remembers its last folder here; a folder since deleted leaves the dialog stuck.
+        File.Delete(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile) & "/.mono/mwf_config")
         Dim IsFile = Function(f As Form) f.Modal AndAlso f.GetType().Name = "DialogForm"
         Hold = Function() Application.OpenForms.Cast(Of Form)().Any(IsFile)
         Dim t As Threading.Timer = Nothing

@@ -314,7 +314,7 @@ ER:
         GetLocalRSPrint.Fields("T21").Value = Format(Val(txtSNFAmt.Text), "0.00")
 
         GetLocalRSPrint.Fields("T27").Value = Format(Val(txtSubtotal.Text), "0.00")
-        GetLocalRSPrint.Fields("T30").Value = Format(Now, "hh:mm:ss AM/PM")
+        GetLocalRSPrint.Fields("T30").Value = Format(Now, "hh:mm:ss tt")
         GetLocalRSPrint.Fields("T32").Value = cboMilkType.Text
         GetLocalRSPrint.Fields("T33").Value = cboShift.Text
         GetLocalRSPrint.Fields("T34").Value = Format(Val(txtCLRPercentage.Text), "0.00")

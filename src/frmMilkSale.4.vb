@@ -39,7 +39,7 @@ Partial Public Class frmMilkSale
         rc.Fields("T21").Value = Format(Val(txtSNFAmt.Text), "0.000")
         rc.Fields("T27").Value = Format(Val(txtSubtotal.Text), "0.000")
         ' This holds only the time of day on a 12-hour clock.
-        rc.Fields("T30").Value = Format(Now, "hh:mm:ss AM/PM")
+        rc.Fields("T30").Value = Format(Now, "hh:mm:ss tt")
         rc.Fields("T32").Value = cboMilkType.Text
         rc.Fields("T33").Value = cboShift.Text
         ' Company details come from the first row of the Company table.

@@ -653,7 +653,7 @@ Err_Handler:
             .Fields("T13").Value = lblBalance.Text
             .Fields("T15").Value = txtPartyCode.Text
             .Fields("T19").Value = Format(Val(txtAmount.Text), "0.00")
-            .Fields("T30").Value = Format(Now, "hh:mm:ss AM/PM")
+            .Fields("T30").Value = Format(Now, "hh:mm:ss tt")
             .Fields("T34").Value = cboShortNarration.Text
             ' The amount in words is filled only for a nonzero amount.
             If Val(txtAmount.Text) <> 0 Then

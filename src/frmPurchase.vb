@@ -979,7 +979,7 @@ L0:
         rs.Fields("T19").Value = Format(Val(txtPrice.Text), "0.00")
         rs.Fields("T27").Value = Format(Val(txtSubtotal.Text), "0.00")
         ' Time of printing, e.g. 02:05:09 PM.
-        rs.Fields("T30").Value = Format(Now(), "hh:mm:ss AM/PM")
+        rs.Fields("T30").Value = Format(Now(), "hh:mm:ss tt")
         rs.Fields("T33").Value = cboShift.Text
         rs.Fields("T34").Value = txtRemarks.Text
         ' The amount in words is filled only when the subtotal isn't zero.

@@ -651,7 +651,7 @@ ErrHandler:
         rs7.Fields("T13").Value = lblBalance.Text
         rs7.Fields("T15").Value = txtPartyCode.Text
         rs7.Fields("T19").Value = Format(Val(txtAmount.Text), "0.00")
-        rs7.Fields("T30").Value = Format(Now, "hh:mm:ss AM/PM")
+        rs7.Fields("T30").Value = Format(Now, "hh:mm:ss tt")
         rs7.Fields("T34").Value = cboShortNarration.Text
 
         ' The amount in words is filled only for a non-zero amount.

@@ -928,7 +928,7 @@ Label:
         rsp.Fields("T16").Value = Format(Val(txtQty.Text), "0.00")
         rsp.Fields("T19").Value = Format(Val(txtPrice.Text), "0.00")
         rsp.Fields("T27").Value = Format(Val(txtSubtotal.Text), "0.00")
-        rsp.Fields("T30").Value = Format(Now, "hh:mm:ss AM/PM")
+        rsp.Fields("T30").Value = Format(Now, "hh:mm:ss tt")
         rsp.Fields("T33").Value = cboShift.Text
         rsp.Fields("T34").Value = txtRemarks.Text
         ' The amount in words is filled only for a nonzero total.

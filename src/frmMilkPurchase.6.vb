@@ -165,7 +165,7 @@ Partial Public Class frmMilkPurchase
             If e.KeyCode = Keys.Delete Then
                 If deleterecordentry() = False Then
                 Else
-                    mbtn = MsgBox("Are you sure to delete this entry" & Chr(13) & "Entry No. " & Lv1.SelectedItems(0).SubItems(1).Text & Chr(13) & "Code : " & Lv1.SelectedItems(0).SubItems(3).Text & Chr(13) & "Name : " & Lv1.SelectedItems(0).SubItems(4).Text, vbQuestion + vbYesNo, "Confirm Delete")
+                    mbtn = MsgBox("Are you sure to delete this entry" & Chr(13) & "Entry No. " & Lv1.SelectedItems(0).SubItems(1).Text & Chr(13) & "Code : " & Lv1.SelectedItems(0).SubItems(4).Text & Chr(13) & "Name : " & Lv1.SelectedItems(0).SubItems(5).Text, vbQuestion + vbYesNo, "Confirm Delete")
                     If mbtn = vbYes Then
                         ' Tran and Transaction1 rows go before the Voucher row with the same
                         ' VoucherID. Each Execute stands alone, so a failure partway leaves the

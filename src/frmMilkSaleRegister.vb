@@ -342,7 +342,7 @@ Public Class frmMilkSaleRegister
             txtQty.Text = Val(txtQty.Text) + Val(Lv1.Items(j).SubItems(7).Text)
             txtV2.Text = Val(txtV2.Text) + Val(Lv1.Items(j).SubItems(9).Text)
 
-            txtV4.Text = Val(txtV4.Text) + Val(Lv1.Items(j).SubItems(12).Text)
+            txtV3.Text = Val(txtV3.Text) + Val(Lv1.Items(j).SubItems(12).Text)
 
             txtSubtotal.Text = Val(txtSubtotal.Text) + Val(Lv1.Items(j).SubItems(16).Text)
 
@@ -351,6 +351,7 @@ Public Class frmMilkSaleRegister
         ' is zero. Example: 4.5 fat kg over 100 litres gives 4.50.
         If Val(txtQty.Text) <> 0 Then
             txtV1.Text = Format(Val(txtV2.Text) / Val(txtQty.Text) * 100, "0.00")
+            txtV4.Text = Format(Val(txtV3.Text) / Val(txtQty.Text) * 100, "0.00")
         End If
 
         Exit Function

@@ -296,13 +296,11 @@ Public Class frmCompanyMaster
     Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
         If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             txtPath.Text = FolderBrowserDialog1.SelectedPath
-            GetPathLoad()
             GetLoadCompany()
         End If
     End Sub
     Private Sub txtPath_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPath.KeyDown
         If e.KeyCode = Keys.Enter Then
-            GetPathLoad()
             GetLoadCompany()
         End If
     End Sub

@@ -36,6 +36,9 @@ Public Class frmLogin
         MDIParent1.Timer3.Enabled = True
         MDIParent1.lblVideos.Visible = True
         MDIParent1.Ribbon1.Visible = True
+        frmHome.lblLoginUserName.Text = GetLoginUserName
+        frmHome.MdiParent = MDIParent1
+        frmHome.Show()
         Me.Close()
     End Sub
 End Class

@@ -1,4 +1,4 @@
-' Stands in for the programs the code starts: Print.exe, wa\wa.exe, wa\wa1.exe, Tool\WinRAR.exe; acts by the name it runs under.
+' Stands in for the programs the code starts: Print.exe, wa\wa.exe, wa\wa1.exe, Tool\WinRAR.exe, ALNOREX_MilkDiaryMGMT.exe; acts by the name it runs under.
 Module Program
     Sub Main(args As String())
         Dim exe = Reflection.Assembly.GetEntryAssembly().Location, dir = Path.GetDirectoryName(exe)
@@ -17,6 +17,8 @@ Module Program
                 End Using
                 File.WriteAllText(dir & "/Print.txt", s.ToString())
                 Console.Write(s)
+            Case "alnorex_milkdiarymgmt"
+                File.AppendAllText(dir & "/ALNOREX_MilkDiaryMGMT.txt", Now.ToString("s") & Environment.NewLine)
             Case "wa", "wa1"
                 Using cn = Open(dir & "/WaDB.mdb"), r = Query(cn, "Select * From wa Order By rowid"), w = File.AppendText(dir & "/sent.txt")
                     While r.Read()
@@ -27,7 +29,9 @@ Module Program
             Case "winrar"
                 If LCase(args(0)) = "a" Then
                     Using z = ZipFile.Open(args(1), ZipArchiveMode.Update)
-                        z.CreateEntryFromFile(args(2), Path.GetFileName(Replace(args(2), "\", "/")))
+                        Dim name = Path.GetFileName(Replace(args(2), "\", "/"))
+                        If z.GetEntry(name) IsNot Nothing Then z.GetEntry(name).Delete()
+                        z.CreateEntryFromFile(args(2), name)
                     End Using
                 End If
         End Select

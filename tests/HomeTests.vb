@@ -119,6 +119,16 @@ Public Class HomeTests
     End Sub
 
     <Fact>
+    Public Sub BackupButtonStartsTheBackupProgram()
+        Dim m = OpenMain()
+        File.Delete(Windows.Forms.Application.StartupPath & "/ALNOREX_MilkDiaryMGMT.txt")
+        Answer()
+        Raise(m.btnBackupNew, "Click")
+        Assert.Empty(Said)
+        Assert.StartsWith(Format(Today, "yyyy-MM-dd"), Written("/ALNOREX_MilkDiaryMGMT.txt"))
+    End Sub
+
+    <Fact>
     Public Sub ChosenLanguageGivesCaptions()
         Dim F = MyProject.Forms, Was = GetLaguageName, Choice = cnDaoLanguage.OpenRecordset("Select LastChoiceID From LastChoice").Fields(0).Value
         cnDaoLanguage.Execute("Insert Into LanguageMaster (LanguageID, LanguageName) Values (9, 'Marathi')")

@@ -28,6 +28,9 @@ Public Class LoginTests
         Assert.Equal("ram", GetLoginUserName)
         Assert.Equal("Gopal Dairy", GetCompanyName)
         Assert.True(MyProject.Forms.MDIParent1.Ribbon1.Visible)
+        Assert.Same(MyProject.Forms.MDIParent1, MyProject.Forms.frmHome.MdiParent)
+        Assert.Equal("ram", MyProject.Forms.frmHome.lblLoginUserName.Text)
+        MyProject.Forms.frmHome.Close()
     End Sub
 
     <Fact>
@@ -126,7 +129,13 @@ Public Class LoginTests
         cnDao.Execute("Insert Into Company (CompanyName, city) Values ('Gopal Dairy', 'Pune')")
         File.Copy(filepath & "/Accountant12.accdb", root & "/Data 1/Accountant12.accdb")
         Try
-            Dim m = SetPath(root)
+            Dim m = MyProject.Forms.frmCompanyMaster
+            m.Show()
+            m.txtPath.Text = root
+            Raise(m.txtPath, "KeyDown", Keys.Enter)
+            Assert.Equal(root & "/Data 1", m.Lv1.Items.Cast(Of ListViewItem)().Single().SubItems(2).Text)
+            m.Lv1.Items.Clear()
+            SetPath(root)
             Assert.Equal(root, cnDAOPrinting.OpenRecordset("Select * From Path").Fields("Defaultpath").Value)
             Assert.Equal("Gopal Dairy", m.Lv1.Items(0).Text)
             m.Close()

@@ -137,6 +137,7 @@ Public Class MilkPurchaseTests
         cnDao.Execute("Update Voucher Set ON16=0")
         Answer("Yes", "OK")
         Key(F.Lv1, Keys.Delete)
+        Assert.EndsWith("Code : R1" & Chr(13) & "Name : Ram", Said(0))
         Assert.Equal("Entry has been deleted sucessfully", Said.Last())
         Assert.Equal("", Rows("Select VoucherID From Voucher") & Rows("Select VoucherID From Transaction1") & Rows("Select VoucherID From Tran"))
         Assert.Equal(0, F.Lv1.Items.Count)
@@ -171,6 +172,7 @@ Public Class MilkPurchaseTests
             Assert.Equal({"Do you wish to print Slip"}, Said)
             Dim r = cnDAOPrinting.OpenRecordset("Select * From Printing")
             Assert.Equal("Ram|R1|10.00|50.00|500.00|Five Hundreds |Gopal Dairy", String.Join("|", r!T1, r!T15, r!T16, r!T19, r!T27, r!M7, r!C1))
+            Assert.Matches("^\d\d:\d\d:\d\d (" & Globalization.CultureInfo.CurrentCulture.DateTimeFormat.AMDesignator & "|" & Globalization.CultureInfo.CurrentCulture.DateTimeFormat.PMDesignator & ")$", r!T30 & "")
             If Direct = "Y" Then
                 Assert.EndsWith("\MilkSlip.rpt", CRAXDRT.Report.Printed(n).Path)
             Else

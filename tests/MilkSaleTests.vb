@@ -131,8 +131,8 @@ Public Class MilkSaleTests
         Dim m = OpenMain()
         cnDao.Execute("Insert Into Account (AccountID, AccountName, PartyCode, mobile) Values (1, 'Ram', 'R1', '98765')")
         cnDao.Execute("Insert Into Account (AccountID, AccountName, PartyCode, mobile) Values (2, 'Shyam', 'S2', '91234')")
-        For Each v In {"1, #10-Dec-26#, 1, 'Ram', 'R1', 'Morning', 'Buffalo', 10, 6.5, 0.65, 500", "2, #10-Dec-26#, 2, 'Shyam', 'S2', 'Evening', 'Cow', 5, 4, 0.2, 150", "3, #11-Dec-26#, 1, 'Ram', 'R1', 'Morning', 'Buffalo', 2, 7, 0.14, 100", "4, #20-Dec-26#, 1, 'Ram', 'R1', 'Morning', 'Buffalo', 99, 7, 1, 999"}
-            cnDao.Execute("Insert Into Transaction1 (VoucherID, Date, AccountID, AccountName, PartyCode, Shift, MilkType, Qty, FatPercentage, FatKg, Subtotal, TransactionType, VchNo) Values (" & v & ", 'Milk Sale', 1)")
+        For Each v In {"1, #10-Dec-26#, 1, 'Ram', 'R1', 'Morning', 'Buffalo', 10, 6.5, 0.65, 0.85, 500", "2, #10-Dec-26#, 2, 'Shyam', 'S2', 'Evening', 'Cow', 5, 4, 0.2, 0.4, 150", "3, #11-Dec-26#, 1, 'Ram', 'R1', 'Morning', 'Buffalo', 2, 7, 0.14, 0.17, 100", "4, #20-Dec-26#, 1, 'Ram', 'R1', 'Morning', 'Buffalo', 99, 7, 1, 9, 999"}
+            cnDao.Execute("Insert Into Transaction1 (VoucherID, Date, AccountID, AccountName, PartyCode, Shift, MilkType, Qty, FatPercentage, FatKg, SNFKg, Subtotal, TransactionType, VchNo) Values (" & v & ", 'Milk Sale', 1)")
         Next
         cnDao.Execute("Insert Into Voucher (VoucherID, Date, AccountID, TransactionType) Select VoucherID, Date, AccountID, TransactionType From Transaction1")
         cnDao.Execute("Insert Into Tran (VoucherID, Date, AccountID, TranType) Select VoucherID, Date, AccountID, TransactionType From Transaction1")
@@ -147,7 +147,7 @@ Public Class MilkSaleTests
     <Fact>
     Public Sub RegisterListsFiltersAndTotals()
         Dim f = Register()
-        Assert.Equal({"3", "17", "0.99", "5.82", "750"}, {f.Lv1.Items.Count.ToString(), f.txtQty.Text, f.txtV2.Text, f.txtV1.Text, f.txtSubtotal.Text})
+        Assert.Equal({"3", "17", "0.99", "5.82", "1.42", "8.35", "750"}, {f.Lv1.Items.Count.ToString(), f.txtQty.Text, f.txtV2.Text, f.txtV1.Text, f.txtV3.Text, f.txtV4.Text, f.txtSubtotal.Text})
         Assert.Equal("10-12-2026|1|M|BM|R1|Ram|10.00|6.50", String.Join("|", Enumerable.Range(1, 8).Select(Function(i) f.Lv1.Items(0).SubItems(i).Text)))
         Dim n As New List(Of Integer)
         f.cboShift.SelectedIndex = 1 : f.cmdOK.PerformClick() : n.Add(f.Lv1.Items.Count)

@@ -19,10 +19,14 @@ Namespace Microsoft.Office.Interop.Access.Dao
         Friend Conn As SqliteConnection
         Private Types As New Dictionary(Of String, Dictionary(Of String, String))(StringComparer.OrdinalIgnoreCase)
 
+        ' Registered once: each registration is bound again on every connection opened after it.
+        Shared Sub New()
+            SqliteFunction.RegisterFunction(GetType(ValFunction))
+        End Sub
+
         Friend Sub New(ByVal Name As String)
             Name = Name.Replace("\", "/")
             If Not File.Exists(Name) Then Throw New FileNotFoundException("Could not find file '" & Name & "'.", Name)
-            SqliteFunction.RegisterFunction(GetType(ValFunction))
             Conn = New SqliteConnection("Data Source=" & Name & ";Version=3")
             Conn.Open()
             Using cmd = New SqliteCommand("PRAGMA busy_timeout=30000", Conn) : cmd.ExecuteNonQuery() : End Using

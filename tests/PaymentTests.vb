@@ -62,7 +62,8 @@ Public Class PaymentTests
         cnDao.Execute("Insert Into VatJournal (Tax, OM1, OT2, ON2) Values ('Payment', 'Paid {Receipt Amount} to {Party Name}', 'SMS', 1)")
         cnDao.Execute("Insert Into VatJournal (Tax, OM1, OT2, ON2) Values ('Payment', 'Paid {Receipt Amount} to {Party Name}', 'Whatsapp', 1)")
         StartGateway()
-        Dim sent = Dir & "/wa/sent.txt", n = If(File.Exists(sent), File.ReadAllText(sent).Length, 0)
+        Dim sent = Dir & "/wa/sent.txt"
+        File.Delete(sent)
         m.mnuPayment.PerformClick()
         Dim f = MyProject.Forms.frmPayment
         Assert.Equal("Do you want to send Whatsapp this Number : 98765|Payment Entry Saved", Save(f, "R1", "50", "advance", "Yes"))
@@ -70,7 +71,7 @@ Public Class PaymentTests
         Assert.Equal("1|Payment|1|50|50|D|advance|1|Payment", Rows(T))
         Assert.Equal({"1|R1|Ram|50.00|advance", "50", "2", "(Bal. = 150.00 Dr.)"}, {Items(f.Lv1), f.txtTotalReceiptAmt.Text, f.txtVchNo.Text, f.lblBalance.Text})
         Assert.Equal({"/sms?key=k&to=98765&text=Paid 50 to Ram"}, Requests)
-        Dim wa = WaitFor(sent, "Paid 50 to Ram").Substring(n)
+        Dim wa = WaitFor(sent, "Paid 50 to Ram")
         de.OpenDatabase(Dir & "\wa\WaDB.mdb").Execute("Delete * From wa")
         Assert.StartsWith("To 9198765", wa)
         Assert.Contains("Paid 50 to Ram", wa)

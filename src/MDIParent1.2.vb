@@ -4,8 +4,8 @@ Partial Public Class MDIParent1
 
 
     ''' <summary>
-    ''' Each pass of the loop overwrites e.Cancel, so after the loop it reflects only the last form
-    ''' in OpenForms, not whether frmCompanyMaster is open anywhere in the list.
+    ''' The loop stops at frmCompanyMaster, so after the loop e.Cancel is True whenever that form
+    ''' is open anywhere in OpenForms.
     ''' </summary>
     Private Sub MDIParent1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Errors from here to Err.Clear are skipped silently, so a failure to show frmHome or
@@ -14,6 +14,7 @@ Partial Public Class MDIParent1
         For Each frm As Form In My.Application.OpenForms
             If frm.Name = "frmCompanyMaster" Then
                 e.Cancel = True
+                Exit For
 
             Else
                 e.Cancel = False
@@ -28,8 +29,8 @@ Partial Public Class MDIParent1
 
             frmAutoBackup.MdiParent = Me
             frmAutoBackup.Show()
-            ' This keeps the main window open. Only the Else branch, reached when the last form
-            ' checked is frmCompanyMaster, lets the close go through.
+            ' This keeps the main window open. Only the Else branch, reached when frmCompanyMaster
+            ' is open, lets the close go through.
             e.Cancel = True
 
         Else

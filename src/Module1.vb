@@ -57,6 +57,8 @@ Module Module1
                 NumberToText = NumberToText(n \ 1000000) & "Millions " & NumberToText(n Mod 1000000)
             Case 1000000000 To 1999999999
                 NumberToText = "One Billion " & NumberToText(n Mod 1000000000)
+            Case Is < 0
+                NumberToText = "Minus " & NumberToText(-n)
             Case Else
                 NumberToText = NumberToText(n \ 1000000000) & "Billion " & NumberToText(n Mod 1000000000)
         End Select
@@ -66,7 +68,7 @@ Module Module1
         Dim request
         request = CreateObject("WinHttp.WinHttpRequest.5.1")
         request.open("POST", url, False)
-        request.send()
+        request.send(data)
         postdata = request.status & " ? " & request.statusText & " ? " & request.responseText
         Exit Function
 err:
@@ -139,16 +141,18 @@ err:
         Else
             bm = New Bitmap(1, vestheight)
         End If
-        Using gr As Graphics = Graphics.FromImage(bm)
+        Using gr As Graphics = Graphics.FromImage(bm), brush1 As New SolidBrush(color1), brush2 As New SolidBrush(color2)
             If lv.HeaderStyle = ColumnHeaderStyle.None Then
-                gr.FillRectangle(New SolidBrush(color2), New Rectangle(New Point(0, 0), bm.Size))
-                gr.FillRectangle(New SolidBrush(color1), New Rectangle(New Point(0, 0), New Size(bm.Width, bm.Height / 1.9)))
+                gr.FillRectangle(brush2, New Rectangle(New Point(0, 0), bm.Size))
+                gr.FillRectangle(brush1, New Rectangle(New Point(0, 0), New Size(bm.Width, bm.Height / 1.9)))
             Else
-                gr.FillRectangle(New SolidBrush(color1), New Rectangle(New Point(0, 0), bm.Size))
-                gr.FillRectangle(New SolidBrush(color2), New Rectangle(New Point(0, 0), New Size(bm.Width, bm.Height / 1.9)))
+                gr.FillRectangle(brush1, New Rectangle(New Point(0, 0), bm.Size))
+                gr.FillRectangle(brush2, New Rectangle(New Point(0, 0), New Size(bm.Width, bm.Height / 1.9)))
             End If
         End Using
+        Dim oldImage As Image = lv.BackgroundImage
         lv.BackgroundImage = bm
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         lv.BackgroundImageTiled = True
     End Sub
 #End Region

@@ -8,9 +8,13 @@ Namespace WinHttp
             Req = Net.WebRequest.Create(url)
             Req.Method = method
         End Sub
-        Public Sub Send()
+        Public Sub Send(Optional Body As String = "")
             Dim r As Net.HttpWebResponse
-            If Req.Method <> "GET" AndAlso Req.Method <> "HEAD" Then Req.ContentLength = 0
+            If Req.Method <> "GET" AndAlso Req.Method <> "HEAD" Then
+                Dim b = Text.Encoding.UTF8.GetBytes(Body)
+                Req.ContentLength = b.Length
+                If b.Length > 0 Then Using s = Req.GetRequestStream() : s.Write(b, 0, b.Length) : End Using
+            End If
             Try
                 r = Req.GetResponse()
             Catch e As Net.WebException When e.Response IsNot Nothing

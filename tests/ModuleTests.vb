@@ -12,6 +12,11 @@ Public Class ModuleTests
     End Sub
 
     <Fact>
+    Public Sub NegativeAmountIsWrittenInWords()
+        Assert.Equal("Minus Twenty Five ", NumberToText(-25))
+    End Sub
+
+    <Fact>
     Public Sub BalanceSignFollowsOptions()
         NewCompany()
         Assert.Equal(" Dr.", GetBalancePrint("d"))

@@ -186,6 +186,8 @@ Public Class frmAddressBook
                 RsPrint.Update()
             End If
         Next
+        RsPrint.Close()
+        Rs.Close()
         cnDAOPrinting.Execute("Update Path Set OT7='\AddressBook.rpt'")
         Threading.Thread.Sleep(400)
         Process.Start(Application.StartupPath & "\Print.exe")
@@ -259,9 +261,6 @@ Public Class frmAddressBook
             Next
         End With
         oApp.Visible = True
-
-        oBk.Close()
-        oApp.Quit()
     End Sub
 
     Private Sub cmdSMS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSMS.Click
@@ -374,6 +373,7 @@ Public Class frmAddressBook
         ObjApp = CreateObject("Excel.Application") 'opens the EXCEL file. 
 
 
+        Try
         ObjBook = ObjApp.Workbooks.Open(txtPath.Text)
         ObjSheets = ObjBook.worksheets(1) 'opens the sheet 1 of thefile 
         Dim sTable As New DataTable
@@ -424,6 +424,10 @@ Public Class frmAddressBook
             Rs.Close()
             i += 1
         End While
+        Finally
+            If ObjBook IsNot Nothing Then ObjBook.Close(False)
+            ObjApp.Quit()
+        End Try
 
     End Function
     ''' <summary>
@@ -463,6 +467,7 @@ Public Class frmAddressBook
         Else
             recordentry = True
         End If
+        Rs.Close()
     End Function
 
     Private Sub Lv1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Lv1.SelectedIndexChanged
@@ -471,7 +476,7 @@ Public Class frmAddressBook
 
     Private Sub cmdSendSMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSendSMS.Click
         For I As Integer = 0 To Lv1.Items.Count - 1
-            If Lv1.Items(I).Checked And Lv1.Items(I).SubItems(5).Text <> "" Then postdata(SMSAPIPart1 & SMSAPIPart2 & Lv1.Items(I).SubItems(5).Text & SMSAPIPart3 & txtMessage.Text, "")
+            If Lv1.Items(I).Checked And Lv1.Items(I).SubItems(5).Text <> "" Then postdata(SMSAPIPart1 & SMSAPIPart2 & Lv1.Items(I).SubItems(5).Text & SMSAPIPart3 & Uri.EscapeDataString(txtMessage.Text), "")
         Next
     End Sub
     Private Sub chkSelectAll_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkSelectAll.CheckedChanged

@@ -30,9 +30,8 @@ Public Class frmAutoBackup
         End If
 
         v_dm = txtPath.Text
-        ' "dd" is the day and "hm" is the hour and minute without padding, so the 5th at 9:07
-        ' gives "05_97". Different times on the same day can produce the same name.
-        v_filename = Format(Now(), "dd") & "_" & Format(Now(), "hm")
+        ' The full date and the 24-hour time to the second keep each archive name distinct.
+        v_filename = Format(Now(), "yyyyMMdd") & "_" & Format(Now(), "HHmmss")
 
         Fso1.CopyFile(filepath & "\Accountant12.accdb", drv & "Temp\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename & ".accdb")
         v_path = drv & "Temp\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename & ".accdb"
@@ -41,9 +40,9 @@ Public Class frmAutoBackup
         ' Each path is quoted so spaces survive the command line. "a" tells WinRAR to add the
         ' database copy to the archive.
         sfname = Chr(34) & Application.StartupPath & "\Tool\WinRAR.exe" & Chr(34) & " a " & Chr(34) & fname & ".rar" & Chr(34) & " " & Chr(34) & v_path & Chr(34)
-        ' Shell does not wait for WinRAR to finish, so the archive may still be in progress when
-        ' the next lines run.
-        Call Shell(sfname, vbMaximizedFocus, False, -1)
+        ' Shell waits for WinRAR to finish, so the archive is complete when the next lines run.
+        Call Shell(sfname, vbMaximizedFocus, True, -1)
+        Kill(v_path)
 
         cnDAOPrinting.Execute("Update Path Set OD1=Now")
 
@@ -71,6 +70,13 @@ Err_Handler:
             Return True
         Next
         Return False
+    End Function
+    Private Function IsRarRunning(ByVal pid As Integer) As Boolean
+        Try
+            Return Not System.Diagnostics.Process.GetProcessById(pid).HasExited
+        Catch ex As ArgumentException
+            Return False
+        End Try
     End Function
 
     Private Sub Label1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label1.Click
@@ -129,14 +135,14 @@ Err_Handler:
         End If
 
         v_dm = txtPath.Text
-        v_filename = Format(Now(), "dd") & "_" & Format(Now(), "hm")
+        v_filename = Format(Now(), "yyyyMMdd") & "_" & Format(Now(), "HHmmss")
 
         Fso1.CopyFile(filepath & "\Accountant12.accdb", drv & "Temp\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename & ".accdb")
         v_path = drv & "Temp\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename & ".accdb"
         fname = drv & "AutoBKP\" & Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename
         rfname = Replace(Replace(v_cname, " ", "_"), "/", "_") & "_" & v_filename
         sfname = Chr(34) & Application.StartupPath & "\Tool\WinRAR.exe" & Chr(34) & " a " & Chr(34) & fname & ".rar" & Chr(34) & " " & Chr(34) & v_path & Chr(34)
-        Call Shell(sfname, vbMaximizedFocus, False, -1)
+        Dim rarPid As Integer = Shell(sfname, vbMaximizedFocus, False, -1)
 
         cnDAOPrinting.Execute("Update Path Set OD1=Now")
 
@@ -146,12 +152,12 @@ Err_Handler:
         ' finished. The loop itself has no delay and no timeout.
         System.Threading.Thread.Sleep(2000)
         Do While True
-            If Not IsProcessRunning() Then
-                System.Threading.Thread.Sleep(2000)
-                Fso1.CopyFile(v_filepath, txtPath.Text & rfname & ".rar", True)
+            If Not IsRarRunning(rarPid) Then
                 System.Threading.Thread.Sleep(2000)
                 ' The temporary database copy is deleted only on this path.
                 Kill(v_path)
+                Fso1.CopyFile(v_filepath, txtPath.Text & rfname & ".rar", True)
+                System.Threading.Thread.Sleep(2000)
                 Exit Do
             End If
         Loop

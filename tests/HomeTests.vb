@@ -73,6 +73,7 @@ Public Class HomeTests
             Dim zip = File.ReadAllText(bkp & name & ".rar")
             Assert.StartsWith("PK", zip)
             Assert.Contains(name & ".accdb", zip)
+            Assert.False(File.Exists(root & "Temp/" & name & ".accdb"))
             Return name
         Finally
             Hold = Nothing

@@ -87,7 +87,7 @@ Public Class frmAutoPayment
     ''' </summary>
     Public Function maxdaterecord()
         On Error Resume Next
-        dtpDate.Value = CDate(Format(Now, "dd-MM-yyyy"))
+        dtpDate.Value = Today
     End Function
 
     Private Sub dtpDate_KeyDown(sender As Object, e As KeyEventArgs) Handles dtpDate.KeyDown

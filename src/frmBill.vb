@@ -60,6 +60,7 @@ Public Class frmBill
         Report.DiscardSavedData()
         ' No print dialog, one copy.
         Report.PrintOut(False, 1)
+        rst.Close()
     End Sub
 
     Function GetDirectPrint1()
@@ -72,6 +73,7 @@ Public Class frmBill
         Report.Database.SetDataSource(rst)
         Report.DiscardSavedData()
         Report.PrintOut(False, 1)
+        rst.Close()
 
     End Function
     Private Sub frmBill_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -195,6 +197,8 @@ Public Class frmBill
             rs.Fields("c6").Value = rs2.Fields("mobile")
             rs.Update()
         Next
+        rs.Close()
+        rs2.Close()
     End Function
     Function Lv1Load()
 
@@ -257,6 +261,7 @@ Public Class frmBill
 MyErrorHandler:
         ' An error stops the load, so Lv1 may hold only part of the rows.
         MsgBox("Error " & Err.Number & Chr(13) & " " & Err.Description, vbInformation, "")
+        If Not rs Is Nothing Then rs.Close()
     End Function
     Private Sub cmdSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSearch.Click
         Lv1Load()

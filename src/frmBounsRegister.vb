@@ -83,9 +83,9 @@ Public Class frmBounsRegister
         Dim rsFinMax As DAO.Recordset
         rsFinMax = cnDao.OpenRecordset("Select Max(Date) From [Voucher] Where TransactionType In ('Milk Purchase')")
         With rsFinMax
-            If rsFinMax.RecordCount = 1 Then
-                dtpFromDate.Value = Format(Now, "dd-MM-yyyy")
-                dtpToDate.Value = Format(Now, "dd-MM-yyyy")
+            If rsFinMax.Fields(0).Value Is nulldateNothing Then
+                dtpFromDate.Value = Today
+                dtpToDate.Value = Today
             Else
                 dtpFromDate.Value = IIf(rsFinMax.Fields(0).Value Is nulldateNothing, 0, rsFinMax.Fields(0).Value)
 
@@ -144,7 +144,9 @@ Public Class frmBounsRegister
             Lsn.SubItems.Add(Format(Rs1.Fields("Date").Value, "dd-MM-yyyy"))
             Rs2 = cnDao.OpenRecordset("Select * From Account Where AccountID=" & Rs1.Fields("AccountID").Value & "")
             If Rs2.EOF = False Then
-                Lsn.SubItems.Add(Rs2.Fields("PartyCode").Value)
+                Lsn.SubItems.Add(Rs2.Fields("PartyCode").Value & "")
+            Else
+                Lsn.SubItems.Add("")
             End If
             Rs2.Close()
             Lsn.SubItems.Add(Rs1.Fields("AccountName").Value & "")
@@ -173,6 +175,10 @@ Public Class frmBounsRegister
 ' Any error in loading shows its number and text. Rows added before the error stay in the list.
 err:
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, vbInformation + vbOKOnly, "")
+        On Error GoTo -1
+        On Error Resume Next
+        Rs1.Close()
+        Rs2.Close()
     End Function
 
     Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click
@@ -240,6 +246,8 @@ err:
             Rs1.Fields("c6").Value = Rs2.Fields("mobile")
             Rs1.Update()
         Next i
+        Rs1.Close()
+        Rs2.Close()
         ' The report file is written to Path.OT7 before Print.exe is started.
         cnDAOPrinting.Execute("Update Path Set OT7='\Reports\PaymentRegister.rpt'")
         System.Threading.Thread.Sleep(400)

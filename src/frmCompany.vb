@@ -27,6 +27,11 @@ Public Class frmCompany
         Dim rs As DAO.Recordset
         'open db rs
         rs = cnDao.OpenRecordset("Select * From Company")
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, vbExclamation)
+            Err.Clear()
+            Return tmp
+        End If
         'fetch data
         Do Until rs.EOF
             ' & "" turns a Null field into an empty string, so the assignment does not fail.
@@ -66,6 +71,7 @@ Public Class frmCompany
         Dim rs As DAO.Recordset
         'open db rs
         rs = cnDao.OpenRecordset("Select * From Company")
+        Try
         'save data
         rs.Edit()
         rs.Fields("CompanyName").Value = txtCompanyName.Text
@@ -84,7 +90,9 @@ Public Class frmCompany
         ' box.
         rs.Fields("CountryIndex").Value = Val(cboCountry.SelectedIndex)
         rs.Update()
-        rs.Close()
+        Finally
+            rs.Close()
+        End Try
         'message
         MsgBox("Company Updated", vbInformation)
         'clean box

@@ -21,11 +21,11 @@ Public Class frmCreateCompany
         intMonth = Format(Now, "MM")
         inyear = Year(Now)
         If Val(intMonth) >= 4 Then
-            dtpStartDate.Value = Convert.ToDateTime("01/04/" & inyear)
-            dtpEndDate.Value = Convert.ToDateTime("31/03/" & inyear + 1)
+            dtpStartDate.Value = New Date(CInt(inyear), 4, 1)
+            dtpEndDate.Value = New Date(CInt(inyear) + 1, 3, 31)
         Else
-            dtpStartDate.Value = Convert.ToDateTime("01/04/" & inyear - 1)
-            dtpEndDate.Value = Convert.ToDateTime("31/03/" & inyear)
+            dtpStartDate.Value = New Date(CInt(inyear) - 1, 4, 1)
+            dtpEndDate.Value = New Date(CInt(inyear), 3, 31)
         End If
 
         Err.Clear()
@@ -89,12 +89,17 @@ Public Class frmCreateCompany
             Exit Sub
         End If
         ida()
-        ObjFolder = objFileSystem.GetFolder(Application.StartupPath & "\Data\")
+        If Not objFileSystem.FolderExists(txtPath.Text) Then MkDir(txtPath.Text)
+        ObjFolder = objFileSystem.GetFolder(txtPath.Text & "\")
         For Each CurFolder In ObjFolder.SubFolders
-            If objFileSystem.FolderExists(Application.StartupPath & "\Data\Data " & txtCompanyID.Text) Then
+            If objFileSystem.FolderExists(txtPath.Text & "\Data " & txtCompanyID.Text) Then
                 txtCompanyID.Text = Val(txtCompanyID.Text) + 1
             End If
         Next
+        MkDir(txtPath.Text & "\Data " & txtCompanyID.Text)
+        Dim FileName As String = "" & txtPath.Text & "\Data " & txtCompanyID.Text & "\Accountant12.accdb"
+        FileSystemObject = CreateObject("Scripting.FileSystemObject")
+        objFileSystem.CopyFile(Application.StartupPath & "\DB\Accountant12_Backup.accdb", FileName, True)
         RST = cnDAOPrinting.OpenRecordset("Select * From Company")
         RST.AddNew()
         RST.Fields("CompanyID").Value = Val(txtCompanyID.Text)
@@ -112,12 +117,9 @@ Public Class frmCreateCompany
         RST.Fields("EndDate").Value = dtpEndDate.Value
         RST.Update()
         RST.Close()
-        MkDir(txtPath.Text & "\Data " & txtCompanyID.Text)
-        Dim FileName As String = "" & txtPath.Text & "\Data " & txtCompanyID.Text & "\Accountant12.accdb"
-        FileSystemObject = CreateObject("Scripting.FileSystemObject")
-        objFileSystem.CopyFile(Application.StartupPath & "\DB\Accountant12_Backup.accdb", FileName, True)
         rstTek = cnDAOPrinting.OpenRecordset("Select * From Company Where CompanyID=" & Int(txtCompanyID.Text) & "")
         strPath = rstTek("path").Value
+        rstTek.Close()
         cnDao = de.OpenDatabase(FileName)
         cnDao.Execute("delete * From [FinancialYear]")
         cnDao.Execute("delete * From [Company]")

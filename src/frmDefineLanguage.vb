@@ -87,8 +87,6 @@ Public Class frmDefineLanguage
             Next
         End With
         Xs.Visible = True
-        xb.Close()
-        Xs.Quit()
     End Sub
 
 #End Region
@@ -150,9 +148,10 @@ Public Class frmDefineLanguage
     End Sub
 
     Function GetImportData()
+        Dim xlApp As Object = Nothing
+        Dim xlWorkBooks As Object = Nothing
+        Dim gridCleared As Boolean = False
         Try
-            Dim xlApp As Object
-            Dim xlWorkBooks As Object
             Dim xlWorkSheet As Object
             Dim dt As System.Data.DataTable
             Dim row As Integer
@@ -168,6 +167,7 @@ Public Class frmDefineLanguage
             ' The grid is cleared first, so the sheet replaces every row instead of merging with
             ' the database list.
             Me.Grid.Rows.Clear()
+            gridCleared = True
             With xlWorkSheet
                 row = 2
                 ' Import reads from sheet row 2 because row 1 holds the headers that export
@@ -189,6 +189,12 @@ Public Class frmDefineLanguage
 
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Try
+                If xlWorkBooks IsNot Nothing Then xlWorkBooks.Close(False)
+            Catch
+            End Try
+            If xlApp IsNot Nothing Then xlApp.Quit()
+            If gridCleared Then Call Lv1Load()
         End Try
     End Function
 

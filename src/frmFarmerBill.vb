@@ -136,6 +136,9 @@ Public Class frmFarmerBill
         Exit Function
 err_:
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, vbInformation, "")
+        On Error GoTo -1
+        On Error Resume Next
+        rs.Close()
     End Function
     ''' <summary>
     ''' For each FinancialYear row the bounds are overwritten, so the last row read wins. Errors are
@@ -158,10 +161,11 @@ err_:
         Dim NULL As System.DBNull = System.DBNull.Value
         Dim rs As DAO.Recordset = cnDao.OpenRecordset("Select Max(Date) From [Voucher]")
         With rs
-            ' An aggregate without GROUP BY returns one row, so both range pickers start at today.
-            If rs.RecordCount = 1 Then
-                dtpFromDate.Value = Format(Now, "dd-MM-yyyy")
-                dtpToDate.Value = Format(Now, "dd-MM-yyyy")
+            ' An aggregate without GROUP BY returns one row; its Max is Null when Voucher is empty,
+            ' and then both range pickers start at today.
+            If .Fields(0).Value Is NULL Then
+                dtpFromDate.Value = Now.Date
+                dtpToDate.Value = Now.Date
             Else
                 dtpFromDate.Value = IIf(.Fields(0).Value Is NULL, 0, .Fields(0).Value)
                 dtpToDate.Value = IIf(.Fields(0).Value Is NULL, 0, .Fields(0).Value)
@@ -169,7 +173,7 @@ err_:
         End With
         rs.Close()
 
-        dtpDate.Value = Format(Now, "dd-MM-yyyy")
+        dtpDate.Value = Now.Date
     End Function
     ''' <summary>
     ''' This tests the lowest bit. Example: 6 And 1 = 0 is even, and 7 And 1 = 1 is odd.
@@ -202,6 +206,7 @@ err_:
         cmdGenerateBills.Enabled = False
         If Val(Lv1.Items.Count) = 0 Then
             MsgBox("No Entry To Show on List", vbInformation, "")
+            cmdGenerateBills.Enabled = True
             Exit Sub
         End If
 
@@ -418,16 +423,29 @@ err_:
             ' PrintOut(False, 1) prints one copy without a prompt.
             Report.DiscardSavedData()
             Report.PrintOut(False, 1)
+            RPrinting.Close()
+            Report = Nothing
+            Crystal = Nothing
         Else
             Threading.Thread.Sleep(400)
             System.Diagnostics.Process.Start(Application.StartupPath & "\Print.exe")
         End If
 
+        cmdGenerateBills.Enabled = True
         Exit Sub
 ' Any error ends the run with its number and description. Voucher, Tran, Transaction and Printing
 ' rows written before the failing step are not rolled back.
 err_:
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, vbInformation, "")
+        cmdGenerateBills.Enabled = True
+        On Error GoTo -1
+        On Error Resume Next
+        rsComp.Close()
+        rsPrinting.Close()
+        rsAdd.Close()
+        Rstran.Close()
+        rsTrans.Close()
+        rs.Close()
     End Sub
     ''' <summary>
     ''' The next VoucherID is one more than the current maximum. An empty Voucher table gives 1.

@@ -79,8 +79,9 @@ Public Class BillTests
     <Fact>
     Public Sub PostedMilkIsNotBilled()
         cnDao.Execute("Update Transaction1 Set OT16='Y'")
-        Bills()
+        Dim f = Bills()
         Assert.Equal({"No Entry To Show on List"}, Said)
+        Assert.True(f.cmdGenerateBills.Enabled)
         Assert.Empty(Rows("Select * From Voucher Where TransactionType='Bill'"))
     End Sub
 

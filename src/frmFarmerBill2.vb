@@ -58,12 +58,12 @@ Public Class frmFarmerBill2
             Dim rs As DAO.Recordset
             DBNull = System.DBNull.Value
 
-            ' Max() returns a row even when Voucher is empty, so this check passes and both
-            ' pickers are set to today.
+            ' Max() returns a row even when Voucher is empty, so a Null maximum also sets both
+            ' pickers to today.
             rs = cnDao.OpenRecordset("Select Max(Date) From [Voucher]")
-            If rs.EOF = False Then
-                dtpFromDate.Value = Format(Now, "dd-MM-yyyy")
-                dtpToDate.Value = Format(Now, "dd-MM-yyyy")
+            If rs.EOF = True OrElse rs.Fields(0).Value Is DBNull Then
+                dtpFromDate.Value = Today
+                dtpToDate.Value = Today
             Else
                 dtpFromDate.Value = IIf(rs.Fields(0).Value Is DBNull, 0, rs.Fields(0).Value)
                 dtpToDate.Value = IIf(rs.Fields(0).Value Is DBNull, 0, rs.Fields(0).Value)
@@ -134,7 +134,7 @@ Public Class frmFarmerBill2
         Lv1.Items.Clear()
         Do While rs.EOF = False
             Dim ls As ListViewItem
-            ls = Lv1.Items.Add(rs.Fields("PartyCode").Value)
+            ls = Lv1.Items.Add(rs.Fields("PartyCode").Value & "")
             ' Rows start checked, so posting covers every row unless the user unticks some.
             ls.Checked = True
             ls.SubItems.Add(rs.Fields("AccountID").Value)
@@ -172,7 +172,11 @@ Public Class frmFarmerBill2
             ' 7.0 and 0 this gives 13.5 / 2 = 6.75.
             rs1 = cnDao.OpenRecordset("Select Sum(FatPercentage)as A,Count(VoucherID)as b From Transaction1 Where TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And AccountID =" & rs.Fields("AccountID").Value & " And FatPercentage<>0 And MilkType='" & Replace(rs.Fields("MilkType").Value & "", "'", "''") & "'")
             If rs1.EOF = False Then
-                AvgFat = Format(IIf(rs1.Fields("a").Value Is DBNull, 0, rs1.Fields("a").Value) / IIf(rs1.Fields("b").Value Is DBNull, 0, rs1.Fields("b").Value), "0.00")
+                If IIf(rs1.Fields("b").Value Is DBNull, 0, rs1.Fields("b").Value) = 0 Then
+                    AvgFat = "0.00"
+                Else
+                    AvgFat = Format(IIf(rs1.Fields("a").Value Is DBNull, 0, rs1.Fields("a").Value) / IIf(rs1.Fields("b").Value Is DBNull, 0, rs1.Fields("b").Value), "0.00")
+                End If
                 ' Dropping the last character of the two-decimal text truncates the average to one
                 ' decimal, e.g. 6.75 becomes "6.7" and then 6.7.
                 AvgFatVal = AvgFat.Remove(AvgFat.Length - 1)
@@ -222,6 +226,10 @@ Public Class frmFarmerBill2
 Err_:
         ' Any error stops the fill here, leaving the list partly built and the totals not updated.
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, vbInformation + vbOKOnly, "")
+        On Error GoTo -1
+        On Error Resume Next
+        rs.Close()
+        rs1.Close()
     End Function
 
     Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click
@@ -277,6 +285,8 @@ Err_:
                 rsrs.Update(1, 0)
             End If
         Next I
+        rsrs.Close()
+        rs.Close()
 
         cnDAOPrinting.Execute("Update Path Set OT7='\FarmerSummary.rpt'")
         System.Threading.Thread.Sleep(400)

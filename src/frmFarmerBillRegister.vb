@@ -151,9 +151,9 @@ Public Class frmFarmerBillRegister
         Dim d As System.DBNull = System.DBNull.Value
         aa = cnDao.OpenRecordset("Select Max(Date) From [Voucher]")
         With aa
-            If aa.RecordCount = 1 Then
-                dtpFromDate.Value = Format(Now, "dd-MM-yyyy")
-                dtpToDate.Value = Format(Now, "dd-MM-yyyy")
+            If .Fields(0).Value Is d Then
+                dtpFromDate.Value = Today
+                dtpToDate.Value = Today
             Else
                 dtpFromDate.Value = (IIf(.Fields(0).Value Is d, 0, .Fields(0).Value))
                 dtpToDate.Value = (IIf(.Fields(0).Value Is d, 0, .Fields(0).Value))
@@ -220,6 +220,7 @@ Public Class frmFarmerBillRegister
             rs.MoveNext()
         Loop
         rs.Close()
+        rs = Nothing
         For i As Integer = 0 To Lv1.Items.Count - 1
             If (isEven(i) = True) Then
                 Lv1.Items(i).BackColor = System.Drawing.Color.White
@@ -243,6 +244,7 @@ Public Class frmFarmerBillRegister
 ' Any error shows its number and text. The list may be left partly filled.
 err:
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, MsgBoxStyle.Information, "")
+        If Not rs Is Nothing Then rs.Close()
     End Function
     ''' <summary>
     ''' Enter moves along From, To and then OK. Pressing Enter on the focused OK button runs the
@@ -320,6 +322,10 @@ err:
             rsPrinting.Fields("C6").Value = rsc.Fields("mobile").Value
             rsPrinting.Update(1, False)
         Next
+        rsPrinting.Close()
+        rsPrinting = Nothing
+        rsc.Close()
+        rsc = Nothing
         cnDAOPrinting.Execute("Update Path Set OT7='" & "\Reports\BillBook.rpt" & "'")
         System.Threading.Thread.Sleep(400)
         ' Print.exe runs as a separate process, and this method does not wait for it to finish.
@@ -327,6 +333,8 @@ err:
         Exit Sub
 err:
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, MsgBoxStyle.Information, "")
+        If Not rsPrinting Is Nothing Then rsPrinting.Close()
+        If Not rsc Is Nothing Then rsc.Close()
     End Sub
 
     Private Sub txtSearch_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSearch.KeyDown

@@ -31,9 +31,9 @@ Partial Public Class frmFarmerPassBook
             ' The item text is AccountID and the sub items follow in name, party code, mobile
             ' order, so the list view columns must be declared in that order.
             lstNew = LvAccount.Items.Add(rsDao.Fields("AccountID").Value)
-            lstNew.SubItems.Add(rsDao.Fields("AccountName").Value)
-            lstNew.SubItems.Add(rsDao.Fields("PartyCode").Value)
-            lstNew.SubItems.Add(rsDao.Fields("mobile").Value)
+            lstNew.SubItems.Add(rsDao.Fields("AccountName").Value & "")
+            lstNew.SubItems.Add(rsDao.Fields("PartyCode").Value & "")
+            lstNew.SubItems.Add(rsDao.Fields("mobile").Value & "")
             rsDao.MoveNext()
         Loop
         rsDao.Close()
@@ -317,15 +317,15 @@ Partial Public Class frmFarmerPassBook
         If rsDao.EOF = False Then
             lblFarmerName.Text = rsDao.Fields("AccountName").Value
             txtAccountID.Text = rsDao.Fields("AccountID").Value
-            lblPrintName.Text = rsDao.Fields("PrintName").Value
-            lblMobile.Text = rsDao.Fields("mobile").Value
+            lblPrintName.Text = rsDao.Fields("PrintName").Value & ""
+            lblMobile.Text = rsDao.Fields("mobile").Value & ""
             ' Writes back the stored code, so the box shows the code as saved rather than as
             ' typed.
             txtPartyCode.Text = rsDao.Fields("PartyCode").Value
             ' Focus moves on to the date range only when a farmer was found.
             dtpFromDate.Focus()
-            rsDao.Close()
         End If
+        rsDao.Close()
     End Function
 
     ''' <summary>
@@ -354,9 +354,8 @@ Partial Public Class frmFarmerPassBook
     Public Function maxdaterecord()
         On Error Resume Next
         Dim Dtnull As DBNull = DBNull.Value
-        ' Formatting and parsing back drops the time of day. CDate reads the text in the current
-        ' culture's date order.
-        dtpFromDate.Value = CDate(Format(Now, "dd-MM-yyyy"))
-        dtpToDate.Value = CDate(Format(Now, "dd-MM-yyyy"))
+        ' Taking only the date part drops the time of day.
+        dtpFromDate.Value = Now.Date
+        dtpToDate.Value = Now.Date
     End Function
 End Class

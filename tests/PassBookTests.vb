@@ -82,9 +82,11 @@ Public Class PassBookTests
     Public Sub FarmerIsPickedFromTheList()
         Dim f = Fresh()
         cnDao.Execute("Insert Into Account (AccountID, AccountName, PrintName, PartyCode, mobile) Values (7, 'Ram', 'Ram P', 'R1', '98765')")
+        cnDao.Execute("Insert Into Account (AccountID, AccountName, PartyCode) Values (8, 'Raju', 'R2')")
         f.Show()
         f.txtPartyCode.Text = "Ra"
         Assert.True(f.fraLv.Visible)
+        Assert.Equal(2, f.LvAccount.Items.Count)
         Raise(f.txtPartyCode, "KeyDown", Keys.Down)
         Raise(f.LvAccount, "KeyDown", Keys.Return)
         Assert.Equal({"7", "Ram", "R1", "98765"}, {f.txtAccountID.Text, f.lblFarmerName.Text, f.txtPartyCode.Text, f.lblMobile.Text})

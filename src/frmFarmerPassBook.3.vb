@@ -31,6 +31,7 @@ Partial Public Class frmFarmerPassBook
        & "# Group By Date,MilkType Order By Date")
 
         Grid1.Rows.Clear()
+        If Not rs.EOF Then rs.MoveLast() : rs.MoveFirst()
         ProgressBar1.Maximum = rs.RecordCount
         Do While Not rs.EOF
 
@@ -116,6 +117,7 @@ Partial Public Class frmFarmerPassBook
        & "# Group By Date,MilkType Order By Date")
 
         Grid2.Rows.Clear()
+        If Not rs.EOF Then rs.MoveLast() : rs.MoveFirst()
         ProgressBar1.Maximum = rs.RecordCount
         Do While Not rs.EOF
 
@@ -249,12 +251,16 @@ Partial Public Class frmFarmerPassBook
 
         ' Average purchase rate is total purchase amount over total purchase quantity, so it is
         ' weighted by quantity, e.g. 1250.00 / 50.00 = 25.00.
-        txtAverageRate.Text = Format(Val(txtTotal7.Text) / Val(txtTotal6.Text), "0.00")
+        If Val(txtTotal6.Text) = 0 Then txtAverageRate.Text = "0.00" Else txtAverageRate.Text = Format(Val(txtTotal7.Text) / Val(txtTotal6.Text), "0.00")
 
         Err.Clear()
         Exit Function
 Err1:
         MsgBox("Error " & Err.Number & Chr(13) & " " & Err.Description, MsgBoxStyle.Information, "")
+        On Error GoTo -1
+        On Error Resume Next
+        rsF.Close()
+        rs.Close()
     End Function
 
 

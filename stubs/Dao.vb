@@ -312,6 +312,16 @@ Namespace Microsoft.Office.Interop.Access.Dao
             Pos += 1
         End Sub
 
+        Public Sub MoveFirst()
+            If Rows.Count = 0 Then Throw New InvalidOperationException("No current record.")
+            Pos = 0
+        End Sub
+
+        Public Sub MoveLast()
+            If Rows.Count = 0 Then Throw New InvalidOperationException("No current record.")
+            Pos = Rows.Count - 1
+        End Sub
+
         Public Sub AddNew()
             Dim row(Names.Count - 1) As Object
             For i = 0 To row.Length - 1 : row(i) = DBNull.Value : Next

@@ -368,6 +368,8 @@ Partial Public Class frmFarmerPassBook
             rsPrint.Fields("c6").Value = rs1.Fields("mobile")
             rsPrint.Update()
         Next
+        rsPrint.Close()
+        rs1.Close()
         ' Has no Where clause, so every Path row gets the report name and mobile number. Each
         ' single quote in the mobile text is doubled so the SQL literal stays closed.
         cnDAOPrinting.Execute("Update Path Set OT7='" & Rpt & "',OT11='" & Replace(lblMobile.Text, "'", "''") & "'")
@@ -381,6 +383,9 @@ Partial Public Class frmFarmerPassBook
             Report.DiscardSavedData()
             ' Prints one copy without showing a printer dialog.
             Report.PrintOut(False, 1)
+            rs2.Close()
+            Report = Nothing
+            Crystal = Nothing
 
         Else
             ' Process.Start does not wait for Print.exe. This method returns while the separate

@@ -97,15 +97,15 @@ Partial Public Class frmFarmerPassBook
     Function GetPickAccountName() As Boolean
         ' Returns True only when no account matched; a match leaves the default False. Single
         ' quotes are doubled so typed text stays inside the SQL literal. The name is matched as a
-        ' prefix through the DAO wildcard, and the party code as typed. And binds tighter than Or,
-        ' so the ON7 condition applies only to the party code branch.
-        With cnDao.OpenRecordset("Select * From Account Where (AccountName Like '" & Replace(txtPartyCode.Text, "'", "''") & "*' OR PartyCode Like '" & Replace(txtPartyCode.Text, "'", "''") & "' And (ON7 Is Null Or ON7=0))")
+        ' prefix through the DAO wildcard, and the party code as typed. The ON7 condition applies
+        ' to both branches.
+        With cnDao.OpenRecordset("Select * From Account Where ((AccountName Like '" & Replace(txtPartyCode.Text, "'", "''") & "*' OR PartyCode Like '" & Replace(txtPartyCode.Text, "'", "''") & "') And (ON7 Is Null Or ON7=0))")
             ' Only the first matching row fills the form, even if several accounts match.
             If Not .EOF Then
                 lblFarmerName.Text = .Fields("AccountName").Value
                 txtAccountID.Text = .Fields("AccountID").Value
-                lblPrintName.Text = .Fields("PrintName").Value
-                lblMobile.Text = .Fields("mobile").Value
+                lblPrintName.Text = ("" & .Fields("PrintName").Value & "")
+                lblMobile.Text = ("" & .Fields("mobile").Value & "")
                 txtPartyCode.Text = .Fields("PartyCode").Value
                 ' The list is hidden after PartyCode is written, because writing it raises
                 ' TextChanged, which shows the list again.
@@ -114,12 +114,13 @@ Partial Public Class frmFarmerPassBook
                 .Close()
             Else
                 GetPickAccountName = True
+                .Close()
             End If
         End With
     End Function
     Private Sub LvAccount_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles LvAccount.KeyDown
         If e.KeyCode = Keys.Return Then
-            If Val(LvAccount.Items.Count) > 0 Then
+            If Val(LvAccount.SelectedItems.Count) > 0 Then
                 ' The first column of each list row holds the AccountID. SelectedItems(0) needs an
                 ' item to be selected.
                 txtAccountID.Text = Val(LvAccount.SelectedItems(0).SubItems(0).Text)

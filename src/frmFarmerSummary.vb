@@ -193,11 +193,11 @@ Public Class frmFarmerSummary
             Dim nulval As DBNull = DBNull.Value
             Dim rsLastDate As DAO.Recordset
             rsLastDate = cnDao.OpenRecordset("Select Max(Date) From [Voucher]")
-            ' An aggregate query without GROUP BY returns one row even when Voucher is empty, so
-            ' this branch runs and both pickers start at today.
-            If rsLastDate.EOF = False Then
-                dtpFromDate.Value = Format(Now, "dd-MM-yyyy")
-                dtpToDate.Value = Format(Now, "dd-MM-yyyy")
+            ' An aggregate query without GROUP BY returns one row even when Voucher is empty; its
+            ' Max is then Null, and both pickers start at today.
+            If rsLastDate.EOF = True OrElse rsLastDate.Fields(0).Value Is nulval Then
+                dtpFromDate.Value = Today
+                dtpToDate.Value = Today
             Else
                 dtpFromDate.Value = IIf(rsLastDate.Fields(0).Value Is nulval, 0, rsLastDate.Fields(0).Value)
                 dtpToDate.Value = IIf(rsLastDate.Fields(0).Value Is nulval, 0, rsLastDate.Fields(0).Value)
@@ -278,7 +278,7 @@ Public Class frmFarmerSummary
         End If
         Lv1.Items.Clear()
         While rsAccount.EOF = False
-            NewObject = Lv1.Items.Add(rsAccount.Fields("PartyCode").Value)
+            NewObject = Lv1.Items.Add(rsAccount.Fields("PartyCode").Value & "")
             NewObject.SubItems.Add(rsAccount.Fields("AccountID").Value)
             NewObject.SubItems.Add(rsAccount.Fields("AccountName").Value & "")
             NewObject.SubItems.Add(rsAccount.Fields("mobile").Value & "")
@@ -392,6 +392,10 @@ Public Class frmFarmerSummary
         Exit Function
 ErrHandler:
         MsgBox("Error " & Err.Number & Chr(13) & " " & Err.Description, vbInformation, "")
+        On Error GoTo -1
+        On Error Resume Next
+        rsFat.Close()
+        rsAccount.Close()
     End Function
     Private Sub cmdOK_Click(sender As System.Object, e As System.EventArgs) Handles cmdOK.Click
         Lv1Load()
@@ -461,6 +465,8 @@ ErrHandler:
                 rs.Update(1)
             End If
         Next
+        rs.Close()
+        rsCom.Close()
         cnDAOPrinting.Execute("Update Path Set OT7='\FarmerSummary.rpt'")
         Threading.Thread.Sleep(400)
         Process.Start(Application.StartupPath + "\Print.exe")
@@ -509,6 +515,8 @@ ErrHandler:
                 rs.Update(1)
             End If
         Next
+        rs.Close()
+        rsCom.Close()
         cnDAOPrinting.Execute("Update Path Set OT7='\Reports\FarmerDetails.rpt'")
         Threading.Thread.Sleep(400)
         Process.Start(Application.StartupPath + "\Print.exe")
@@ -541,6 +549,8 @@ ErrHandler:
                 rs.Update(1)
             End If
         Next
+        rs.Close()
+        rsCom.Close()
         cnDAOPrinting.Execute("Update Path Set OT7='\Reports\Summary.rpt'")
         Threading.Thread.Sleep(400)
         Process.Start(Application.StartupPath + "\Print.exe")
@@ -591,11 +601,11 @@ ErrHandler:
         For i = 0 To Lv1.Items.Count - 1
             If Lv1.Items(i).Checked = True Then
                 frmFarmerPassBook.MdiParent = MDIParent1
-                frmCompanyMaster.Dock = DockStyle.Fill
+                frmFarmerPassBook.Dock = DockStyle.Fill
                 frmFarmerPassBook.Show()
                 frmFarmerPassBook.txtPartyCode.Text = Lv1.Items(i).Text
-                frmFarmerPassBook.dtpFromDate.Value = Format(dtpFromDate.Value, "dd-MM-yyyy")
-                frmFarmerPassBook.dtpToDate.Value = Format(dtpToDate.Value, "dd-MM-yyyy")
+                frmFarmerPassBook.dtpFromDate.Value = dtpFromDate.Value.Date
+                frmFarmerPassBook.dtpToDate.Value = dtpToDate.Value.Date
                 frmFarmerPassBook.GetPickAccountID()
                 frmFarmerPassBook.Lv1Load()
                 frmFarmerPassBook.chkDirectPrint.Checked = True
@@ -632,11 +642,11 @@ ErrHandler:
         For i = 0 To Lv1.Items.Count - 1
             If Lv1.Items(i).Checked = True Then
                 frmFarmerPassBook.MdiParent = MDIParent1
-                frmCompanyMaster.Dock = DockStyle.Fill
+                frmFarmerPassBook.Dock = DockStyle.Fill
                 frmFarmerPassBook.Show()
                 frmFarmerPassBook.txtPartyCode.Text = Lv1.Items(i).Text
-                frmFarmerPassBook.dtpFromDate.Value = Format(dtpFromDate.Value, "dd-MM-yyyy")
-                frmFarmerPassBook.dtpToDate.Value = Format(dtpToDate.Value, "dd-MM-yyyy")
+                frmFarmerPassBook.dtpFromDate.Value = dtpFromDate.Value.Date
+                frmFarmerPassBook.dtpToDate.Value = dtpToDate.Value.Date
                 frmFarmerPassBook.GetPickAccountID()
                 frmFarmerPassBook.Lv1Load()
                 frmFarmerPassBook.chkDirectPrint.Checked = True
@@ -653,7 +663,7 @@ ErrHandler:
 
     Private Sub cmdSendSMS_Click(sender As Object, e As EventArgs) Handles cmdSendSMS.Click
         For i As Integer = 0 To Lv1.Items.Count - 1
-            If Lv1.Items(i).Checked And Lv1.Items(i).SubItems(3).Text <> "" Then postdata(SMSAPIPart1 & SMSAPIPart2 & Lv1.Items(i).SubItems(3).Text & SMSAPIPart3 & txtMessage.Text, "")
+            If Lv1.Items(i).Checked And Lv1.Items(i).SubItems(3).Text <> "" Then postdata(SMSAPIPart1 & SMSAPIPart2 & Lv1.Items(i).SubItems(3).Text & SMSAPIPart3 & Uri.EscapeDataString(txtMessage.Text), "")
         Next
     End Sub
 End Class

@@ -131,7 +131,7 @@ Public Class frmHome
         Dim rsIndirectType As DAO.Recordset
         rsIndirectType = cnDAOPrinting.OpenRecordset("Select * From Path")
         If Not rsIndirectType.EOF Then
-            bkpDate = Format(rsIndirectType.Fields("OD1").Value, "dd-MM-yyyy")
+            bkpDate = CDate(rsIndirectType.Fields("OD1").Value).Date
             Dim difference As TimeSpan = dtNow - bkpDate
             GetBackupDays = difference.Days
             ' Kept as the raw field text. With no Path row it stays Nothing, and the status bar
@@ -338,7 +338,7 @@ Err1:   MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, vbInformati
         ' The view is reported through query string values with an empty POST body. The mobile
         ' parameter is filled from city, phone from address2 and cocity from address. An empty OT6
         ' or OT7 is sent as 0 through Val.
-        Str = "http://vendor.example/test/json.php?type=getwatchvideo&companyid=" & Val(COMPANY_ID) & "&keyno=" & Val(tmp_Keyno) & "&coname=" & tmpCompName & "&mobile=" & tmpCoCity & "&phone=" & tmpCoAddress2 & "&cocity=" & tmpCompAdd & "&coemail=" & tmpCompEmail & "&software=milkman&videoid=" & Val(lblVideoID.Text) & ""
+        Str = "http://vendor.example/test/json.php?type=getwatchvideo&companyid=" & Val(COMPANY_ID) & "&keyno=" & Val(tmp_Keyno) & "&coname=" & Uri.EscapeDataString(tmpCompName & "") & "&mobile=" & Uri.EscapeDataString(tmpCoCity & "") & "&phone=" & Uri.EscapeDataString(tmpCoAddress2 & "") & "&cocity=" & Uri.EscapeDataString(tmpCompAdd & "") & "&coemail=" & Uri.EscapeDataString(tmpCompEmail & "") & "&software=milkman&videoid=" & Val(lblVideoID.Text) & ""
         Dim strData As String
 
         ' build a suitable string to POST to the PHP file.

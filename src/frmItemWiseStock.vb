@@ -106,10 +106,10 @@ Public Class frmItemWiseStock
 
         With rs
 
-            If .RecordCount = 1 Then
+            If rs.Fields(0).Value Is nulldate Then
 
-                dtpFromDate.Value = Format(Now, "dd-MM-yyyy")
-                dtpToDate.Value = Format(Now, "dd-MM-yyyy")
+                dtpFromDate.Value = Today
+                dtpToDate.Value = Today
 
             Else
 
@@ -259,6 +259,9 @@ Public Class frmItemWiseStock
 ' On any error the list and totals keep whatever was filled before the failure.
 L0:
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, MsgBoxStyle.Information)
+        On Error GoTo -1
+        On Error Resume Next
+        rs.Close()
 
     End Sub
 
@@ -351,6 +354,9 @@ L0:
 
         Next
 
+        rsPrint.Close()
+        rsFirm.Close()
+
         ' The report path is stored before Print.exe is started.
         cnDAOPrinting.Execute("Update Path Set OT7='\Reports\ItemLedger.rpt'")
 
@@ -361,6 +367,10 @@ L0:
         Exit Sub
 L0:
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, MsgBoxStyle.Information)
+        On Error GoTo -1
+        On Error Resume Next
+        rsPrint.Close()
+        rsFirm.Close()
 
     End Sub
 

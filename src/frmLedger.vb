@@ -39,9 +39,9 @@ Public Class frmLedger
         LvAccount.Items.Clear()
         Do While Not rs.EOF
             lvi = LvAccount.Items.Add(rs.Fields("AccountID").Value)
-            lvi.SubItems.Add(rs.Fields("AccountName").Value)
-            lvi.SubItems.Add(rs.Fields("PartyCode").Value)
-            lvi.SubItems.Add(rs.Fields("mobile").Value)
+            lvi.SubItems.Add(rs.Fields("AccountName").Value & "")
+            lvi.SubItems.Add(rs.Fields("PartyCode").Value & "")
+            lvi.SubItems.Add(rs.Fields("mobile").Value & "")
             rs.MoveNext()
         Loop
         rs.Close()
@@ -90,15 +90,15 @@ Public Class frmLedger
         Do While Not rs.EOF
             ' The last Options row wins. These values are later written to the print rows as ON1
             ' and ON2.
-            txtON1.Text = IIf(rs.Fields("BillFooter4").Value = NULL, 0, rs.Fields("BillFooter4").Value)
-            txtON2.Text = IIf(rs.Fields("BillFooter2").Value = NULL, 0, rs.Fields("BillFooter2").Value)
+            txtON1.Text = IIf(IsDBNull(rs.Fields("BillFooter4").Value), 0, rs.Fields("BillFooter4").Value)
+            txtON2.Text = IIf(IsDBNull(rs.Fields("BillFooter2").Value), 0, rs.Fields("BillFooter2").Value)
             rs.MoveNext()
         Loop
         rs.Close()
     End Function
 
     ''' <summary>
-    ''' To date becomes today when the query returns exactly one row; otherwise it takes the latest
+    ''' To date becomes today when there is no transaction date; otherwise it takes the latest
     ''' transaction date.
     ''' </summary>
     Function maxdaterecord()
@@ -107,10 +107,10 @@ Public Class frmLedger
         Dim rs As DAO.Recordset
         rs = cnDao.OpenRecordset("Select Max(Date) From [Tran]")
         With rs
-            If rs.RecordCount = 1 Then
-                dtpToDate.Value = Format(Now, "dd-MM-yyyy")
+            If .Fields(0).Value Is dbNullValue Then
+                dtpToDate.Value = Today
             Else
-                Me.dtpToDate.Value = IIf(.Fields(0).Value = dbNullValue, 0, .Fields(0).Value)
+                Me.dtpToDate.Value = IIf(.Fields(0).Value Is dbNullValue, 0, .Fields(0).Value)
             End If
         End With
         rs.Close()
@@ -131,12 +131,12 @@ Public Class frmLedger
         If Not rs.EOF Then
             lblFarmerName.Text = rs.Fields("AccountName").Value
             txtAccountID.Text = rs.Fields("AccountID").Value
-            lblPrintName.Text = rs.Fields("PrintName").Value
-            lblMobile.Text = rs.Fields("mobile").Value
+            lblPrintName.Text = rs.Fields("PrintName").Value & ""
+            lblMobile.Text = rs.Fields("mobile").Value & ""
             txtPartyCode.Text = rs.Fields("PartyCode").Value
             dtpFromDate.Focus()
-            rs.Close()
         End If
+        rs.Close()
     End Function
 
     Private Sub txtPartyCode_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPartyCode.KeyDown
@@ -173,7 +173,7 @@ Public Class frmLedger
     ''' </summary>
     Private Sub LvAccount_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles LvAccount.KeyDown
         If e.KeyCode = Keys.Enter Then
-            If Val(LvAccount.Items.Count) > 0 Then
+            If LvAccount.SelectedItems.Count > 0 Then
                 txtAccountID.Text = Val(LvAccount.SelectedItems(0).SubItems(0).Text)
                 GetAccountID()
             End If
@@ -197,22 +197,23 @@ Public Class frmLedger
 
     ''' <summary>
     ''' Returns True only when no account matches; a match fills the labels and returns the default
-    ''' False. AND binds tighter than OR here, so the ON7 test limits only the exact party-code
-    ''' branch, while any name starting with the text matches.
+    ''' False. The ON7 test limits both the exact party-code and the name-prefix match, so an
+    ''' inactive account is not picked.
     ''' </summary>
     Private Function GetPickAccountName() As Boolean
         Dim rs As DAO.Recordset
-        rs = cnDao.OpenRecordset("Select * From Account Where (AccountName Like '" & Replace(txtPartyCode.Text, "'", "''") & "*' OR PartyCode Like '" & Replace(txtPartyCode.Text, "'", "''") & "' And (ON7 Is Null Or ON7=0))")
+        rs = cnDao.OpenRecordset("Select * From Account Where ((AccountName Like '" & Replace(txtPartyCode.Text, "'", "''") & "*' OR PartyCode Like '" & Replace(txtPartyCode.Text, "'", "''") & "') And (ON7 Is Null Or ON7=0))")
         If Not rs.EOF Then
             lblFarmerName.Text = rs.Fields("AccountName").Value
             txtAccountID.Text = rs.Fields("AccountID").Value
-            lblPrintName.Text = rs.Fields("PrintName").Value
-            lblMobile.Text = rs.Fields("mobile").Value
+            lblPrintName.Text = rs.Fields("PrintName").Value & ""
+            lblMobile.Text = rs.Fields("mobile").Value & ""
             txtPartyCode.Text = rs.Fields("PartyCode").Value
             fraLv.Visible = False
             dtpFromDate.Focus()
             rs.Close()
         Else
+            rs.Close()
             Return True
         End If
     End Function
@@ -279,6 +280,10 @@ Public Class frmLedger
         ' different order changes every Balance cell but not the final balance.
         rs = cnDao.OpenRecordset("Select * From Tran Where AccountID=" & Val(txtAccountID.Text) & " And Date BETWEEN #" & Format(dtpFromDate.Value, "dd-MMM-yy") & " # AND # " & Format(dtpToDate.Value, "dd-MMM-yy") & "#  Order By Date,VoucherID;")
         Lv1.Items.Clear()
+        If Not rs.EOF Then
+            rs.MoveLast()
+            rs.MoveFirst()
+        End If
         ProgressBar1.Maximum = rs.RecordCount
         Do While Not rs.EOF
             ' VoucherID goes into the hidden first column; delete and edit read it back from
@@ -388,7 +393,7 @@ Public Class frmLedger
     ''' </summary>
     Private Sub Lv1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Lv1.KeyDown
         If e.KeyCode = Keys.Delete Then
-            If Val(Lv1.Items.Count) > 0 Then
+            If Lv1.SelectedItems.Count > 0 Then
                 If MsgBox("Are you sure to delete this entry", vbQuestion + vbYesNo, "Confirm Delete") = vbYes Then
                     cnDao.Execute("Delete * From [Tran] Where [VoucherID]=" & Val(Lv1.SelectedItems(0).SubItems(0).Text) & "")
                     cnDao.Execute("Delete * From [Transaction1] Where [VoucherID]=" & Val(Lv1.SelectedItems(0).SubItems(0).Text) & "")
@@ -457,6 +462,8 @@ Public Class frmLedger
             rsP.Fields("ON2").Value = Val(txtON2.Text)
             rsP.Update(1, False)
         Next
+        rsP.Close()
+        rsC.Close()
         Threading.Thread.Sleep(400)
         Process.Start(Application.StartupPath & "\Print.exe")
         Exit Function
@@ -506,6 +513,8 @@ er:
             rsP.Fields("c6").Value = rsC.Fields("mobile").Value
             rsP.Update(1, False)
         Next
+        rsP.Close()
+        rsC.Close()
 
 
         rs = cnDAOPrinting.OpenRecordset("SELECT * FROM Printing")
@@ -515,6 +524,7 @@ er:
         Report.DiscardSavedData()
         ' Prints one copy with no prompt.
         Report.PrintOut(False, 1)
+        rs.Close()
         Exit Function
 er:
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, MsgBoxStyle.Information, "")

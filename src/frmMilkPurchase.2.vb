@@ -111,7 +111,7 @@ Partial Public Class frmMilkPurchase
         lastdate = Format(Now, "dd-MM-yyyy")
         ' If today lies outside the financial-year range, the error is swallowed and the picker
         ' keeps its earlier value.
-        dtpDate.Value = lastdate
+        dtpDate.Value = Now.Date
         CurTime = Now.Hour
         ' Hours 0 to 11 select shift index 0, and noon onward selects index 1.
         If Now.Hour < 12 Then CurTime = "AM" Else CurTime = "PM"
@@ -324,9 +324,9 @@ Partial Public Class frmMilkPurchase
             With LvAccount
                 Dim LI As ListViewItem
                 LI = .Items.Add(rsAccount.Fields("AccountID").Value)
-                LI.SubItems.Add(rsAccount.Fields("AccountName").Value)
-                LI.SubItems.Add(rsAccount.Fields("PartyCode").Value)
-                LI.SubItems.Add(rsAccount.Fields("mobile").Value)
+                LI.SubItems.Add(rsAccount.Fields("AccountName").Value & "")
+                LI.SubItems.Add(rsAccount.Fields("PartyCode").Value & "")
+                LI.SubItems.Add(rsAccount.Fields("mobile").Value & "")
             End With
             rsAccount.MoveNext()
         Loop

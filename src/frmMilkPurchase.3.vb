@@ -163,22 +163,23 @@ Partial Public Class frmMilkPurchase
     End Sub
     Private Function GetPickAccountName() As Boolean
         Dim rsV As DAO.Recordset
-        ' And binds tighter than Or, so the ON7 filter applies only to the PartyCode match. A name
+        ' The ON7 filter applies to both the name match and the PartyCode match. A name
         ' match uses Jet's * wildcard as a prefix search. The party code must match as typed, and
         ' the first matching row wins.
-        rsV = cnDao.OpenRecordset("Select * From Account Where (AccountName Like '" & txtPartyCode.Text.Replace("'", "''") & "*' OR PartyCode Like '" & txtPartyCode.Text.Replace("'", "''") & "' And (ON7 Is Null Or ON7=0))")
+        rsV = cnDao.OpenRecordset("Select * From Account Where ((AccountName Like '" & txtPartyCode.Text.Replace("'", "''") & "*' OR PartyCode Like '" & txtPartyCode.Text.Replace("'", "''") & "') And (ON7 Is Null Or ON7=0))")
         ' On a match the function returns its default False. True means no account was found.
         If Not rsV.EOF Then
-            lblFarmerName.Text = rsV.Fields("AccountName").Value
+            lblFarmerName.Text = rsV.Fields("AccountName").Value & ""
             txtAccountID.Text = rsV.Fields("AccountID").Value
-            lblPrintName.Text = rsV.Fields("PrintName").Value
-            lblMobile.Text = rsV.Fields("mobile").Value
-            txtPartyCode.Text = rsV.Fields("PartyCode").Value
+            lblPrintName.Text = rsV.Fields("PrintName").Value & ""
+            lblMobile.Text = rsV.Fields("mobile").Value & ""
+            txtPartyCode.Text = rsV.Fields("PartyCode").Value & ""
             fraLv.Visible = False
             txtQty.Focus()
             rsV.Close()
 
         Else
+            rsV.Close()
             Return True
         End If
     End Function
@@ -199,6 +200,7 @@ Partial Public Class frmMilkPurchase
         If Not rs.EOF Then
             lblMsg.Visible = True
             If MsgBox("This Farmer's Milk Purchase entry has been already punched" + Chr(13) + "Do you want to save Entry.....", vbQuestion + vbYesNo, "") = MsgBoxResult.No Then
+                rs.Close()
                 Return False
             End If
         Else
@@ -344,7 +346,7 @@ Partial Public Class frmMilkPurchase
         Dim rs As DAO.Recordset
         rs = cnDao.OpenRecordset("Select * From Options")
         While rs.EOF = False
-            If rs.Fields("OT15").Value = "FAT/SNF" Then
+            If rs.Fields("OT15").Value & "" = "FAT/SNF" Then
                 txtSNFPercentage.Visible = True
                 txtCLRPercentage.Visible = False
                 lblSNF.Text = "S.N.F [%]"
@@ -408,6 +410,7 @@ Partial Public Class frmMilkPurchase
         Exit Function
 Err:
         MsgBox("Error " & Err.Number & Chr(13) & " " & Err.Description, MsgBoxStyle.Information, "")
+        If Not rs Is Nothing Then rs.Close()
 
     End Function
 

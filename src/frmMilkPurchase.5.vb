@@ -72,12 +72,18 @@ Partial Public Class frmMilkPurchase
         On Error Resume Next
         ' The averages are weighted by quantity: total kg / total quantity x 100. For example, 6.5
         ' kg fat over 100 gives 6.50.
-        txtAvgFat.Text = Format(Val(txtTotalFatKG.Text) / Val(txtTotalQty.Text) * 100, "0.00")
+        If Val(txtTotalQty.Text) <> 0 Then
+            txtAvgFat.Text = Format(Val(txtTotalFatKG.Text) / Val(txtTotalQty.Text) * 100, "0.00")
 
-        txtAvgSNF.Text = Format(Val(txtTotalSNFKg.Text) / Val(txtTotalQty.Text) * 100, "0.00")
+            txtAvgSNF.Text = Format(Val(txtTotalSNFKg.Text) / Val(txtTotalQty.Text) * 100, "0.00")
+        Else
+            txtAvgFat.Text = 0
+            txtAvgSNF.Text = 0
+        End If
         Err.Clear()
         Exit Function
 ErrHandle:
+        If Not rs1 Is Nothing Then rs1.Close()
         MsgBox("Error " & Err.Number & Chr(13) & " " & Err.Description, MsgBoxStyle.Information, "")
         Exit Function
     End Function
@@ -92,11 +98,10 @@ ErrHandle:
     Function CalculateFATSNF()
         If GetCalculateSNFToCLR = "Y" Then
             If cboMilkType.SelectedIndex = 0 Then
-                ' This branch takes txtSNFPercentage as its input and overwrites it, so every call
-                ' starts from the previous result.
-                txtSNFPercentage.Text = Format(Val(Val(txtFatPercentage.Text) * 0.2#) + Val(Val(txtSNFPercentage.Text) / 4# + Val(GetSNFAddBuffalo)), "0.0")
+                ' SNF = fat x 0.2 + CLR / 4 + addition, as the option "Calculate S.N.F. From C.L.R." says.
+                txtSNFPercentage.Text = Format(Val(Val(txtFatPercentage.Text) * 0.2#) + Val(Val(txtCLRPercentage.Text) / 4# + Val(GetSNFAddBuffalo)), "0.0")
             Else
-                txtSNFPercentage.Text = Format(Val(Val(txtFatPercentage.Text) * 0.2#) + Val(Val(txtSNFPercentage.Text) / 4# + Val(GetSNFAddCow)), "0.0")
+                txtSNFPercentage.Text = Format(Val(Val(txtFatPercentage.Text) * 0.2#) + Val(Val(txtCLRPercentage.Text) / 4# + Val(GetSNFAddCow)), "0.0")
             End If
         ElseIf GetInputMethod = "FAT/CLR" Then
             If cboMilkType.SelectedIndex = 0 Then

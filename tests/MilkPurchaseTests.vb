@@ -232,4 +232,12 @@ Public Class MilkPurchaseTests
         Entry("R1", "10", Fat, SNF, Type, Rate)
         Assert.Equal(MilkRate & " " & Amount, F.txtMilkRate.Text & " " & F.txtSubtotal.Text)
     End Sub
+
+    ' Options OT6: the SNF is worked out from the CLR keyed in (fat x 0.2 + CLR / 4 + addition).
+    <Fact>
+    Public Sub SnfIsWorkedOutFromTheClr()
+        Open("OT15='FAT/CLR', OT6='Y'")
+        Entry("R1", "10", "4", "28", 1)
+        Assert.Equal("28 7.8 35 350.00", String.Join(" ", F.txtCLRPercentage.Text, F.txtSNFPercentage.Text, F.txtMilkRate.Text, F.txtSubtotal.Text))
+    End Sub
 End Class

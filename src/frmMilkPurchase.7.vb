@@ -98,8 +98,11 @@ Partial Public Class frmMilkPurchase
             rswa.Fields("msg").Value = TotalMsg
             rswa.Update()
             rswa.Close()
+            dbWhatsapp.Close()
             System.Threading.Thread.Sleep(1000)
             Process.Start(Application.StartupPath & "\wa\wa.exe")
+        Else
+            dbWhatsapp.Close()
         End If
     End Function
 

@@ -167,10 +167,9 @@ Err:
     End Function
     Function maxdaterecord()
         On Error Resume Next
-        ' Formatting drops the time part. The string is converted back to a Date when it is
-        ' assigned.
-        Me.dtpFromDate.Value = Format(Now, "dd-MM-yyyy")
-        Me.dtpToDate.Value = Format(Now, "dd-MM-yyyy")
+        ' Taking the Date part drops the time part.
+        Me.dtpFromDate.Value = Now.Date
+        Me.dtpToDate.Value = Now.Date
     End Function
     Private Function isEven(ByVal numToCheck As Integer) As Boolean
         '1 is the same as 00000001 (in bits)
@@ -245,6 +244,7 @@ Err:
             rs.MoveNext()
         Loop
         rs.Close()
+        rs = Nothing
         SetAlternateColor(Lv1, Color.White, Color.AliceBlue)
         txtQty.Text = 0 : txtV1.Text = 0 : txtV2.Text = 0 : txtV3.Text = 0 : txtV4.Text = 0 : txtSubtotal.Text = 0
         ' Sub-items: 7 Qty, 9 Fat Kg, 12 SNF Kg, 16 Net Amt.
@@ -260,6 +260,7 @@ Err:
         End If
         Exit Function
 ErrorHandler:
+        If Not rs Is Nothing Then rs.Close()
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, vbInformation, "")
     End Function
 End Class

@@ -127,7 +127,7 @@ Public Class frmMilkRates
 
     End Sub
 
-    Private Sub cboMilkType_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboMilkType.Click
+    Private Sub cboMilkType_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboMilkType.SelectionChangeCommitted
         FillGridMilkType()
 
     End Sub
@@ -255,10 +255,10 @@ PROC_ERR:
         If OpenFileDialog1.FileName <> "" Then txtPath.Text = OpenFileDialog1.FileName
     End Sub
     Private Sub cmdImportData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImportData.Click
-        Dim xlObj As Object
+        Dim xlObj As Object = Nothing, xlApp As Object = Nothing
         Try
 
-            Dim xlApp As Object, xlSheet As Object
+            Dim xlSheet As Object
             xlApp = CreateObject("Excel.Application")
 
             xlObj = xlApp.Workbooks.Open(txtPath.Text)
@@ -303,7 +303,9 @@ PROC_ERR:
             MsgBox("Records sucessfully fetched")
             Me.fraImport.Visible = False
         Catch ex As Exception
-            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            If Not xlObj Is Nothing Then xlObj.Close(False)
+            If Not xlApp Is Nothing Then xlApp.Quit()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 

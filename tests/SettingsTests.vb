@@ -22,11 +22,11 @@ Public Class SettingsTests
         Answer()
         For Each t In {1, 0}
             f.cboMilkType.SelectedIndex = t
-            Raise(f.cboMilkType, "OnClick")
+            Raise(f.cboMilkType, "OnSelectionChangeCommitted")
         Next
         Assert.Equal("33.50", f.Grid.Rows(1).Cells(2).Value)
         f.cboMilkType.SelectedIndex = 1
-        Raise(f.cboMilkType, "OnClick")
+        Raise(f.cboMilkType, "OnSelectionChangeCommitted")
         Assert.Equal("12 21 8.00 3.00", String.Join(" ", f.Grid.ColumnCount, f.Grid.RowCount, f.Grid.Columns(1).Name, f.Grid.Rows(0).Cells(0).Value))
         Assert.Empty(Said)
         f.Close()

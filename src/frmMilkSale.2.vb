@@ -113,7 +113,7 @@ Partial Public Class frmMilkSale
 
         ' This must run after datepickaa. If today lies outside the financial-year range, setting
         ' it throws, the error is skipped, and the picker keeps its old date.
-        dtpdate.Value = Format(Now, "dd-MM-yyyy")
+        dtpdate.Value = Now.Date
         Dim Tt As String
         Dim DateAndTime As Date = Now
         ' The shift follows the clock: 11:59 selects index 0, and 12:00 onward selects index 1.
@@ -213,7 +213,7 @@ Partial Public Class frmMilkSale
 	
 	Private Sub LvAccount_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles LvAccount.KeyDown
 		If e.KeyCode = System.Windows.Forms.Keys.Enter Then
-			If Val(LvAccount.Items.Count) > 0 Then
+			If Val(LvAccount.SelectedItems.Count) > 0 Then
 				txtAccountID.Text = Val(LvAccount.SelectedItems(0).SubItems(0).Text)
 				Call GetAccountID()
 				Call GetFarmerBalance()
@@ -254,10 +254,10 @@ Partial Public Class frmMilkSale
 		LvAccount.Items.Clear()
 		Do While Rs.EOF = False
 			' The item text is AccountID, which LvAccount_KeyDown reads back as SubItems(0).
-			Lv = LvAccount.Items.Add(Rs.Fields("AccountID").Value)
-			Lv.SubItems.Add(Rs.Fields("AccountName").Value)
-			Lv.SubItems.Add(Rs.Fields("PartyCode").Value)
-			Lv.SubItems.Add(Rs.Fields("mobile").Value)
+			Lv = LvAccount.Items.Add(Rs.Fields("AccountID").Value & "")
+			Lv.SubItems.Add(Rs.Fields("AccountName").Value & "")
+			Lv.SubItems.Add(Rs.Fields("PartyCode").Value & "")
+			Lv.SubItems.Add(Rs.Fields("mobile").Value & "")
 			Rs.MoveNext()
 		Loop
 		Rs.Close()

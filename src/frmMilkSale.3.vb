@@ -17,15 +17,15 @@ Partial Public Class frmMilkSale
         ' Quotes are doubled so a code containing an apostrophe stays inside the literal. The
         ' trailing * is the Access wildcard, so any account name starting with the typed text
         ' matches. Only the first returned row is used.
-        RsPickAccountName = cnDao.OpenRecordset("Select * From Account Where (AccountName Like '" & Replace(txtPartyCode.Text, "'", "''") & "*' OR PartyCode Like '" & Replace(txtPartyCode.Text, "'", "''") & "' And (ON7 Is Null Or ON7=0))", Missing.Value, Missing.Value, Missing.Value)
+        RsPickAccountName = cnDao.OpenRecordset("Select * From Account Where ((AccountName Like '" & Replace(txtPartyCode.Text, "'", "''") & "*' OR PartyCode Like '" & Replace(txtPartyCode.Text, "'", "''") & "') And (ON7 Is Null Or ON7=0))", Missing.Value, Missing.Value, Missing.Value)
         If RsPickAccountName.EOF = False Then
-            lblFarmerName.Text = RsPickAccountName.Fields("AccountName").Value
+            lblFarmerName.Text = RsPickAccountName.Fields("AccountName").Value & ""
             txtAccountID.Text = RsPickAccountName.Fields("AccountID").Value
-            lblPrintName.Text = RsPickAccountName.Fields("PrintName").Value
-            lblMobile.Text = RsPickAccountName.Fields("mobile").Value
+            lblPrintName.Text = RsPickAccountName.Fields("PrintName").Value & ""
+            lblMobile.Text = RsPickAccountName.Fields("mobile").Value & ""
             ' The typed text is replaced with the stored party code, so a name prefix typed here
             ' turns into the real code before the duplicate check and the save.
-            txtPartyCode.Text = RsPickAccountName.Fields("PartyCode").Value
+            txtPartyCode.Text = RsPickAccountName.Fields("PartyCode").Value & ""
             GetAccountWiseRate()
             fraLv.Visible = False
             txtQty.Focus()
@@ -34,6 +34,7 @@ Partial Public Class frmMilkSale
             ' Returns True only when no account matched. When a party is found, the function
             ' returns False (the default) after filling the labels.
             GetPickAccountName = True
+            RsPickAccountName.Close()
         End If
     End Function
     ''' <summary>
@@ -52,6 +53,7 @@ Partial Public Class frmMilkSale
         Else
             lblMsg.Visible = False
             GetAlreadyPunched = True
+            RsAlready.Close()
         End If
     End Function
     ''' <summary>
@@ -172,7 +174,7 @@ Partial Public Class frmMilkSale
             ' Only "FAT/SNF" shows the SNF box. Every other method, including plain "FAT", shows
             ' the CLR box instead. This overwrites the lblSNF caption set by GetlblUnicode, so
             ' whichever runs later decides it.
-            If Rs.Fields("OT15").Value = "FAT/SNF" Then
+            If Rs.Fields("OT15").Value & "" = "FAT/SNF" Then
                 txtSNFPercentage.Visible = True
                 txtCLRPercentage.Visible = False
                 lblSNF.Text = "S.N.F [%]"
@@ -366,6 +368,9 @@ Partial Public Class frmMilkSale
                     Report.DiscardSavedData()
 
                     Me.Report.PrintOut(False, 1)
+                    RsPrint.Close()
+                    Report = Nothing
+                    Crystal = Nothing
                 End If
             Else
                 If MsgBox("Do you wish to print Slip", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Slip Print") = MsgBoxResult.Yes Then

@@ -76,7 +76,7 @@ Partial Public Class frmMilkSale
         End If
     End Function
     Function GetCowFormulaSet16()
-        If Val(GetAccountBMRate) = 0 Then
+        If Val(GetAccountCMRate) = 0 Then
             txtMilkRate.Text = Format(Val(GetCowFixRate), "0.00")
             txtFatRate.Text = Format(Val(GetCowMilkFatRate), "0.00")
             txtSNFRate.Text = Format(Val(GetCowMilkSNFRate), "0.00")
@@ -85,7 +85,7 @@ Partial Public Class frmMilkSale
             txtMilkRate.Text = Format(Val(txtSNFAmt.Text) + Val(txtFatAmt.Text), "0.000")
             txtSubtotal.Text = Format(Val(txtMilkRate.Text) * Val(txtQty.Text), "0.00")
         Else
-            If GetAccountBMRateType = "Fat" Then
+            If GetAccountCowRateType = "Fat" Then
                 txtSubtotal.Text = Format(Val(Val(txtQty.Text) * Val(txtFatPercentage.Text)) * Val(txtMilkRate.Text), "0.00")
             Else
                 txtSubtotal.Text = Format(Val(txtQty.Text) * Val(txtMilkRate.Text), "0.00")
@@ -112,7 +112,7 @@ Partial Public Class frmMilkSale
     End Function
 
     Function GetCowFormulaSet1()
-        If Val(GetAccountBMRate) = 0 Then
+        If Val(GetAccountCMRate) = 0 Then
             txtMilkRate.Text = Format(Val(GetCowFixRate), "0.00")
             txtFatRate.Text = Format(Val(Val(Val(txtMilkRate.Text) * 60 / 6.5) / 100), "0.00")
             txtSNFRate.Text = Format(Val(Val(Val(txtMilkRate.Text) * 40 / 8.5) / 100), "0.00")
@@ -121,7 +121,7 @@ Partial Public Class frmMilkSale
             txtSubtotal.Text = Format(Val(txtSNFAmt.Text) + Val(txtFatAmt.Text), "0.00")
 
         Else
-            If GetAccountBMRateType = "Fat" Then
+            If GetAccountCowRateType = "Fat" Then
                 txtSubtotal.Text = Format(Val(Val(txtQty.Text) * Val(txtFatPercentage.Text)) * Val(txtMilkRate.Text), "0.00")
             Else
                 txtSubtotal.Text = Format(Val(txtQty.Text) * Val(txtMilkRate.Text), "0.00")
@@ -240,7 +240,7 @@ Partial Public Class frmMilkSale
             GetPartyMobileNo = lblMobile.Text
         End If
 
-        Dim myurl As String = SMSAPIPart1 & SMSAPIPart2 & GetPartyMobileNo & SMSAPIPart3 & GetSendMessage
+        Dim myurl As String = SMSAPIPart1 & SMSAPIPart2 & GetPartyMobileNo & SMSAPIPart3 & Uri.EscapeDataString(GetSendMessage & "")
         Dim poststring As String = postdata(myurl, "")
 
         Return Nothing

@@ -9,7 +9,7 @@ Partial Public Class frmMilkSale
         On Error Resume Next
         Dim CurRs As DAO.Recordset
         ' Group By gives one row per date and shift pair, and only the first row returned is used.
-        CurRs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Milk Sale') And Date >#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift")
+        CurRs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Milk Sale') And Date >#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift Order By Date")
         If Not CurRs.EOF Then
             dtpDate.Value = Format(CurRs.Fields("Date").Value, "dd-MMM-yy")
             cboShift.Text = CurRs.Fields("Shift").Value & ""
@@ -19,6 +19,7 @@ Partial Public Class frmMilkSale
     End Sub
 
     Private Sub cmdPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrev.Click
+        On Error Resume Next
         Dim CurRs As DAO.Recordset
         ' Descending order makes the first row the nearest earlier date. Within that date, the
         ' shift taken is whichever row the engine returns first.
@@ -159,10 +160,13 @@ Partial Public Class frmMilkSale
             CurWaRs.Fields("msg").Value = GetWhatsAppDefineMsg
             CurWaRs.Update()
             CurWaRs.Close()
+            CurWhatsAppDatabaseName.Close()
 
             System.Threading.Thread.Sleep(1000)
 
             Process.Start(Application.StartupPath & "\wa\" & "wa.exe")
+        Else
+            CurWhatsAppDatabaseName.Close()
         End If
 
     End Function

@@ -191,9 +191,9 @@ Public Class frmMilkSaleRegister
         rs = cnDao.OpenRecordset("Select Max(Date) From [Voucher] Where TransactionType In ('Milk Sale')")
 
         With rs
-            If .RecordCount = 1 Then
-                dtpFromDate.Value = Format(Now, "dd-MM-yyyy")
-                dtpToDate.Value = Format(Now, "dd-MM-yyyy")
+            If .Fields(0).Value Is aa Then
+                dtpFromDate.Value = Today
+                dtpToDate.Value = Today
             Else
                 dtpFromDate.Value = IIf(.Fields(0).Value Is aa, 0, .Fields(0).Value)
                 dtpToDate.Value = IIf(.Fields(0).Value Is aa, 0, .Fields(0).Value)
@@ -285,6 +285,7 @@ Public Class frmMilkSaleRegister
         rs = cnDao.OpenRecordset("Select * From Transaction1 Where TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And " & x1 & " And " & x2 & " And " & x3 & " And " & x4 & " And " & x5 & " Order By Date,Shift Desc")
 
         Lv1.Items.Clear()
+        If Not rs.EOF Then rs.MoveLast() : rs.MoveFirst()
         ProgressBar1.Maximum = rs.RecordCount
         Do While Not rs.EOF
 
@@ -294,14 +295,14 @@ Public Class frmMilkSaleRegister
             lvItem.SubItems.Add(Format(rs.Fields("Date").Value, "dd-MM-yyyy"))
             lvItem.SubItems.Add(rs.Fields("VchNo").Value)
             ' Only the first letter of the shift is shown, e.g. "Morning" becomes "M".
-            lvItem.SubItems.Add(Mid(rs.Fields("Shift").Value, 1, 1))
+            lvItem.SubItems.Add(Mid(rs.Fields("Shift").Value & "", 1, 1))
             ' Any value other than "Buffalo", including null, is shown as CM.
             If rs.Fields("MilkType").Value = "Buffalo" Then
                 lvItem.SubItems.Add("BM")
             Else
                 lvItem.SubItems.Add("CM")
             End If
-            lvItem.SubItems.Add(rs.Fields("PartyCode").Value)
+            lvItem.SubItems.Add("" & rs.Fields("PartyCode").Value & "")
             lvItem.SubItems.Add(rs.Fields("AccountName").Value)
             lvItem.SubItems.Add(Format(IIf(rs.Fields("Qty").Value Is aa, 0, rs.Fields("Qty").Value), "0.00"))
             lvItem.SubItems.Add(Format(IIf(rs.Fields("FatPercentage").Value Is aa, 0, rs.Fields("FatPercentage").Value), "0.00"))
@@ -318,6 +319,7 @@ Public Class frmMilkSaleRegister
         Loop
 
         rs.Close()
+        rs = Nothing
         ProgressBar1.Visible = False
         Dim i1 As Integer
 
@@ -356,6 +358,7 @@ Public Class frmMilkSaleRegister
 
         Exit Function
 ErrorHandler:
+        If Not rs Is Nothing Then rs.Close()
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, vbInformation, "")
 
     End Function
@@ -413,7 +416,7 @@ ErrorHandler:
             If Lv1.Items(i).Checked = True Then
                 Qd.Parameters("pID").Value = Val(Lv1.Items(i).Text)
                 Rs = Qd.OpenRecordset()
-                If Rs.EOF = False Then postdata(SMSAPIPart1 & SMSAPIPart2 & Rs.Fields("mobile").Value & SMSAPIPart3 & txtMessage.Text, "")
+                If Rs.EOF = False Then postdata(SMSAPIPart1 & SMSAPIPart2 & Rs.Fields("mobile").Value & SMSAPIPart3 & Uri.EscapeDataString(txtMessage.Text), "")
                 Rs.Close()
             End If
         Next i
@@ -552,6 +555,8 @@ ErrorHandler:
             Rs.Fields("c6").Value = Rs1.Fields("mobile").Value
             Rs.Update()
         Next
+        Rs.Close()
+        Rs1.Close()
 
         ' Print.exe is started only after the report path is stored in Path.OT7.
         cnDAOPrinting.Execute("Update Path Set OT7='\Reports\MilkPurchaseRegisterDetail.rpt'")

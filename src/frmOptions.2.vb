@@ -12,6 +12,7 @@ Partial Public Class frmOptions
         ' detects a null column.
         Dim nullDBvar As System.DBNull = System.DBNull.Value
         rsOption = cnDao.OpenRecordset("Select * From Options")
+        Try
         ' Each row overwrites the controls set by the one before it, so when the table holds
         ' several rows the form shows the last one. If the table is empty, the controls keep their
         ' designer values.
@@ -97,12 +98,12 @@ Partial Public Class frmOptions
             End If
 
 
-            ' These five columns are assigned without the null guard used elsewhere.
-            Me.cboComPortWeight.Text = rsOption.Fields("OT21").Value
-            Me.cboMilkFatMachine.Text = rsOption.Fields("OT24").Value
-            Me.cboOT10.Text = rsOption.Fields("OT10").Value
-            Me.cboOT7.Text = rsOption.Fields("OT7").Value
-            Me.cboInputMethod.Text = rsOption.Fields("OT15").Value
+            ' These five columns use the same null guard as the text fields below.
+            Me.cboComPortWeight.Text = rsOption.Fields("OT21").Value & ""
+            Me.cboMilkFatMachine.Text = rsOption.Fields("OT24").Value & ""
+            Me.cboOT10.Text = rsOption.Fields("OT10").Value & ""
+            Me.cboOT7.Text = rsOption.Fields("OT7").Value & ""
+            Me.cboInputMethod.Text = rsOption.Fields("OT15").Value & ""
             ' Appending "" turns a null field into an empty string before it reaches the control.
             Me.txtPurchaseSNF.Text = rsOption.Fields("OT22").Value & ""
             Me.txtSaleSNF.Text = rsOption.Fields("OT23").Value & ""
@@ -184,7 +185,9 @@ Partial Public Class frmOptions
 
             rsOption.MoveNext()
         End While
+        Finally
         rsOption.Close()
+        End Try
     End Function
 
     ''' <summary>

@@ -24,9 +24,13 @@ Partial Public Class frmOptions
 
 
     ''' <summary>
-    ''' The label is updated only when a key is released in the combo box, so choosing an item with
-    ''' the mouse does not change it.
+    ''' The label is updated when a key is released in the combo box or when the selected item
+    ''' changes, including a choice made with the mouse.
     ''' </summary>
+    Private Sub cboInputMethod_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboInputMethod.SelectedIndexChanged
+        cboInputMethod_KeyUp(sender, Nothing)
+    End Sub
+
     Private Sub cboInputMethod_KeyUp(sender As Object, e As KeyEventArgs) Handles cboInputMethod.KeyUp
         ' The comparison is exact and case-sensitive: only the text "FAT/SNF" shows SNF, and any
         ' other text, including an empty box, shows CLR.

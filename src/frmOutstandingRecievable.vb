@@ -104,8 +104,8 @@ Public Class frmOutstandingRecievable
         Dim rs As DAO.Recordset
         rs = cnDao.OpenRecordset("Select Max(Date) From [Voucher] Where TransactionType In ('Milk Purchase')")
         With rs
-            If rs.RecordCount = 1 Then
-                dtpDate.Value = Format(Now, "dd-MM-yyyy")
+            If rs.Fields(0).Value Is NullValue Then
+                dtpDate.Value = Today
             Else
                 dtpDate.Value = IIf(rs.Fields(0).Value Is NullValue, 0, rs.Fields(0).Value)
             End If
@@ -290,6 +290,8 @@ Public Class frmOutstandingRecievable
                 rsLogic.Update()
             End If
         Next
+        rsLogic.Close()
+        rsCompany.Close()
 
         ' OT7 in Path names the report file Print.exe uses. It must be written before Print.exe is
         ' started.
@@ -332,6 +334,8 @@ Public Class frmOutstandingRecievable
                 rsLogic.Update()
             End If
         Next
+        rsLogic.Close()
+        rsCompany.Close()
         ' Same data as the balance report; only the report file in OT7 differs.
         cnDAOPrinting.Execute("Update Path Set OT7='\Reports\Balances.rpt'")
         Process.Start(Application.StartupPath & "\Print.exe")
@@ -390,7 +394,7 @@ Public Class frmOutstandingRecievable
 
     Private Sub cmdSendSMS_Click(sender As Object, e As EventArgs) Handles cmdSendSMS.Click
         For i As Integer = 0 To Lv1.Items.Count - 1
-            If Lv1.Items(i).Checked And Lv1.Items(i).SubItems(3).Text <> "" Then postdata(SMSAPIPart1 & SMSAPIPart2 & Lv1.Items(i).SubItems(3).Text & SMSAPIPart3 & txtMessage.Text, "")
+            If Lv1.Items(i).Checked And Lv1.Items(i).SubItems(3).Text <> "" Then postdata(SMSAPIPart1 & SMSAPIPart2 & Lv1.Items(i).SubItems(3).Text & SMSAPIPart3 & Uri.EscapeDataString(txtMessage.Text), "")
         Next
     End Sub
 End Class

@@ -133,9 +133,9 @@ Public Class frmPaymentRegister
         Dim Mrs As DAO.Recordset
         Mrs = cnDao.OpenRecordset("Select Max(Date) From [Voucher] Where TransactionType In ('Milk Purchase')")
         With Mrs
-            If Mrs.RecordCount = 1 Then
-                Me.dtpFromDate.Value = Format(Now, "dd-MM-yyyy")
-                Me.dtpToDate.Value = Format(Now, "dd-MM-yyyy")
+            If .Fields(0).Value Is tnull Then
+                Me.dtpFromDate.Value = Today
+                Me.dtpToDate.Value = Today
             Else
                 Me.dtpFromDate.Value = IIf(.Fields(0).Value Is tnull, 0, .Fields(0).Value)
                 Me.dtpToDate.Value = IIf(.Fields(0).Value Is tnull, 0, .Fields(0).Value)
@@ -189,7 +189,7 @@ Public Class frmPaymentRegister
             ' delete read it back from there.
             ListX = Lv1.Items.Add(rs.Fields("VoucherID").Value): ListX.SubItems.Add(Format(rs.Fields("Date").Value, "dd-MM-yyyy"))
             md = cnDao.OpenRecordset("Select * From Account Where AccountID=" & rs.Fields("AccountID").Value & "")
-            If md.EOF = False Then ListX.SubItems.Add(md.Fields("PartyCode").Value)
+            If md.EOF = False Then ListX.SubItems.Add(md.Fields("PartyCode").Value & "") Else ListX.SubItems.Add("")
             md.Close()
             ListX.SubItems.Add(rs.Fields("AccountName").Value & "")
             md = cnDao.OpenRecordset("Select * From Tran Where VoucherID=" & rs.Fields("VoucherID").Value & "")
@@ -197,6 +197,9 @@ Public Class frmPaymentRegister
             If md.EOF = False Then
                 ListX.SubItems.Add(md.Fields("ShortNarration").Value & "")
                 ListX.SubItems.Add(Format(IIf(md.Fields("Amount").Value Is tnull, 0, md.Fields("Amount").Value), "0.00"))
+            Else
+                ListX.SubItems.Add("")
+                ListX.SubItems.Add(Format(0, "0.00"))
             End If
             md.Close()
             rs.MoveNext()
@@ -221,6 +224,10 @@ Public Class frmPaymentRegister
 Exit Function
 SecondLable:
     MsgBox("Error" & " " & Err.Number & vbCr & " " & Err.Description, MsgBoxStyle.Information)
+    On Error GoTo -1
+    On Error Resume Next
+    md.Close()
+    rs.Close()
 
 
 
@@ -290,6 +297,8 @@ SecondLable:
             mrs.Fields("c6").Value = ms.Fields("mobile")
             mrs.Update()
         Next
+        mrs.Close()
+        ms.Close()
 
         ' The pause and launch come only after every row has been written.
         System.Threading.Thread.Sleep(1000)

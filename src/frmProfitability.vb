@@ -442,9 +442,9 @@ Public Class frmProfitability
 
     Function maxdaterecord()
         Try
-            ' Formatting and parsing again drops the time of day, leaving midnight today.
-            dtpFromDate.Value = CDate(Format(Now, "dd-MM-yyyy"))
-            dtpToDate.Value = CDate(Format(Now, "dd-MM-yyyy"))
+            ' Taking the date part drops the time of day, leaving midnight today.
+            dtpFromDate.Value = Now.Date
+            dtpToDate.Value = Now.Date
         Catch ex As Exception
 
         End Try
@@ -535,6 +535,8 @@ Public Class frmProfitability
             RsPrinting.Fields("c6").Value = RsCompany.Fields("mobile")
             RsPrinting.Update()
         Next
+        RsPrinting.Close()
+        RsCompany.Close()
         ' OT7 names the report file the print program opens, given relative to its own folder with
         ' a leading backslash.
         cnDAOPrinting.Execute("Update Path Set OT7='\Profitability.rpt'")

@@ -140,6 +140,11 @@ Public Class frmPurchase
             MsgBox("Enter Party Code", MsgBoxStyle.Information, "")
             Exit Sub
         End If
+        If cmdSave.Text = "&Save" AndAlso GetPickAccountName() = True Then
+            MsgBox("Enter Party Code", MsgBoxStyle.Information, "")
+            txtPartyCode.Focus()
+            Exit Sub
+        End If
 
         If cboItemName.Text = "" Then
             MsgBox("Fill Up Item", MsgBoxStyle.Information, "")
@@ -271,6 +276,9 @@ Public Class frmPurchase
                     Report = Crystal.OpenReport(Application.StartupPath & "\PurchaseSlip.rpt")
                     Report.DiscardSavedData()
                     Report.PrintOut(False, 1)
+                    rs.Close()
+                    Report = Nothing
+                    Crystal = Nothing
                 Else
                     cnDAOPrinting.Execute("Update Path Set OT7='\PurchaseSlip.rpt',OT11='" & Replace(GetPartyMobileNo, "'", "''") & "'")
                     Sleep(400)
@@ -425,7 +433,7 @@ L0:
 
         ' If today is outside the picker's range, the assignment fails and the earlier date stays,
         ' since errors are skipped.
-        dtpDate.Value = Format(Now(), "dd-MM-yyyy")
+        dtpDate.Value = Today
         Dim rs As Recordset
         Dim timedate As String
 
@@ -492,11 +500,11 @@ L0:
             lblMobile.Text = rs.Fields("mobile").Value & ""
             txtPartyCode.Text = rs.Fields("PartyCode").Value
             cboItemName.Focus()
-            rs.Close()
         Else
 
             GetPickAccountName = True
         End If
+        rs.Close()
 
     End Function
 
@@ -737,9 +745,9 @@ L0:
         Do While rs.EOF = False
             ' The hidden first column holds AccountID, which LvAccount_KeyDown reads back.
             LvItem = LvAccount.Items.Add(rs.Fields("AccountID").Value)
-            LvItem.SubItems.Add(rs.Fields("AccountName").Value)
-            LvItem.SubItems.Add(rs.Fields("PartyCode").Value)
-            LvItem.SubItems.Add(rs.Fields("mobile").Value)
+            LvItem.SubItems.Add(rs.Fields("AccountName").Value & "")
+            LvItem.SubItems.Add(rs.Fields("PartyCode").Value & "")
+            LvItem.SubItems.Add(rs.Fields("mobile").Value & "")
             rs.MoveNext()
         Loop
         rs.Close()
@@ -778,7 +786,7 @@ L0:
     Private Sub LvAccount_KeyDown(sender As Object, e As KeyEventArgs) Handles LvAccount.KeyDown
 
         If e.KeyCode = Keys.Enter Then
-            If (Val(LvAccount.Items.Count) > 0) Then
+            If (Val(LvAccount.SelectedItems.Count) > 0) Then
                 ' Takes the AccountID from the hidden first column, then shows the balance.
                 txtAccountID.Text = Val(LvAccount.SelectedItems(0).SubItems(0).Text)
                 GetAccountID()
@@ -843,7 +851,7 @@ L0:
             GetPartyMobileNo = lblMobile.Text
         End If
 
-        Dim serverpath As String = SMSAPIPart1 & SMSAPIPart2 & GetPartyMobileNo & SMSAPIPart3 & GetSendMessage & GetSMSTemplateID
+        Dim serverpath As String = SMSAPIPart1 & SMSAPIPart2 & GetPartyMobileNo & SMSAPIPart3 & Uri.EscapeDataString(GetSendMessage & "") & GetSMSTemplateID
         ' The reply from postdata is shown to the user as it comes.
         Dim sendtxt As String = postdata(serverpath, "")
         MsgBox(sendtxt)
@@ -910,7 +918,7 @@ L0:
         Dim rsVoucher As DAO.Recordset
         ' Moves to a later date that has purchases.
         rsVoucher = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Purchase') And Date >#" _
-                                        & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift", , , )
+                                        & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift Order By Date", , , )
         If rsVoucher.EOF = False Then
             dtpDate.Value = Format(rsVoucher.Fields("Date").Value, "dd-MMM-yy")
             cboShift.Text = rsVoucher.Fields("Shift").Value & ""
@@ -920,6 +928,7 @@ L0:
     End Sub
 
     Private Sub cmdPrev_Click(sender As Object, e As EventArgs) Handles cmdPrev.Click
+        On Error Resume Next
         Dim rsVoucher As DAO.Recordset
         ' Sorted by date descending, so the first row is the latest earlier date.
         rsVoucher = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Purchase') And Date <#" _
@@ -1006,6 +1015,7 @@ L0:
         rs.Fields("C6").Value = rsCompany.Fields("mobile")
         rs.Update()
         rs.Close()
+        rsCompany.Close()
         Exit Function
 L0:
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, MsgBoxStyle.Information, "")
@@ -1099,8 +1109,11 @@ L0:
             rs4.Fields("msg").Value = strMessage
             rs4.Update()
             rs4.Close()
+            dbwa.Close()
             Sleep(1000)
             Process.Start(Application.StartupPath & "\wa\" & "wa.exe")
+        Else
+            dbwa.Close()
         End If
     End Function
 

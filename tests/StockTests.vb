@@ -90,6 +90,23 @@ Public Class StockTests
         Assert.Equal($"1 Ram R1 (Bal. = {p(1)}.00 {If(p(3) = "C", "Cr", "Dr")}.)", String.Join(" ", C("txtAccountID").Text, C("lblFarmerName").Text, C("txtPartyCode").Text, C("lblBalance").Text))
     End Sub
 
+    ' A code keyed over the last one and saved without Enter books the entry to that code's farmer.
+    <Theory>
+    <InlineData("Purchase")>
+    <InlineData("Sale")>
+    Public Sub CodeKeyedWithoutEnterBooksItsFarmer(kind As String)
+        Open(kind, "Insert Into Account (AccountID, AccountName, PartyCode, mobile) Values (2, 'Sham', 'S2', '')")
+        Save(#12/14/2026#, "3")
+        Raise(C("txtVchNo"), "GotFocus")
+        C("txtPartyCode").Text = "S2"
+        Raise(C("cboItemName"), "LostFocus")
+        C("txtQty").Text = "2"
+        Raise(C("txtQty"), "KeyUp", Keys.Return)
+        Answer()
+        C("cmdSave").PerformClick()
+        Assert.Equal("1|Ram|R1;2|Sham|S2", Rows("Select AccountID, AccountName, PartyCode From Voucher Order By VoucherID"))
+    End Sub
+
     <Theory>
     <InlineData("Purchase")>
     <InlineData("Sale")>

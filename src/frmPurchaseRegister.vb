@@ -51,8 +51,8 @@ Public Class frmPurchaseRegister
     ''' LabelText, and a later row for the same key overwrites an earlier one.
     ''' </summary>
     Private Function GetlblUnicode()
+        Dim cmnd As Recordset = Nothing
         Try
-            Dim cmnd As Recordset
             cmnd = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
             Do While cmnd.EOF <> True
 
@@ -127,6 +127,7 @@ Public Class frmPurchaseRegister
             Loop
             cmnd.Close()
         Catch ex As Exception
+            If cmnd IsNot Nothing Then cmnd.Close()
             GetlblUnicode = "Catch"
             Exit Function
         End Try
@@ -159,9 +160,9 @@ Public Class frmPurchaseRegister
         comdd = cnDao.OpenRecordset("Select Max(Date) From [Voucher]")
         With comdd
 
-            If comdd.RecordCount = 1 Then
-                dtpFromDate.Value = Format(Now, "dd-MM-yyyy")
-                dtpToDate.Value = Format(Now, "dd-MM-yyyy")
+            If IsDBNull(comdd.Fields(0).Value) Then
+                dtpFromDate.Value = Today
+                dtpToDate.Value = Today
             Else
                 dtpFromDate.Value = IIf(comdd.Fields(0).Value Is vClreDate, 0, comdd.Fields(0).Value)
                 dtpToDate.Value = IIf(comdd.Fields(0).Value Is vClreDate, 0, comdd.Fields(0).Value)
@@ -220,7 +221,7 @@ Public Class frmPurchaseRegister
             LvAdd = Lv1.Items.Add(reload1.Fields("VoucherID").Value)
             LvAdd.SubItems.Add(Format(reload1.Fields("Date").Value, "dd-MM-yyyy") & "")
             ' Only the first letter of Shift is shown in the M/E column.
-            LvAdd.SubItems.Add(Mid(reload1.Fields("Shift").Value, 1, 1))
+            LvAdd.SubItems.Add(Mid(reload1.Fields("Shift").Value & "", 1, 1))
             LvAdd.SubItems.Add(reload1.Fields("PartyCode").Value & "")
             LvAdd.SubItems.Add(reload1.Fields("AccountName").Value & "")
             LvAdd.SubItems.Add(reload1.Fields("ItemName").Value & "")
@@ -233,6 +234,7 @@ Public Class frmPurchaseRegister
             reload1.MoveNext()
         Loop
         reload1.Close()
+        reload1 = Nothing
 
 
         ' Colours are reapplied after every load because Items.Clear drops the old items.
@@ -256,6 +258,7 @@ Public Class frmPurchaseRegister
 
 err1:
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, MsgBoxStyle.Information, "")
+        If Not reload1 Is Nothing Then reload1.Close()
     End Function
 
     Private Sub dtpFromDate_KeyDown(sender As Object, e As KeyEventArgs) Handles dtpFromDate.KeyDown
@@ -334,6 +337,8 @@ err1:
             cmnd1.Fields("c6").Value = cmnd2.Fields("mobile")
             cmnd1.Update()
         Next
+        cmnd1.Close()
+        cmnd2.Close()
 
         ' Pauses one second before the separate Print.exe process starts and reads the table.
         System.Threading.Thread.Sleep(1000)

@@ -112,19 +112,22 @@ Public Class frmReceiptRegister
             Itx.SubItems.Add(Format(rs.Fields!Date.Value, "dd-MM-yyyy"))
             rs3 = cnDao.OpenRecordset("Select * From Account Where AccountID=" & rs.Fields!AccountID.Value & "")
             If Not rs3.EOF = True Then
-                Itx.SubItems.Add(rs3.Fields!PartyCode.Value)
+                Itx.SubItems.Add(rs3.Fields!PartyCode.Value & "")
             Else
                 Itx.SubItems.Add("")
             End If
             rs3.Close()
             Itx.SubItems.Add(rs.Fields!AccountName.Value & "")
             rs3 = cnDao.OpenRecordset("Select * From Tran Where VoucherID=" & rs.Fields!VoucherID.Value & "")
-            ' Narration and Amount are added only when a Tran row exists for the voucher.
+            ' Narration and Amount come from the voucher's Tran row, and are left blank when none exists.
             If Not rs3.EOF = True Then
 
                 Itx.SubItems.Add(rs3.Fields!ShortNarration.Value & "")
                 ' A null Amount is shown as 0.00.
                 Itx.SubItems.Add(Format(IIf(rs3.Fields!Amount.Value Is MyCode, 0, rs3.Fields!Amount.Value), "0.00"))
+            Else
+                Itx.SubItems.Add("")
+                Itx.SubItems.Add("")
             End If
             rs3.Close()
             rs.MoveNext()
@@ -147,6 +150,10 @@ Public Class frmReceiptRegister
 xError:
         ' Any error stops the load. Rows already added stay in the list.
         MsgBox("Error " & Err.Number & (Chr(13)) & " " & Err.Description, MsgBoxStyle.Information, "")
+        On Error GoTo -1
+        On Error Resume Next
+        rs3.Close()
+        rs.Close()
     End Function
 
     Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click
@@ -212,6 +219,8 @@ xError:
             RsPay1.Fields("c6").Value = rs4.Fields("mobile")
             RsPay1.Update()
         Next i
+        RsPay1.Close()
+        rs4.Close()
         ' Print.exe starts one second after the last row is written.
         System.Threading.Thread.Sleep(1000)
         System.Diagnostics.Process.Start(Application.StartupPath + "\Print.exe")

@@ -136,6 +136,10 @@ Public Class frmSale
         If Me.txtPartyCode.Text = "" Then
             MsgBox("Enter Party Code", MsgBoxStyle.Information)
             Exit Sub
+        ElseIf cmdSave.Text = "&Save" AndAlso GetPickAccountName() = True Then
+            MsgBox("Enter Party Code", MsgBoxStyle.Information)
+            txtPartyCode.Focus()
+            Exit Sub
         ElseIf cboItemName.Text = "" Then
             MsgBox("Fill Up Item", MsgBoxStyle.Information)
             Exit Sub
@@ -261,6 +265,9 @@ Public Class frmSale
                     Report.DiscardSavedData()
                     ' Prints one copy straight from SaleSlip.rpt in the startup folder.
                     Report.PrintOut(False, 1)
+                    rs.Close()
+                    Report = Nothing
+                    Crystal = Nothing
                 Else
                     ' Print.exe is started only after Path holds the report name and the mobile
                     ' number; the pause sits between the write and the start.
@@ -355,7 +362,7 @@ Label:
             GetPartyMobileNo = lblMobile.Text
         End If
         Dim APIURL As String
-        APIURL = SMSAPIPart1 & SMSAPIPart2 & GetPartyMobileNo & SMSAPIPart3 & GetSendMessage & GetSMSTemplateID
+        APIURL = SMSAPIPart1 & SMSAPIPart2 & GetPartyMobileNo & SMSAPIPart3 & Uri.EscapeDataString(GetSendMessage & "") & GetSMSTemplateID
         Dim result As String = postdata(APIURL, "")
         MsgBox(result)
 
@@ -594,7 +601,7 @@ Label:
 
         ' If today lies outside the picker range, the assignment fails and On Error Resume Next
         ' skips it.
-        dtpDate.Value = Format(Now, "dd-MM-yyyy")
+        dtpDate.Value = Today
         rs = cnDao.OpenRecordset("Select * From Options")
 
 
@@ -648,6 +655,7 @@ Label:
 
             rs.Close()
         Else
+            rs.Close()
             Return True
         End If
     End Function
@@ -718,7 +726,7 @@ Label:
         End If
     End Sub
     Private Sub Lv1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Lv1.KeyDown
-        If Val(Lv1.Items.Count) > 0 Then
+        If Val(Lv1.SelectedItems.Count) > 0 Then
             If e.KeyCode = Keys.Delete Then
                 If MsgBox("Are you sure to delete this entry" & vbCr & "Entry No. " & Lv1.SelectedItems(0).SubItems(1).Text & vbCr & "Code : " & Lv1.SelectedItems(0).SubItems(2).Text & vbCr & "Name : " & Lv1.SelectedItems(0).SubItems(3).Text, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirm Delete") = vbYes Then
                     ' Removes the voucher from all three tables by its hidden VoucherID, then
@@ -752,9 +760,9 @@ Label:
 
         Do While rs.EOF = False
             lv = LvAccount.Items.Add(rs.Fields("AccountID").Value)
-            lv.SubItems.Add(rs.Fields("AccountName").Value)
-            lv.SubItems.Add(rs.Fields("PartyCode").Value)
-            lv.SubItems.Add(rs.Fields("mobile").Value)
+            lv.SubItems.Add(rs.Fields("AccountName").Value & "")
+            lv.SubItems.Add(rs.Fields("PartyCode").Value & "")
+            lv.SubItems.Add(rs.Fields("mobile").Value & "")
 
             rs.MoveNext()
         Loop
@@ -827,7 +835,7 @@ Label:
     End Sub
     Private Sub LvAccount_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles LvAccount.KeyDown
         If e.KeyCode = Keys.Enter Then
-            If Val(LvAccount.Items.Count) > 0 Then
+            If Val(LvAccount.SelectedItems.Count) > 0 Then
                 ' Column 0 holds the AccountID; the designer gives it zero width.
                 txtAccountID.Text = Val(LvAccount.SelectedItems(0).SubItems(0).Text)
                 GetAccountID()
@@ -863,7 +871,7 @@ Label:
         On Error Resume Next
         Dim rs As DAO.Recordset
         ' Takes the first pair returned with a date after the one shown.
-        rs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Sale') And Date >#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift")
+        rs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Sale') And Date >#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift Order By Date")
         If rs.EOF = False Then
             dtpDate.Value = Format(rs.Fields("Date").Value, "dd-MMM-yy")
             cboShift.Text = rs.Fields("Shift").Value & ""
@@ -872,6 +880,7 @@ Label:
         rs.Close()
     End Sub
     Private Sub cmdPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrev.Click
+        On Error Resume Next
         Dim rs As DAO.Recordset
         ' Takes the latest date before the one shown.
         rs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Sale') And Date <#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift Order By Date Desc")
@@ -950,6 +959,7 @@ Label:
         rsp.Fields("C6").Value = rsc.Fields("mobile")
         rsp.Update()
         rsp.Close()
+        rsc.Close()
         Exit Function
 Label:
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, MsgBoxStyle.Information)
@@ -1027,9 +1037,12 @@ Label:
             rs.Fields("msg").Value = mg
             rs.Update()
             rs.Close()
+            newDB.Close()
             ' wa.exe is started one second after the row is written.
             Thread.Sleep(1000)
             Process.Start(Application.StartupPath & "\wa\wa.exe")
+        Else
+            newDB.Close()
         End If
 
     End Function

@@ -77,9 +77,9 @@ Public Class frmSaleRegister
 
         With Mydata
 
-            If Mydata.RecordCount = 1 Then
-                dtpFromDate.Value = Format(Now, "dd-MM-yyyy")
-                dtpToDate.Value = Format(Now, "dd-MM-yyyy")
+            If Mydata.Fields(0).Value Is mynull Then
+                dtpFromDate.Value = Now.Date
+                dtpToDate.Value = Now.Date
             Else
 
                 dtpFromDate.Value = IIf(Mydata.Fields(0).Value Is mynull, 0, Mydata.Fields(0).Value)
@@ -145,7 +145,7 @@ Public Class frmSaleRegister
 
             itemx.SubItems.Add(Format(Mydata.Fields("Date").Value, "dd-MM-yyyy") & "")
             ' Only the first letter of Shift is shown in the M/E column.
-            itemx.SubItems.Add(Mid(Mydata.Fields("Shift").Value, 1, 1))
+            itemx.SubItems.Add(Mid(Mydata.Fields("Shift").Value & "", 1, 1))
             itemx.SubItems.Add(Mydata.Fields("PartyCode").Value & "")
             itemx.SubItems.Add(Mydata.Fields("AccountName").Value & "")
             itemx.SubItems.Add(Mydata.Fields("ItemName").Value & "")
@@ -163,6 +163,7 @@ Public Class frmSaleRegister
         Loop
 
         Mydata.Close()
+        Mydata = Nothing
 
         ' Subitem order is a contract: 1 Date, 2 Shift, 3 Code, 4 Farmer, 5 Item, 6 Remarks, 7
         ' Qty, 8 Rate, 9 Amount. The totals, cmdPrint_Click and the column indexes in
@@ -188,6 +189,7 @@ Lv1Load_Exit:
 
 Lv1Load_Error:
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, MsgBoxStyle.Information, "")
+        If Not Mydata Is Nothing Then Mydata.Close()
         Resume Lv1Load_Exit
     End Function
 
@@ -268,6 +270,8 @@ Lv1Load_Error:
             rs.Update()
 
         Next a
+        rs.Close()
+        rs2.Close()
 
         Threading.Thread.Sleep(1000)
 

@@ -83,6 +83,11 @@ Public Class frmStockReport
 ' recomputed.
 err1:
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, vbInformation, "")
+        Resume closeRs
+closeRs:
+        On Error Resume Next
+        S.Close()
+        P.Close()
     End Function
     ''' <summary>
     ''' The lowest bit is 0 only for even numbers, including negatives.
@@ -150,8 +155,8 @@ err1:
         FE.Close()
     End Function
     ''' <summary>
-    ''' When one row is reported, both pickers start at today. Otherwise they start at the latest
-    ''' voucher date, and a Null date falls back to 0. A value outside the picker range raises an
+    ''' When the latest voucher date is Null, both pickers start at today. Otherwise they start at
+    ''' the latest voucher date. A value outside the picker range raises an
     ''' error, which is ignored and leaves the old value in place.
     ''' </summary>
     Function maxdaterecord()
@@ -160,9 +165,9 @@ err1:
         Dim m As DAO.Recordset
         m = cnDao.OpenRecordset("Select Max(Date) From [Voucher]")
         With m
-            If .RecordCount = 1 Then
-                dtpFromDate.Value = Format(Now, "dd-MM-yyyy")
-                dtpToDate.Value = Format(Now, "dd-MM-yyyy")
+            If .Fields(0).Value Is d Then
+                dtpFromDate.Value = Today
+                dtpToDate.Value = Today
             Else
                 dtpFromDate.Value = IIf(.Fields(0).Value Is d, 0, .Fields(0).Value)
                 dtpToDate.Value = IIf(.Fields(0).Value Is d, 0, .Fields(0).Value)
@@ -213,6 +218,8 @@ err1:
             PrintingRc.Fields("c6").Value = CompanyRc.Fields("mobile")
             PrintingRc.Update()
         Next
+        PrintingRc.Close()
+        CompanyRc.Close()
         System.Threading.Thread.Sleep(1000)
         ' Print.exe reads the Printing table written above.
         Process.Start(Application.StartupPath & "\Print.exe")

@@ -4,7 +4,7 @@ Module modUpdateMasterBalance
         Dim vAccBal As Object, rs As DAO.Recordset, vOpBal As Object
         vAccBal = 0
         Dim NULL As DBNull = DBNull.Value
-        rs = cnDao.OpenRecordset("Select AccountID,OpBal,(Select Sum(Amount1) From Tran Where Date <#" & Format(vDate, "dd-MMM-yy") & "# And Tran.AccountID=Account.AccountID)as AccBal from Account Where AccountID=" & Val(vAccountID) & "")
+        rs = cnDao.OpenRecordset("Select AccountID,OpBal,(Select Sum(Amount1) From Tran Where Date <#" & vDate.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture) & "# And Tran.AccountID=Account.AccountID)as AccBal from Account Where AccountID=" & Val(vAccountID) & "")
         Do While Not rs.EOF
             vAccBal = IIf(rs.Fields("OpBal").Value Is NULL, 0, rs.Fields("OpBal").Value) + IIf(rs.Fields("AccBal").Value Is NULL, 0, rs.Fields("AccBal").Value)
             vOpBal = Val(vAccBal)
@@ -17,7 +17,7 @@ Module modUpdateMasterBalance
         Dim vAccBal As Object, rs As DAO.Recordset, vOpBal As Object
         vAccBal = 0
         Dim NULL As DBNull = DBNull.Value
-        rs = cnDao.OpenRecordset("Select AccountID,OpBal,(Select Sum(Amount1) From Tran Where Date <=#" & Format(vDate, "dd-MMM-yy") & "# And Tran.AccountID=Account.AccountID)as AccBal from Account Where AccountID=" & Val(vAccountID) & "")
+        rs = cnDao.OpenRecordset("Select AccountID,OpBal,(Select Sum(Amount1) From Tran Where Date <=#" & vDate.ToString("yyyy-MM-dd", System.Globalization.CultureInfo.InvariantCulture) & "# And Tran.AccountID=Account.AccountID)as AccBal from Account Where AccountID=" & Val(vAccountID) & "")
         Do While Not rs.EOF
             vAccBal = IIf(rs.Fields("OpBal").Value Is NULL, 0, rs.Fields("OpBal").Value) + IIf(rs.Fields("AccBal").Value Is NULL, 0, rs.Fields("AccBal").Value)
             vOpBal = Val(vAccBal)

@@ -222,6 +222,10 @@ Public Class frmBounsReport
 ' refreshed.
 err:
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, MsgBoxStyle.Information)
+        On Error GoTo -1
+        On Error Resume Next
+        Rs.Close()
+        Rs1.Close()
     End Function
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
@@ -301,6 +305,8 @@ err:
 
             End With
         Next
+        Rs.Close()
+        Rs1.Close()
 
 
         cnDAOPrinting.Execute("Update Path Set OT7='\Reports\BounsReport.rpt'")

@@ -140,8 +140,10 @@ PROC_ERR:
         ItempDataBase = cnDao.OpenRecordset("select * from [Transaction] where [ItemID] =" & Val(GetItemID) & "")
         If Not ItempDataBase.EOF Then
         Else
+            ItempDataBase.Close()
             Return True
         End If
+        ItempDataBase.Close()
         Return False
     End Function
     Private Sub cmdBulkDelete_Click(sender As Object, e As EventArgs) Handles cmdBulkDelete.Click

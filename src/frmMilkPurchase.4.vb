@@ -58,7 +58,7 @@ Partial Public Class frmMilkPurchase
         ' The parts are joined in this fixed order: API prefix, number, middle part, message,
         ' template ID.
         Url = SMSAPIPart1 + SMSAPIPart2 + GetPartyMobileNo _
-        + SMSAPIPart3 + GetSendMessage + GetSMSTemplateID
+        + SMSAPIPart3 + Uri.EscapeDataString(GetSendMessage & "") + GetSMSTemplateID
 
         ' Whatever the SMS service returns is shown to the user as it is.
         Result = postdata(Url, "")
@@ -190,6 +190,11 @@ Partial Public Class frmMilkPurchase
             MsgBox("Enter Party Code", vbInformation)
             Exit Sub
         End If
+        If cmdSave.Text = "&Save" AndAlso GetPickAccountName() = True Then
+            MsgBox("Enter Party Code", vbInformation)
+            txtPartyCode.Focus()
+            Exit Sub
+        End If
 
         ' Val gives 0 for blank or non-numeric text, so both are rejected here.
         If Val(txtVchNo.Text) = 0 Then
@@ -243,6 +248,9 @@ Partial Public Class frmMilkPurchase
                     Report.DiscardSavedData()
                     ' No print dialog is shown and one copy is printed.
                     Report.PrintOut(0, 1)
+                    RS.Close()
+                    Report = Nothing
+                    Crystal = Nothing
                 End If
             Else
                 Dim Response As Integer = MsgBox("Do you wish to print Slip", vbQuestion + vbYesNo, "Slip Print")
@@ -331,6 +339,7 @@ ER:
 
         GetLocalRSPrint.Update()
         GetLocalRSPrint.Close()
+        GetLocalRS1.Close()
 
         Exit Function
 ' The error is shown but not passed back, so the caller goes on to messaging and clearing.

@@ -161,7 +161,7 @@ Partial Public Class frmMilkPurchase
 
     Private Sub Lv1_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Lv1.KeyDown
         Dim mbtn As Integer
-        If Val(Lv1.Items.Count) > 0 Then
+        If Val(Lv1.SelectedItems.Count) > 0 Then
             If e.KeyCode = Keys.Delete Then
                 If deleterecordentry() = False Then
                 Else
@@ -193,7 +193,7 @@ Partial Public Class frmMilkPurchase
 
     Private Sub LvAccount_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles LvAccount.KeyDown
         If e.KeyCode = Keys.Enter Then
-            If Val(LvAccount.Items.Count) > 0 Then
+            If Val(LvAccount.SelectedItems.Count) > 0 Then
                 txtAccountID.Text = Val(LvAccount.SelectedItems(0).SubItems(0).Text)
                 GetAccountID()
                 GetFarmerBalance()
@@ -215,8 +215,7 @@ Partial Public Class frmMilkPurchase
         End If
     End Function
     Private Sub cmdLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLast.Click
-        ' On Error Resume Next hides query failures here. cmdPrev has no such line, so its errors
-        ' still surface.
+        ' On Error Resume Next hides query failures here, as in the other navigation buttons.
         On Error Resume Next
         Dim rs As DAO.Recordset
         rs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Milk Purchase') Group By Date,Shift Order By Date Desc")
@@ -234,7 +233,7 @@ Partial Public Class frmMilkPurchase
         Dim rs As DAO.Recordset
         ' Date must be strictly later, so the other shift on the same date is never reached this
         ' way.
-        rs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Milk Purchase') And Date >#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift")
+        rs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Milk Purchase') And Date >#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift Order By Date")
         If rs.EOF = False Then
             dtpDate.Value = Format(rs.Fields("Date").Value, "dd-MMM-yy")
             cboShift.Text = rs.Fields("Shift").Value & ""
@@ -244,6 +243,7 @@ Partial Public Class frmMilkPurchase
     End Sub
 
     Private Sub cmdPrev_Click(sender As Object, e As System.EventArgs) Handles cmdPrev.Click
+        On Error Resume Next
         Dim rs As DAO.Recordset
         rs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Milk Purchase') And Date <#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift Order By Date Desc")
         If rs.EOF = False Then

@@ -103,6 +103,8 @@ Partial Public Class frmMilkPurchaseRegister
             PutCompany(Rs, Rs1)
             Rs.Update()
         Next
+        Rs.Close()
+        Rs1.Close()
         cnDAOPrinting.Execute("Update Path Set OT7='\Reports\MilkPurchaseRegisterDetail.rpt'")
         Threading.Thread.Sleep(400)
         Process.Start(Application.StartupPath & "\Print.exe")
@@ -157,6 +159,8 @@ Partial Public Class frmMilkPurchaseRegister
                 End With
             End If
         Next
+        Rs.Close()
+        Rs1.Close()
         cnDAOPrinting.Execute("Update Path Set OT7='\MilkSlip.rpt'")
         Threading.Thread.Sleep(400)
         Process.Start(Application.StartupPath & "\Print.exe")
@@ -175,8 +179,6 @@ Partial Public Class frmMilkPurchaseRegister
             Next
         Next
         oApp.Visible = True
-        oBk.Close()
-        oApp.Quit()
     End Sub
 
     ' Sends the message to the mobile of each checked entry's farmer, once per number.
@@ -189,7 +191,7 @@ Partial Public Class frmMilkPurchaseRegister
                 rs = Qd.OpenRecordset()
                 If Not rs.EOF AndAlso rs.Fields("mobile").Value & "" <> "" AndAlso Not Sent.Contains(rs.Fields("mobile").Value & "") Then
                     Sent.Add(rs.Fields("mobile").Value & "")
-                    postdata(SMSAPIPart1 & SMSAPIPart2 & rs.Fields("mobile").Value & SMSAPIPart3 & txtMessage.Text, "")
+                    postdata(SMSAPIPart1 & SMSAPIPart2 & rs.Fields("mobile").Value & SMSAPIPart3 & Uri.EscapeDataString(txtMessage.Text), "")
                 End If
                 rs.Close()
             End If

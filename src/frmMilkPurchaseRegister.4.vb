@@ -24,6 +24,7 @@ Partial Public Class frmMilkPurchaseRegister
 
         Dim DT As DataTable
         APP = CreateObject("Excel.Application")
+        Try
         With APP
             WB = .Workbooks.Open(txtPath.Text)
 
@@ -162,6 +163,10 @@ Partial Public Class frmMilkPurchaseRegister
 
             End With
         End With
+        Finally
+            If WB IsNot Nothing Then WB.Close(False)
+            APP.Quit()
+        End Try
 
     End Function
 

@@ -51,6 +51,7 @@ Partial Public Class frmMilkSale
         rc.Fields("C6").Value = rs.Fields("mobile")
         rc.Update()
         rc.Close()
+        rs.Close()
         Exit Function
 Err_Handler:
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, MsgBoxStyle.Information, "")
@@ -127,6 +128,7 @@ Err_Handler:
             rs.MoveNext()
         Loop
         rs.Close()
+        rs = Nothing
         ' Rows alternate between white and AliceBlue by their position in the list.
         For i = 0 To Lv1.Items.Count - 1
             If isEven(i) = True Then
@@ -157,6 +159,7 @@ Err_Handler:
         txtAvgSNF.Text = Format(Val(txtTotalSNFKg.Text) / Val(txtTotalQty.Text) * 100, "0.00")
         Err.Clear() : Exit Function
 Err_Handler:
+        If Not rs Is Nothing Then rs.Close()
         MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, MsgBoxStyle.Information, "")
     End Function
     Private Sub txtSubtotal_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSubtotal.KeyDown

@@ -97,7 +97,7 @@ Public Class frmPayment
             GetPartyMobileNo = lblMobile.Text
         End If
         Dim url As String, data As String
-        url = SMSAPIPart1 & SMSAPIPart2 & GetPartyMobileNo & SMSAPIPart3 & GetSendMessage
+        url = SMSAPIPart1 & SMSAPIPart2 & GetPartyMobileNo & SMSAPIPart3 & Uri.EscapeDataString(GetSendMessage & "")
         data = postdata(url, "")
     End Function
 
@@ -203,8 +203,7 @@ Public Class frmPayment
     Public Function maxdaterecord()
         On Error Resume Next 'if error occurs, then resume next
         Dim r As DAO.Recordset, MyBlank As DBNull : MyBlank = System.DBNull.Value
-        ' The formatted text is converted back to a Date using the current culture.
-        dtpDate.Value = Format(Now, "dd-MM-yyyy")
+        dtpDate.Value = Today
 
         r = cnDao.OpenRecordset("Select * From Options")
         While r.EOF = False
@@ -226,6 +225,11 @@ Public Class frmPayment
         Dim rs As DAO.Recordset
         If txtPartyCode.Text = "" Then
             MsgBox("Enter Party Code", vbInformation)
+            Exit Sub
+        End If
+        If cmdSave.Text = "&Save" AndAlso GetPickAccountName() = True Then
+            MsgBox("Enter Party Code", vbInformation)
+            txtPartyCode.Focus()
             Exit Sub
         End If
 
@@ -332,11 +336,13 @@ Err_Handler:
         Do While Not Rs.EOF
             itmx = Lv1.Items.Add(Rs.Fields("VoucherID").Value)
             itmx.SubItems.Add(Rs.Fields("VchNo").Value & "")
-            ' If the Account or Tran lookup finds no row, that subitem is skipped and the later
+            ' If the Tran lookup finds no row, that subitem is skipped and the later
             ' columns shift left. The total below then reads SubItems(4) from a different column.
             Rsx = cnDao.OpenRecordset("Select * From Account Where AccountID=" & Rs.Fields("AccountID").Value & "")
             If Rsx.EOF = False Then
                 itmx.SubItems.Add(Rsx.Fields("PartyCode").Value & "")
+            Else
+                itmx.SubItems.Add("")
             End If
             Rsx.Close()
             itmx.SubItems.Add(Rs.Fields("AccountName").Value & "")
@@ -475,14 +481,14 @@ Err_Handler:
 
     Public Function GetPickAccountName() As Boolean
         Dim Rs As DAO.Recordset
-        ' AND binds before OR here, so the ON7 condition limits only the exact party-code match,
-        ' while the name is a prefix match. The first matching row is taken.
-        Rs = cnDao.OpenRecordset("Select * From Account Where (AccountName Like '" & Replace(txtPartyCode.Text, "'", "''") & "*' OR PartyCode Like '" & Replace(txtPartyCode.Text, "'", "''") & "' And (ON7 Is Null Or ON7=0))")
+        ' The ON7 condition limits both the exact party-code match and the name prefix match.
+        ' The first matching row is taken.
+        Rs = cnDao.OpenRecordset("Select * From Account Where ((AccountName Like '" & Replace(txtPartyCode.Text, "'", "''") & "*' OR PartyCode Like '" & Replace(txtPartyCode.Text, "'", "''") & "') And (ON7 Is Null Or ON7=0))")
         If Rs.EOF = False Then
             lblFarmerName.Text = Rs.Fields("AccountName").Value
             txtAccountID.Text = Rs.Fields("AccountID").Value
-            lblPrintName.Text = Rs.Fields("PrintName").Value
-            lblMobile.Text = Rs.Fields("mobile").Value
+            lblPrintName.Text = Rs.Fields("PrintName").Value & ""
+            lblMobile.Text = Rs.Fields("mobile").Value & ""
             txtPartyCode.Text = Rs.Fields("PartyCode").Value
             fraLv.Visible = False
             txtAmount.Focus()
@@ -490,6 +496,7 @@ Err_Handler:
         Else
             ' The result is inverted: True means no account matched, and a match falls through and
             ' returns the default False.
+            Rs.Close()
             Return True
         End If
     End Function
@@ -504,9 +511,9 @@ Err_Handler:
             ' The first column holds AccountID in a zero-width column, and LvAccount_KeyDown reads
             ' it back from there.
             itmx = LvAccount.Items.Add(Rs.Fields("AccountID").Value)
-            itmx.SubItems.Add(Rs.Fields("AccountName").Value)
-            itmx.SubItems.Add(Rs.Fields("PartyCode").Value)
-            itmx.SubItems.Add(Rs.Fields("mobile").Value)
+            itmx.SubItems.Add(Rs.Fields("AccountName").Value & "")
+            itmx.SubItems.Add(Rs.Fields("PartyCode").Value & "")
+            itmx.SubItems.Add(Rs.Fields("mobile").Value & "")
             Rs.MoveNext()
         Loop
         Rs.Close()
@@ -555,7 +562,7 @@ Err_Handler:
     End Sub
 
     Private Sub Lv1_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Lv1.KeyDown
-        If Val(Lv1.Items.Count) > 0 Then
+        If Val(Lv1.SelectedItems.Count) > 0 Then
             If e.KeyCode = Keys.Delete Then
                 If MsgBox("Are you sure to delete this entry" & vbCr & "Entry No. " & Lv1.SelectedItems(0).SubItems(1).Text & vbCr & "Code : " & Lv1.SelectedItems(0).SubItems(2).Text & vbCr & "Name : " & Lv1.SelectedItems(0).SubItems(3).Text, MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirm Delete") = MsgBoxResult.Yes Then
                     ' Tran rows are removed before their Voucher row, in the same order the edit
@@ -598,7 +605,7 @@ Err_Handler:
     Private Sub cmdNext_Click(sender As System.Object, e As System.EventArgs) Handles cmdNext.Click
         On Error Resume Next
         Dim Rs As DAO.Recordset
-        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Payment') And Date >#" & Format(dtpDate.Value, "dd-MMM-yy") & "#")
+        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Payment') And Date >#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Order By Date")
         If Rs.EOF = False Then
             dtpDate.Value = Format(Rs.Fields("Date").Value, "dd-MMM-yy")
             Lv1Load()
@@ -609,7 +616,7 @@ Err_Handler:
     Private Sub cmdPrev_Click(sender As System.Object, e As System.EventArgs) Handles cmdPrev.Click
         On Error Resume Next
         Dim Rs As DAO.Recordset
-        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Payment') And Date <#" & Format(dtpDate.Value, "dd-MMM-yy") & "#")
+        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Payment') And Date <#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Order By Date Desc")
         If Rs.EOF = False Then
             dtpDate.Value = Format(Rs.Fields("Date").Value, "dd-MMM-yy")
             Lv1Load()
@@ -671,6 +678,7 @@ Err_Handler:
             .Update()
             .Close()
         End With
+        Rs2.Close()
 
         Exit Function
 ErrHandler:
@@ -761,10 +769,13 @@ ErrHandler:
                 .Update()
                 .Close()
             End With
+            db.Close()
 
             ' The program waits one second after writing the row before it starts the sender.
             System.Threading.Thread.Sleep(1000)
             System.Diagnostics.Process.Start(Application.StartupPath & "\wa\wa.exe")
+        Else
+            db.Close()
         End If
     End Function
 

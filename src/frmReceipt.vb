@@ -113,7 +113,7 @@ Public Class frmReceipt
             GetPartyMobileNo = lblMobile.Text
         End If
 
-        Dim GeSendSMSSPartyAPIPartPath As String = SMSAPIPart1 & SMSAPIPart2 & GetPartyMobileNo & SMSAPIPart3 & GetSendMessage
+        Dim GeSendSMSSPartyAPIPartPath As String = SMSAPIPart1 & SMSAPIPart2 & GetPartyMobileNo & SMSAPIPart3 & Uri.EscapeDataString(GetSendMessage & "")
 
         Dim GetSpartyResult As String = postdata(GeSendSMSSPartyAPIPartPath, "")
     End Function
@@ -213,7 +213,7 @@ Public Class frmReceipt
         Dim Rs As DAO.Recordset
         Dim InDs As DBNull = DBNull.Value
         ' If today lies outside the financial year, this assignment fails and is skipped.
-        dtpDate.Value = Format(Now, "dd-MM-yyyy")
+        dtpDate.Value = Today
         Rs = cnDao.OpenRecordset("Select * From Options")
         While Not Rs.EOF
             ' A null ON35 counts as 0. With ON35 = 1 the entry number cannot be typed, and the
@@ -233,6 +233,11 @@ Public Class frmReceipt
 
 
         If txtPartyCode.Text = "" Then
+            MsgBox("Enter Party Code", MsgBoxStyle.Information, "")
+            txtPartyCode.Focus()
+            Exit Sub
+        End If
+        If cmdSave.Text = "&Save" AndAlso GetPickAccountName() = True Then
             MsgBox("Enter Party Code", MsgBoxStyle.Information, "")
             txtPartyCode.Focus()
             Exit Sub
@@ -347,7 +352,7 @@ ErrHandler:
             itmX.SubItems.Add(Rs1("VchNo").Value & "")
             Dim RsA As DAO.Recordset
             RsA = cnDao.OpenRecordset("Select * From Account Where AccountID=" & Rs1("AccountID").Value & "")
-            If RsA.EOF = False Then itmX.SubItems.Add(RsA("PartyCode").Value & "")
+            If RsA.EOF = False Then itmX.SubItems.Add(RsA("PartyCode").Value & "") Else itmX.SubItems.Add("")
             RsA.Close()
             itmX.SubItems.Add(Rs1("AccountName").Value & "")
             Dim RsT As DAO.Recordset
@@ -460,9 +465,9 @@ ErrHandler:
             ' The first column, which has width 0, carries AccountID. LvAccount_KeyDown reads it
             ' from SubItems(0).
             itmX = LvAccount.Items.Add(RsCust("AccountID").Value)
-            itmX.SubItems.Add(RsCust("AccountName").Value)
-            itmX.SubItems.Add(RsCust("PartyCode").Value)
-            itmX.SubItems.Add(RsCust("mobile").Value)
+            itmX.SubItems.Add(RsCust("AccountName").Value & "")
+            itmX.SubItems.Add(RsCust("PartyCode").Value & "")
+            itmX.SubItems.Add(RsCust("mobile").Value & "")
             RsCust.MoveNext()
         End While
         RsCust.Close()
@@ -476,13 +481,14 @@ ErrHandler:
         If Rs.EOF = False Then
             lblFarmerName.Text = Rs("AccountName").Value
             txtAccountID.Text = Rs("AccountID").Value
-            lblPrintName.Text = Rs("PrintName").Value
-            lblMobile.Text = Rs("mobile").Value
+            lblPrintName.Text = Rs("PrintName").Value & ""
+            lblMobile.Text = Rs("mobile").Value & ""
             txtPartyCode.Text = Rs("PartyCode").Value
             fraLv.Visible = False
             txtAmount.Focus()
             Rs.Close()
         Else
+            Rs.Close()
             Return True
         End If
     End Function
@@ -596,7 +602,7 @@ ErrHandler:
     Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNext.Click
         On Error Resume Next
         Dim Rs As DAO.Recordset
-        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Receipt') And Date >#" & Format(dtpDate.Value, "dd-MMM-yy") & "#")
+        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Receipt') And Date >#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Order By Date")
         If Rs.EOF = False Then
             dtpDate.Value = Format(Rs("Date").Value, "dd-MMM-yy")
             Lv1Load()
@@ -607,7 +613,7 @@ ErrHandler:
     Private Sub cmdPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrev.Click
         On Error Resume Next
         Dim Rs As DAO.Recordset
-        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Receipt') And Date <#" & Format(dtpDate.Value, "dd-MMM-yy") & "#")
+        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Receipt') And Date <#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Order By Date Desc")
         If Rs.EOF = False Then
             dtpDate.Value = Format(Rs("Date").Value, "dd-MMM-yy")
             Lv1Load()
@@ -667,6 +673,7 @@ ErrHandler:
         rs7.Fields("C6").Value = Rs2.Fields("mobile")
         rs7.Update()
         rs7.Close()
+        Rs2.Close()
         Exit Function
 ErrHandler:
 
@@ -749,10 +756,13 @@ ErrHandler:
             rs2("msg").Value = objtext1
             rs2.Update()
             rs2.Close()
+            dba.Close()
             System.Threading.Thread.Sleep(1000)
             ' wa.exe is started from the wa folder beside the application after the row is
             ' written.
             Process.Start(System.Windows.Forms.Application.StartupPath & "\wa\wa.exe")
+        Else
+            dba.Close()
         End If
     End Function
     Public Function LoadAllRemaks()

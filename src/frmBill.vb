@@ -172,7 +172,7 @@ Public Class frmBill
             End If
             ' Payments are summed over the hidden From/To pickers. With no match, Sum still
             ' returns one row, with a null total.
-            rs1 = cnDao.OpenRecordset("Select Sum(TotalAmount)as a From Voucher Where Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And  AccountID=" & Val(txtAccountID.Text) & " And TransactionType='Payment'")
+            rs1 = cnDao.OpenRecordset("Select Sum(TotalAmount)as a From Voucher Where Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And  AccountID=" & Val(txtAccountID.Text) & " And TransactionType='Payment'")
             If Not rs1.EOF Then
                 rs.Fields("N20").Value = IIf(rs1.Fields("a").Value Is NULL, 0, rs1.Fields("a").Value)
             End If

@@ -136,7 +136,7 @@ Public Class frmBounsRegister
         ' Picks Journal vouchers in the date range that have at least one Tran row with OT20 =
         ' 'Bouns'. The farmer name is a prefix match, because the DAO wildcard '*' is appended.
         ' Dates go in as dd-MMM-yy between # marks.
-        Rs1 = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Journal') And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And " & Filt & " And AccountName Like '" & Replace(txtSearch1.Text, "'", "''") & "*' And VoucherID In (Select VoucherID From Tran Where OT20='Bouns') Order By Date,VchNo")
+        Rs1 = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Journal') And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And " & Filt & " And AccountName Like '" & Replace(txtSearch1.Text, "'", "''") & "*' And VoucherID In (Select VoucherID From Tran Where OT20='Bouns') Order By Date,VchNo")
         Lv1.Items.Clear()
         Do While Not Rs1.EOF
             'VoucherID

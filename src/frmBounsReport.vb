@@ -146,7 +146,7 @@ Public Class frmBounsReport
         ' satisfies Like, so such accounts are left out even when the boxes are empty.
         Rs = cnDao.OpenRecordset("Select * from Account Where AccountID IN " & _
                 "(Select AccountID From Transaction1 Where (Date Between #" & _
-                Format$(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format$(dtpToDate.Value, "dd-MMM-yy") & _
+                Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & _
                 "#) " & _
                  "AND TransactionType = 'Milk Purchase') " & _
                  "  And " & PartyCode & _
@@ -166,7 +166,7 @@ Public Class frmBounsReport
             ' This sums every Transaction1 row of the account between the dates. The
             ' TransactionType filter of the outer query is not repeated here.
             Rs1 = cnDao.OpenRecordset("Select Sum(Qty)as a ,Sum(SubTotal)as b From Transaction1 Where Date Between #" & _
-            Format$(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format$(dtpToDate.Value, "dd-MMM-yy") & _
+            Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & _
             "#  And AccountID=" & Rs.Fields("AccountID").Value & "")
 
             ' Sum always returns one row. When the account has no rows in range, both sums are
@@ -371,7 +371,7 @@ err:
             If Lv1.Items(i).Checked Then
                 ' This skips an account that already has a 'Bouns' Tran row on the entry date.
                 ' Posting again for the same date adds nothing, but a different date posts again.
-                Rs1 = cnDao.OpenRecordset("Select * From Tran Where AccountID=" & Val(Lv1.Items(i).Text) & " And Date=#" & Format$(dtpEntryDate.Value, "dd-MMM-yy") & "# And OT20='Bouns'")
+                Rs1 = cnDao.OpenRecordset("Select * From Tran Where AccountID=" & Val(Lv1.Items(i).Text) & " And Date=#" & Format(dtpEntryDate.Value, "yyyy-MM-dd") & "# And OT20='Bouns'")
                 If Rs1.EOF = True Then
                     ' These run for each posted row, after the previous Update, so each voucher
                     ' gets the current maximum VoucherID plus 1.

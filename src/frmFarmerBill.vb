@@ -96,7 +96,7 @@ Public Class frmFarmerBill
         Dim I As System.Windows.Forms.ListViewItem, Bal As Double
         ' This lists each account that has at least one Milk Purchase with OT16 = 'N' between the
         ' two dates. Between includes both end dates.
-        Dim rs As DAO.Recordset = cnDao.OpenRecordset("Select * from Account Where AccountID IN (Select AccountID From Transaction1 Where (Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "#) AND TransactionType = 'Milk Purchase' AND OT16 = 'N') Order by PartyCode")
+        Dim rs As DAO.Recordset = cnDao.OpenRecordset("Select * from Account Where AccountID IN (Select AccountID From Transaction1 Where (Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#) AND TransactionType = 'Milk Purchase' AND OT16 = 'N') Order by PartyCode")
         Lv1.Items.Clear()
         While Not rs.EOF
             ' The item text is the AccountID. cmdGenerateBills reads it back with Val, so the
@@ -245,7 +245,7 @@ err_:
                 ' line copy below, so the bill totals match the copied lines. ItemsAmount takes
                 ' Sum(Qty), BillSundryAmount takes Sum(FatKg) and TotalAmount takes Sum(Subtotal).
                 ' A Null sum is stored as 0.
-                rsSum = cnDao.OpenRecordset("Select Sum(Subtotal) as a, Sum(Qty) as b, Sum(FatKg) as c from Transaction1 Where Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And AccountID=" & Val(Lv1.Items(I).Text) & " And TransactionType ='Milk Purchase' And OT16 = 'N'")
+                rsSum = cnDao.OpenRecordset("Select Sum(Subtotal) as a, Sum(Qty) as b, Sum(FatKg) as c from Transaction1 Where Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And AccountID=" & Val(Lv1.Items(I).Text) & " And TransactionType ='Milk Purchase' And OT16 = 'N'")
                 If rsSum.EOF = False Then
                     rsAdd.Fields("ItemsAmount").Value = IIf(rsSum.Fields("b").Value Is NULL, 0, rsSum.Fields("b").Value)
 
@@ -295,7 +295,7 @@ err_:
 
                 ' The copied lines, and so the printed rows, follow Date, then VchNo, then Shift
                 ' in descending order.
-                rsTrans = cnDao.OpenRecordset("Select * from Transaction1 Where Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And AccountID=" & Val(Lv1.Items(I).Text) & " And TransactionType ='Milk Purchase' AND OT16 = 'N' Order By Date,VchNo,Shift Desc")
+                rsTrans = cnDao.OpenRecordset("Select * from Transaction1 Where Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And AccountID=" & Val(Lv1.Items(I).Text) & " And TransactionType ='Milk Purchase' AND OT16 = 'N' Order By Date,VchNo,Shift Desc")
                 While Not rsTrans.EOF
                     rs = cnDao.OpenRecordset("Select * From Transaction Order By VoucherID")
                     rs.AddNew()
@@ -382,7 +382,7 @@ err_:
 
                     ' N20 holds the total of Payment vouchers for this account within the same
                     ' date range.
-                    rs = cnDao.OpenRecordset("Select Sum(TotalAmount)as a From Voucher Where Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And  AccountID=" & Val(Lv1.Items(I).Text) & " And TransactionType='Payment'")
+                    rs = cnDao.OpenRecordset("Select Sum(TotalAmount)as a From Voucher Where Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And  AccountID=" & Val(Lv1.Items(I).Text) & " And TransactionType='Payment'")
                     If rsTrans.EOF = False Then
                         rsPrinting.Fields("N20").Value = IIf(rs.Fields("a").Value Is NULL, 0, rs.Fields("a").Value)
                     End If

@@ -130,7 +130,7 @@ Public Class frmFarmerBill2
 
         Dim rs As DAO.Recordset, rs1 As DAO.Recordset
         ' Access needs dates as # literals. Between includes both the from and to dates.
-        rs = cnDao.OpenRecordset("Select AccountID,AccountName,PartyCode,MilkType From Voucher Where Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And TransactionType ='Milk Purchase' Group By AccountID,AccountName,PartyCode,MilkType Order BY AccountName")
+        rs = cnDao.OpenRecordset("Select AccountID,AccountName,PartyCode,MilkType From Voucher Where Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And TransactionType ='Milk Purchase' Group By AccountID,AccountName,PartyCode,MilkType Order BY AccountName")
         Lv1.Items.Clear()
         Do While rs.EOF = False
             Dim ls As ListViewItem
@@ -147,19 +147,19 @@ Public Class frmFarmerBill2
                 ls.SubItems.Add("CM")
             End If
             ' Doubling single quotes keeps the MilkType literal valid inside the SQL string.
-            rs1 = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction1 Where TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And AccountID =" & rs.Fields("AccountID").Value & " And Shift='Morning' And MilkType='" & Replace(rs.Fields("MilkType").Value & "", "'", "''") & "'")
+            rs1 = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction1 Where TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And AccountID =" & rs.Fields("AccountID").Value & " And Shift='Morning' And MilkType='" & Replace(rs.Fields("MilkType").Value & "", "'", "''") & "'")
             If rs1.EOF = False Then
                 ' Sum over no matching rows returns Null, which is shown as 0.00.
                 ls.SubItems.Add(Format(IIf(rs1.Fields("a").Value Is DBNull, 0, rs1.Fields("a").Value), "0.00"))
             End If
             rs1.Close()
-            rs1 = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction1 Where TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And AccountID =" & rs.Fields("AccountID").Value & " And Shift='Evening' And MilkType='" & Replace(rs.Fields("MilkType").Value & "", "'", "''") & "'")
+            rs1 = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction1 Where TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And AccountID =" & rs.Fields("AccountID").Value & " And Shift='Evening' And MilkType='" & Replace(rs.Fields("MilkType").Value & "", "'", "''") & "'")
             If rs1.EOF = False Then
                 ls.SubItems.Add(Format(IIf(rs1.Fields("a").Value Is DBNull, 0, rs1.Fields("a").Value), "0.00"))
             End If
             rs1.Close()
 
-            rs1 = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction1 Where TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And AccountID =" & rs.Fields("AccountID").Value & " And MilkType='" & Replace(rs.Fields("MilkType").Value & "", "'", "''") & "'")
+            rs1 = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction1 Where TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And AccountID =" & rs.Fields("AccountID").Value & " And MilkType='" & Replace(rs.Fields("MilkType").Value & "", "'", "''") & "'")
 
             If rs1.EOF = False Then
                 ls.SubItems.Add(Format(IIf(rs1.Fields("a").Value Is DBNull, 0, rs1.Fields("a").Value), "0.00"))
@@ -170,7 +170,7 @@ Public Class frmFarmerBill2
 
             ' Only readings with a nonzero FatPercentage count toward the average. For fats 6.5,
             ' 7.0 and 0 this gives 13.5 / 2 = 6.75.
-            rs1 = cnDao.OpenRecordset("Select Sum(FatPercentage)as A,Count(VoucherID)as b From Transaction1 Where TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And AccountID =" & rs.Fields("AccountID").Value & " And FatPercentage<>0 And MilkType='" & Replace(rs.Fields("MilkType").Value & "", "'", "''") & "'")
+            rs1 = cnDao.OpenRecordset("Select Sum(FatPercentage)as A,Count(VoucherID)as b From Transaction1 Where TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And AccountID =" & rs.Fields("AccountID").Value & " And FatPercentage<>0 And MilkType='" & Replace(rs.Fields("MilkType").Value & "", "'", "''") & "'")
             If rs1.EOF = False Then
                 If IIf(rs1.Fields("b").Value Is DBNull, 0, rs1.Fields("b").Value) = 0 Then
                     AvgFat = "0.00"

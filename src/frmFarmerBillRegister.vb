@@ -197,7 +197,7 @@ Public Class frmFarmerBillRegister
         ' bill number. Name and bill number are prefix matches through the Jet "*" wildcard, so
         ' empty boxes match every row. Single quotes are doubled so typed names stay inside the
         ' string literal.
-        rs = cnDao.OpenRecordset("Select * from Voucher Where Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And TransactionType ='Bill' And " & str & " And AccountName like '" & Replace(txtSearch1.Text, "'", "''") & "*' And VchNo Like '" & Replace(txtSearch2.Text, "'", "''") & "*' Order By Date, VchNo")
+        rs = cnDao.OpenRecordset("Select * from Voucher Where Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And TransactionType ='Bill' And " & str & " And AccountName like '" & Replace(txtSearch1.Text, "'", "''") & "*' And VchNo Like '" & Replace(txtSearch2.Text, "'", "''") & "*' Order By Date, VchNo")
         ' Newly added items start unchecked whatever the Select All box shows.
         Lv1.Items.Clear()
         Do Until rs.EOF = True

@@ -26,8 +26,8 @@ Partial Public Class frmFarmerPassBook
         ' non-numeric account ID becomes 0 through Val.
         rs = cnDao.OpenRecordset("Select Date,MilkType From Transaction1 " & _
        "Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType = 'Milk Purchase'" & _
-       " And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & _
-       Format(dtpToDate.Value, "dd-MMM-yy") _
+       " And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & _
+       Format(dtpToDate.Value, "yyyy-MM-dd") _
        & "# Group By Date,MilkType Order By Date")
 
         Grid1.Rows.Clear()
@@ -50,7 +50,7 @@ Partial Public Class frmFarmerPassBook
             ' with an apostrophe inside the string literal.
             rsF = cnDao.OpenRecordset("Select Shift,Sum(Qty)as Qty1,Avg(FatPercentage)as FatP1,Avg(MilkRate) as Rate1,Sum(FATKg)as FatKg1,Avg(SNFPercentage) as SNFP1,Avg(CLRPercentage)as CLRP1,Sum(Subtotal)as Sub1 " & _
              "From Transaction1 Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType = 'Milk Purchase'" & _
-               " And Date = #" & Format(rs.Fields("Date").Value, "dd-MMM-yy") & "# And MilkType = '" & Replace(rs.Fields("MilkType").Value & "", "'", "''") & "' Group By Shift Order By Shift Desc")
+               " And Date = #" & Format(rs.Fields("Date").Value, "yyyy-MM-dd") & "# And MilkType = '" & Replace(rs.Fields("MilkType").Value & "", "'", "''") & "' Group By Shift Order By Shift Desc")
             Do While Not rsF.EOF
 
                 ' "Morning" fills cells 2 to 8. Any other shift fills cells 9 to 15.
@@ -112,8 +112,8 @@ Partial Public Class frmFarmerPassBook
 
         rs = cnDao.OpenRecordset("Select Date,MilkType From Transaction1 " & _
        "Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType = 'Milk Sale'" & _
-       " And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & _
-       Format(dtpToDate.Value, "dd-MMM-yy") _
+       " And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & _
+       Format(dtpToDate.Value, "yyyy-MM-dd") _
        & "# Group By Date,MilkType Order By Date")
 
         Grid2.Rows.Clear()
@@ -132,7 +132,7 @@ Partial Public Class frmFarmerPassBook
 
             rsF = cnDao.OpenRecordset("Select Shift,Sum(Qty)as Qty1,Avg(FatPercentage)as FatP1,Avg(MilkRate) as Rate1,Sum(FATKg)as FatKg1,Avg(SNFPercentage) as SNFP1,Avg(CLRPercentage)as CLRP1,Sum(Subtotal)as Sub1 " & _
             "From Transaction1 Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType = 'Milk Sale'" & _
-              " And Date = #" & Format(rs.Fields("Date").Value, "dd-MMM-yy") & "# And MilkType Like '" & Replace(rs.Fields("MilkType").Value & "", "'", "''") & "' Group By Shift Order By Shift Desc")
+              " And Date = #" & Format(rs.Fields("Date").Value, "yyyy-MM-dd") & "# And MilkType Like '" & Replace(rs.Fields("MilkType").Value & "", "'", "''") & "' Group By Shift Order By Shift Desc")
             Do While Not rsF.EOF
 
                 ' The sale grid has no CLR column, so morning uses cells 2 to 7, the other shift 8
@@ -203,7 +203,7 @@ Partial Public Class frmFarmerPassBook
         ' Payments are debit entries of type Payment or Combined Payment in Tran, summed over the
         ' same date range and account.
         rsF = cnDao.OpenRecordset("Select Sum(Amount) as a from Tran " & _
-          "Where (Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# AND #" & Format(dtpToDate.Value, "dd-MMM-yy") & _
+          "Where (Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# AND #" & Format(dtpToDate.Value, "yyyy-MM-dd") & _
           "#) AND DC='D' AND TranType IN('Combined Payment', 'Payment')  And AccountID = " & Val(txtAccountID.Text) & "")
 
         ' An aggregate query returns one row even when nothing matches. Sum is then Null, which is
@@ -215,7 +215,7 @@ Partial Public Class frmFarmerPassBook
 
         ' Receipts are credit entries of type Receipt or Combined Receipt.
         rsF = cnDao.OpenRecordset("Select Sum(Amount) as a from Tran " & _
-          "Where (Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# AND #" & Format(dtpToDate.Value, "dd-MMM-yy") & _
+          "Where (Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# AND #" & Format(dtpToDate.Value, "yyyy-MM-dd") & _
           "#) AND DC='C' AND TranType IN('Combined Receipt', 'Receipt') And   AccountID = " & Val(txtAccountID.Text) & "")
 
         If Not rsF.EOF Then
@@ -226,7 +226,7 @@ Partial Public Class frmFarmerPassBook
         ' Stock purchases and sales come from Transaction, not Transaction1, and use Subtotal for
         ' TransactionType Purchase or Sale.
         rsF = cnDao.OpenRecordset("Select Sum(Subtotal) as a from Transaction " & _
-          "Where (Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# AND #" & Format(dtpToDate.Value, "dd-MMM-yy") & _
+          "Where (Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# AND #" & Format(dtpToDate.Value, "yyyy-MM-dd") & _
           "#)  AND TransactionType IN('Purchase') And   AccountID = " & Val(txtAccountID.Text) & "")
 
         If Not rsF.EOF Then
@@ -235,7 +235,7 @@ Partial Public Class frmFarmerPassBook
         rsF.Close()
 
         rsF = cnDao.OpenRecordset("Select Sum(Subtotal) as a from Transaction " & _
-          "Where (Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# AND #" & Format(dtpToDate.Value, "dd-MMM-yy") & _
+          "Where (Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# AND #" & Format(dtpToDate.Value, "yyyy-MM-dd") & _
           "#)  AND TransactionType IN('Sale') And   AccountID = " & Val(txtAccountID.Text) & "")
 
         If Not rsF.EOF Then

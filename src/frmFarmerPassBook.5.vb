@@ -88,7 +88,7 @@ Partial Public Class frmFarmerPassBook
             ' query below repeats the same filter. Between includes both end dates. The month is
             ' written as a name so Jet cannot swap day and month, as it can with an all-numeric
             ' literal.
-            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Sale') And Date Between  #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And# " & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Sale') And Date Between  #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And# " & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
             If rs.EOF = False Then
                 ' M2 to M7 form parallel columns of one listing. Each step appends Chr(13) to all
                 ' six so their lines stay aligned, even when only one column gets text. A heading
@@ -104,7 +104,7 @@ Partial Public Class frmFarmerPassBook
             rs.Close()
             dTotal = 0
             ' Sorted by voucher, then item, so the lines of one voucher stay together.
-            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Sale') And Date Between  #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And# " & Format(dtpToDate.Value, "dd-MMM-yy") & "# Order By VchNo,ItemName")
+            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Sale') And Date Between  #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And# " & Format(dtpToDate.Value, "yyyy-MM-dd") & "# Order By VchNo,ItemName")
             While rs.EOF = False
                 rsPrint.Fields("M2").Value = rsPrint.Fields("M2").Value & Chr(13) & Format(rs.Fields("Date").Value, "dd-MM-yyyy")
                 rsPrint.Fields("M3").Value = rsPrint.Fields("M3").Value & Chr(13) & rs.Fields("VchNo").Value
@@ -143,7 +143,7 @@ Partial Public Class frmFarmerPassBook
                 rsPrint.Fields("M7").Value = rsPrint.Fields("M7").Value & Chr(13) & "============"
             End If
 
-            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Purchase') And Date Between  #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And# " & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Purchase') And Date Between  #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And# " & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
             If rs.EOF = False Then
                 rsPrint.Fields("M2").Value = rsPrint.Fields("M2").Value & Chr(13)
                 rsPrint.Fields("M3").Value = rsPrint.Fields("M3").Value & Chr(13)
@@ -154,7 +154,7 @@ Partial Public Class frmFarmerPassBook
             End If
             rs.Close()
             dTotal = 0
-            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Purchase') And Date Between  #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And# " & Format(dtpToDate.Value, "dd-MMM-yy") & "# Order By VchNo,ItemName")
+            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Purchase') And Date Between  #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And# " & Format(dtpToDate.Value, "yyyy-MM-dd") & "# Order By VchNo,ItemName")
             While rs.EOF = False
                 rsPrint.Fields("M2").Value = rsPrint.Fields("M2").Value & Chr(13) & Format(rs.Fields("Date").Value, "dd-MM-yyyy")
                 rsPrint.Fields("M3").Value = rsPrint.Fields("M3").Value & Chr(13) & rs.Fields("VchNo").Value
@@ -191,7 +191,7 @@ Partial Public Class frmFarmerPassBook
             ' text. ftkg and sngkg hold plain averages of the per-record percentages, not weighted
             ' by quantity. For example, 10 at 4.0 and 30 at 6.0 give 5.0 here, while weighting by
             ' Qty would give 5.5.
-            rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(FATKg)as f,Sum(SNFKg)as s,Avg(FatPercentage)as ftkg,Avg(SNFPercentage)as sngkg From Transaction1 Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType = 'Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+            rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(FATKg)as f,Sum(SNFKg)as s,Avg(FatPercentage)as ftkg,Avg(SNFPercentage)as sngkg From Transaction1 Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType = 'Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
             If rs.EOF = False Then
                 rsPrint.Fields("T21").Value = rs.Fields("a").Value & ""
                 rsPrint.Fields("T32").Value = rs.Fields("f").Value & ""
@@ -202,7 +202,7 @@ Partial Public Class frmFarmerPassBook
             rs.Close()
             ' Matches OT20 against the exact text 'Bouns'. Rows stored under any other spelling
             ' are not summed.
-            rs = cnDao.OpenRecordset("Select Sum(Amount)as a From Tran Where AccountID=" & Val(txtAccountID.Text) & " And OT20 = 'Bouns' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+            rs = cnDao.OpenRecordset("Select Sum(Amount)as a From Tran Where AccountID=" & Val(txtAccountID.Text) & " And OT20 = 'Bouns' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
             If rs.EOF = False Then
                 rsPrint.Fields("T38").Value = rs.Fields("a").Value & ""
             End If
@@ -258,7 +258,7 @@ Partial Public Class frmFarmerPassBook
             rsPrint.Fields("T31").Value = txtTotal9.Text
             rsPrint.Fields("T34").Value = txtTotal9.Text
             rsPrint.Fields("T35").Value = txtStockPrch.Text
-            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Sale') And Date Between  #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And# " & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Sale') And Date Between  #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And# " & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
             If rs.EOF = False Then
                 rsPrint.Fields("M2").Value = rsPrint.Fields("M2").Value & Chr(13)
                 rsPrint.Fields("M3").Value = rsPrint.Fields("M3").Value & Chr(13)
@@ -269,7 +269,7 @@ Partial Public Class frmFarmerPassBook
             End If
             rs.Close()
             dTotal = 0
-            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Sale') And Date Between  #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And# " & Format(dtpToDate.Value, "dd-MMM-yy") & "# Order By VchNo,ItemName")
+            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Sale') And Date Between  #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And# " & Format(dtpToDate.Value, "yyyy-MM-dd") & "# Order By VchNo,ItemName")
             While rs.EOF = False
                 rsPrint.Fields("M2").Value = rsPrint.Fields("M2").Value & Chr(13) & Format(rs.Fields("Date").Value, "dd-MM-yyyy")
                 rsPrint.Fields("M3").Value = rsPrint.Fields("M3").Value & Chr(13) & rs.Fields("VchNo").Value
@@ -302,7 +302,7 @@ Partial Public Class frmFarmerPassBook
                 rsPrint.Fields("M7").Value = rsPrint.Fields("M7").Value & Chr(13) & "============"
             End If
 
-            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Purchase') And Date Between  #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And# " & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Purchase') And Date Between  #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And# " & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
             If rs.EOF = False Then
                 rsPrint.Fields("M2").Value = rsPrint.Fields("M2").Value & Chr(13)
                 rsPrint.Fields("M3").Value = rsPrint.Fields("M3").Value & Chr(13)
@@ -313,7 +313,7 @@ Partial Public Class frmFarmerPassBook
             End If
             rs.Close()
             dTotal = 0
-            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Purchase') And Date Between  #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And# " & Format(dtpToDate.Value, "dd-MMM-yy") & "# Order By VchNo,ItemName")
+            rs = cnDao.OpenRecordset("Select * From Transaction Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType In ('Purchase') And Date Between  #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And# " & Format(dtpToDate.Value, "yyyy-MM-dd") & "# Order By VchNo,ItemName")
             While rs.EOF = False
                 rsPrint.Fields("M2").Value = rsPrint.Fields("M2").Value & Chr(13) & Format(rs.Fields("Date").Value, "dd-MM-yyyy")
                 rsPrint.Fields("M3").Value = rsPrint.Fields("M3").Value & Chr(13) & rs.Fields("VchNo").Value
@@ -345,7 +345,7 @@ Partial Public Class frmFarmerPassBook
                 rsPrint.Fields("M6").Value = rsPrint.Fields("M6").Value & Chr(13)
                 rsPrint.Fields("M7").Value = rsPrint.Fields("M7").Value & Chr(13) & "============"
             End If
-            rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(FATKg)as f,Sum(SNFKg)as s,Avg(FatPercentage)as ftkg,Avg(SNFPercentage)as sngkg From Transaction1 Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType = 'Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+            rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(FATKg)as f,Sum(SNFKg)as s,Avg(FatPercentage)as ftkg,Avg(SNFPercentage)as sngkg From Transaction1 Where AccountID=" & Val(txtAccountID.Text) & " And TransactionType = 'Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
             If rs.EOF = False Then
                 rsPrint.Fields("T21").Value = rs.Fields("a").Value & ""
                 rsPrint.Fields("T32").Value = rs.Fields("f").Value & ""
@@ -354,7 +354,7 @@ Partial Public Class frmFarmerPassBook
                 rsPrint.Fields("T37").Value = rs.Fields("sngkg").Value & ""
             End If
             rs.Close()
-            rs = cnDao.OpenRecordset("Select Sum(Amount)as a From Tran Where AccountID=" & Val(txtAccountID.Text) & " And OT20 = 'Bouns' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+            rs = cnDao.OpenRecordset("Select Sum(Amount)as a From Tran Where AccountID=" & Val(txtAccountID.Text) & " And OT20 = 'Bouns' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
             If rs.EOF = False Then
                 rsPrint.Fields("T38").Value = rs.Fields("a").Value & ""
             End If

@@ -271,9 +271,9 @@ Public Class frmFarmerSummary
             If optPurchase.Checked = True Then
                 ' Dates are sent as dd-MMM-yy inside # delimiters. The month name keeps Access
                 ' from mixing up day and month. The # also delimits "#And#" without spaces.
-                rsAccount = cnDao.OpenRecordset("Select * From Account Where AccountID In (Select AccountID From Transaction1 Where Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And TransactionType ='Milk Purchase') Order BY Val(PartyCode)")
+                rsAccount = cnDao.OpenRecordset("Select * From Account Where AccountID In (Select AccountID From Transaction1 Where Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And TransactionType ='Milk Purchase') Order BY Val(PartyCode)")
             ElseIf optSale.Checked = True Then
-                rsAccount = cnDao.OpenRecordset("Select * From Account Where AccountID In (Select AccountID From Transaction1 Where Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And TransactionType ='Milk Sale') Order BY Val(PartyCode)")
+                rsAccount = cnDao.OpenRecordset("Select * From Account Where AccountID In (Select AccountID From Transaction1 Where Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And TransactionType ='Milk Sale') Order BY Val(PartyCode)")
             End If
         End If
         Lv1.Items.Clear()
@@ -293,7 +293,7 @@ Public Class frmFarmerSummary
                 ' An aggregate row always comes back, so columns 5 to 8 are always added. Null
                 ' sums and averages on a period with no milk show as 0.00. For example, two
                 ' entries of 5 and 7 litres at 4.0 and 5.0 fat give 12.00 and 4.50.
-                rsFat = cnDao.OpenRecordset("Select Sum(Qty)as a,Avg(FatPercentage)as b,Avg(FatRate)as c,Avg(SNFPercentage)as d,Sum(SubTotal)as e From Transaction1 Where TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And AccountID =" & rsAccount.Fields("AccountID").Value & "")
+                rsFat = cnDao.OpenRecordset("Select Sum(Qty)as a,Avg(FatPercentage)as b,Avg(FatRate)as c,Avg(SNFPercentage)as d,Sum(SubTotal)as e From Transaction1 Where TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And AccountID =" & rsAccount.Fields("AccountID").Value & "")
                 Do While rsFat.EOF = False
                     NewObject.SubItems.Add(Format(IIf(rsFat.Fields("a").Value Is nulval, 0, rsFat.Fields("a").Value), "0.00"))
                     NewObject.SubItems.Add(Format(IIf(rsFat.Fields("b").Value Is nulval, 0, rsFat.Fields("b").Value), "0.00"))
@@ -303,7 +303,7 @@ Public Class frmFarmerSummary
                 Loop
                 rsFat.Close()
             ElseIf optSale.Checked = True Then
-                rsFat = cnDao.OpenRecordset("Select Sum(Qty)as a,Avg(FatPercentage)as b,Avg(FatRate)as c,Avg(SNFPercentage)as d,Sum(SubTotal)as e From Transaction1 Where TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And AccountID =" & rsAccount.Fields("AccountID").Value & "")
+                rsFat = cnDao.OpenRecordset("Select Sum(Qty)as a,Avg(FatPercentage)as b,Avg(FatRate)as c,Avg(SNFPercentage)as d,Sum(SubTotal)as e From Transaction1 Where TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And AccountID =" & rsAccount.Fields("AccountID").Value & "")
                 Do While rsFat.EOF = False
                     NewObject.SubItems.Add(Format(IIf(rsFat.Fields("a").Value Is nulval, 0, rsFat.Fields("a").Value), "0.00"))
                     NewObject.SubItems.Add(Format(IIf(rsFat.Fields("b").Value Is nulval, 0, rsFat.Fields("b").Value), "0.00"))
@@ -317,20 +317,20 @@ Public Class frmFarmerSummary
             ' Milk amount is the sum of credit entries in the period, excluding those tagged
             ' 'Bouns'. Those tagged entries go to the commission column instead. The literal must
             ' match the stored OT20 text exactly.
-            rsFat = cnDao.OpenRecordset("Select Sum(Amount)as a From Tran Where DC ='C' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And AccountID =" & rsAccount.Fields("AccountID").Value & " And (OT20 is null or OT20<>'Bouns')")
+            rsFat = cnDao.OpenRecordset("Select Sum(Amount)as a From Tran Where DC ='C' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And AccountID =" & rsAccount.Fields("AccountID").Value & " And (OT20 is null or OT20<>'Bouns')")
             Do While rsFat.EOF = False
                 NewObject.SubItems.Add(Format(IIf(rsFat.Fields("a").Value Is nulval, 0, rsFat.Fields("a").Value), "0.00"))
                 rsFat.MoveNext()
             Loop
             rsFat.Close()
             ' Advance is the sum of all debit entries in the period for the account.
-            rsFat = cnDao.OpenRecordset("Select Sum(Amount)as a From Tran Where DC ='D' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And AccountID =" & rsAccount.Fields("AccountID").Value & "")
+            rsFat = cnDao.OpenRecordset("Select Sum(Amount)as a From Tran Where DC ='D' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And AccountID =" & rsAccount.Fields("AccountID").Value & "")
             Do While rsFat.EOF = False
                 NewObject.SubItems.Add(Format(IIf(rsFat.Fields("a").Value Is nulval, 0, rsFat.Fields("a").Value), "0.00"))
                 rsFat.MoveNext()
             Loop
             rsFat.Close()
-            rsFat = cnDao.OpenRecordset("Select Sum(Amount)as a From Tran Where DC ='C' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And AccountID =" & rsAccount.Fields("AccountID").Value & " And OT20='Bouns'")
+            rsFat = cnDao.OpenRecordset("Select Sum(Amount)as a From Tran Where DC ='C' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And AccountID =" & rsAccount.Fields("AccountID").Value & " And OT20='Bouns'")
             Do While rsFat.EOF = False
                 NewObject.SubItems.Add(Format(IIf(rsFat.Fields("a").Value Is nulval, 0, rsFat.Fields("a").Value), "0.00"))
                 rsFat.MoveNext()

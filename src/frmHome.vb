@@ -195,7 +195,7 @@ Err1:   MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, vbInformati
 
         ' Sum over no matching rows still returns one row holding Null, so every read of "a" maps
         ' Null to 0. Only rows whose Date equals today's date literal are counted.
-        rsCode = cnDao.OpenRecordset("Select Sum(Qty) as a From Transaction1 Where TransactionType='Milk Purchase' And MilkType='Buffalo' And Date=#" & Format(Now, "dd-MMM-yy") & "#")
+        rsCode = cnDao.OpenRecordset("Select Sum(Qty) as a From Transaction1 Where TransactionType='Milk Purchase' And MilkType='Buffalo' And Date=#" & Format(Now, "yyyy-MM-dd") & "#")
         If Not rsCode.EOF Then
             lblBMQty.Text = "BM Ltr : " & IIf(rsCode.Fields("a").Value Is NULL, 0, rsCode.Fields("a").Value)
             If Val(IIf(rsCode.Fields("a").Value Is NULL, 0, rsCode.Fields("a").Value)) > 0 Then
@@ -210,7 +210,7 @@ Err1:   MsgBox("Error " & Err.Number & vbCr & " " & Err.Description, vbInformati
         End If
         rsCode.Close()
 
-        rsCode = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction1 Where TransactionType='Milk Purchase' And MilkType='Cow' And Date=#" & Format(Now, "dd-MMM-yy") & "#")
+        rsCode = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction1 Where TransactionType='Milk Purchase' And MilkType='Cow' And Date=#" & Format(Now, "yyyy-MM-dd") & "#")
         If Not rsCode.EOF Then
             lblCMQty.Text = "CM Ltr : " & IIf(rsCode.Fields("a").Value Is NULL, 0, rsCode.Fields("a").Value)
             If Val(IIf(rsCode.Fields("a").Value Is NULL, 0, rsCode.Fields("a").Value)) > 0 Then

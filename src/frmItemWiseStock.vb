@@ -172,14 +172,14 @@ Public Class frmItemWiseStock
 
         ' Opening stock is all purchases dated before the From date minus all sales dated before
         ' it. For example, 120 purchased and 45 sold earlier gives an opening balance of 75.
-        rs = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction Where Date < #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And ItemName Like '" & Replace(Me.cboItemName.Text, "'", "''") & "' And TransactionType ='Purchase'")
+        rs = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction Where Date < #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And ItemName Like '" & Replace(Me.cboItemName.Text, "'", "''") & "' And TransactionType ='Purchase'")
 
         ' Sum returns Null when no rows match, so an item with no earlier purchases starts at 0.
         Balance = IIf(rs.Fields("a").Value Is nulldate, 0, rs.Fields("a").Value)
 
         rs.Close()
 
-        rs = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction Where Date < #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And ItemName Like '" & Replace(Me.cboItemName.Text, "'", "''") & "' And TransactionType ='Sale'")
+        rs = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction Where Date < #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And ItemName Like '" & Replace(Me.cboItemName.Text, "'", "''") & "' And TransactionType ='Sale'")
 
         Balance = Val(Balance) - IIf(rs.Fields("a").Value Is nulldate, 0, rs.Fields("a").Value)
 
@@ -189,7 +189,7 @@ Public Class frmItemWiseStock
 
         ' Within one day, "Purchase" sorts before "Sale", so a day's purchases are added to the
         ' running balance before its sales are taken off.
-        rs = cnDao.OpenRecordset("Select * From Transaction Where Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And ItemName LIke '" & Replace(Me.cboItemName.Text, "'", "''") & "' Order By Date,TransactionType,VchNo")
+        rs = cnDao.OpenRecordset("Select * From Transaction Where Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And ItemName LIke '" & Replace(Me.cboItemName.Text, "'", "''") & "' Order By Date,TransactionType,VchNo")
         Lv1.Items.Clear()
 
         Do Until rs.EOF

@@ -256,7 +256,7 @@ Public Class frmLedger
         rs.Close()
         ' Opening balance = OpBal + debits - credits dated before the From date. Example: OpBal
         ' 500, earlier D 200 and C 300 give 400, shown as "400.00" with the debit suffix.
-        rs = cnDao.OpenRecordset("Select * From Tran  Where AccountID=" & Val(txtAccountID.Text) & " And Date <#" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#")
+        rs = cnDao.OpenRecordset("Select * From Tran  Where AccountID=" & Val(txtAccountID.Text) & " And Date <#" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#")
         Do While Not rs.EOF
             ' Any DC value other than "D" is treated as a credit.
             If rs.Fields("DC").Value = "D" Then
@@ -278,7 +278,7 @@ Public Class frmLedger
 
         ' Ordering by Date then VoucherID fixes the sequence the running balance accumulates in. A
         ' different order changes every Balance cell but not the final balance.
-        rs = cnDao.OpenRecordset("Select * From Tran Where AccountID=" & Val(txtAccountID.Text) & " And Date BETWEEN #" & Format(dtpFromDate.Value, "dd-MMM-yy") & " # AND # " & Format(dtpToDate.Value, "dd-MMM-yy") & "#  Order By Date,VoucherID;")
+        rs = cnDao.OpenRecordset("Select * From Tran Where AccountID=" & Val(txtAccountID.Text) & " And Date BETWEEN #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & " # AND # " & Format(dtpToDate.Value, "yyyy-MM-dd") & "#  Order By Date,VoucherID;")
         Lv1.Items.Clear()
         If Not rs.EOF Then
             rs.MoveLast()

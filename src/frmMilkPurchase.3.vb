@@ -193,9 +193,9 @@ Partial Public Class frmMilkPurchase
         If cboShift.SelectedIndex = 0 Then
             ' The date goes into a Jet # literal as dd-MMM-yy, and the shift is chosen by combo
             ' index 0.
-            rs = cnDao.OpenRecordset("Select * From Voucher Where  TransactionType ='Milk Purchase' And (PartyCode Like '" + txtPartyCode.Text.Replace("'", "''") + "') And Date=#" + Format(dtpDate.Value, "dd-MMM-yy") + "# And Shift='Morning'")
+            rs = cnDao.OpenRecordset("Select * From Voucher Where  TransactionType ='Milk Purchase' And (PartyCode Like '" + txtPartyCode.Text.Replace("'", "''") + "') And Date=#" + Format(dtpDate.Value, "yyyy-MM-dd") + "# And Shift='Morning'")
         Else
-            rs = cnDao.OpenRecordset("Select * From Voucher Where  TransactionType ='Milk Purchase' And (PartyCode Like '" + txtPartyCode.Text.Replace("'", "''") + "') And Date=#" + Format(dtpDate.Value, "dd-MMM-yy") + "# And Shift='Evening'")
+            rs = cnDao.OpenRecordset("Select * From Voucher Where  TransactionType ='Milk Purchase' And (PartyCode Like '" + txtPartyCode.Text.Replace("'", "''") + "') And Date=#" + Format(dtpDate.Value, "yyyy-MM-dd") + "# And Shift='Evening'")
         End If
         If Not rs.EOF Then
             lblMsg.Visible = True
@@ -216,9 +216,9 @@ Partial Public Class frmMilkPurchase
     Private Function GetAlreadyPunched() As Boolean
         Dim rs As DAO.Recordset
         If cboShift.SelectedIndex = 0 Then
-            rs = cnDao.OpenRecordset("Select * From Voucher Where  TransactionType ='Milk Purchase' And (PartyCode Like '" + txtPartyCode.Text.Replace("'", "''") + "') And Date=#" + Format(dtpDate.Value, "dd-MMM-yy") + "# And Shift='Morning'")
+            rs = cnDao.OpenRecordset("Select * From Voucher Where  TransactionType ='Milk Purchase' And (PartyCode Like '" + txtPartyCode.Text.Replace("'", "''") + "') And Date=#" + Format(dtpDate.Value, "yyyy-MM-dd") + "# And Shift='Morning'")
         Else
-            rs = cnDao.OpenRecordset("Select * From Voucher Where  TransactionType ='Milk Purchase' And (PartyCode Like '" + txtPartyCode.Text.Replace("'", "''") + "') And Date=#" + Format(dtpDate.Value, "dd-MMM-yy") + "# And Shift='Evening'")
+            rs = cnDao.OpenRecordset("Select * From Voucher Where  TransactionType ='Milk Purchase' And (PartyCode Like '" + txtPartyCode.Text.Replace("'", "''") + "') And Date=#" + Format(dtpDate.Value, "yyyy-MM-dd") + "# And Shift='Evening'")
         End If
         If Not rs.EOF Then
             lblMsg.Visible = True
@@ -324,10 +324,10 @@ Partial Public Class frmMilkPurchase
         Dim rs As DAO.Recordset
 
         If cboShift.SelectedIndex = 0 Then
-            rs = cnDao.OpenRecordset("select Max(VchNo) From [Voucher] Where TransactionType In ('Milk Purchase') And Shift='Morning' And Date =#" + Format(dtpDate.Value, "dd-MMM-yy") + "#")
+            rs = cnDao.OpenRecordset("select Max(VchNo) From [Voucher] Where TransactionType In ('Milk Purchase') And Shift='Morning' And Date =#" + Format(dtpDate.Value, "yyyy-MM-dd") + "#")
 
         Else
-            rs = cnDao.OpenRecordset("select Max(VchNo) From [Voucher] Where TransactionType In ('Milk Purchase') And Shift='Evening' And Date =#" + Format(dtpDate.Value, "dd-MMM-yy") + "#")
+            rs = cnDao.OpenRecordset("select Max(VchNo) From [Voucher] Where TransactionType In ('Milk Purchase') And Shift='Evening' And Date =#" + Format(dtpDate.Value, "yyyy-MM-dd") + "#")
 
         End If
         If Not rs.EOF Then

@@ -15,7 +15,7 @@ Partial Public Class frmMilkPurchase
         Dim TempNull As DBNull = System.DBNull.Value
         ' Shift index 0 selects Morning and any other index selects Evening. Rows come with the
         ' highest voucher number first.
-        rs1 = cnDao.OpenRecordset("Select * From Transaction1 Where TransactionType ='Milk Purchase' And Date=#" & Format(dtpDate.Value, "dd-MMM-yy") & "# And " & TempStr & " Order By VchNo Desc")
+        rs1 = cnDao.OpenRecordset("Select * From Transaction1 Where TransactionType ='Milk Purchase' And Date=#" & Format(dtpDate.Value, "yyyy-MM-dd") & "# And " & TempStr & " Order By VchNo Desc")
         Lv1.Items.Clear()
         Do While rs1.EOF = False
             List2 = Lv1.Items.Add(rs1.Fields("VoucherID").Value)

@@ -233,7 +233,7 @@ Partial Public Class frmMilkPurchase
         Dim rs As DAO.Recordset
         ' Date must be strictly later, so the other shift on the same date is never reached this
         ' way.
-        rs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Milk Purchase') And Date >#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift Order By Date")
+        rs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Milk Purchase') And Date >#" & Format(dtpDate.Value, "yyyy-MM-dd") & "# Group By Date,Shift Order By Date")
         If rs.EOF = False Then
             dtpDate.Value = Format(rs.Fields("Date").Value, "dd-MMM-yy")
             cboShift.Text = rs.Fields("Shift").Value & ""
@@ -245,7 +245,7 @@ Partial Public Class frmMilkPurchase
     Private Sub cmdPrev_Click(sender As Object, e As System.EventArgs) Handles cmdPrev.Click
         On Error Resume Next
         Dim rs As DAO.Recordset
-        rs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Milk Purchase') And Date <#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift Order By Date Desc")
+        rs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Milk Purchase') And Date <#" & Format(dtpDate.Value, "yyyy-MM-dd") & "# Group By Date,Shift Order By Date Desc")
         If rs.EOF = False Then
             dtpDate.Value = Format(rs.Fields("Date").Value, "dd-MMM-yy")
             cboShift.Text = rs.Fields("Shift").Value & ""

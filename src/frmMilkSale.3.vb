@@ -44,7 +44,7 @@ Partial Public Class frmMilkSale
     Private Function GetAlreadyPunched() As Boolean
 
         Dim RsAlready As DAO.Recordset
-        RsAlready = cnDao.OpenRecordset("Select * From Voucher Where TransactionType ='Milk Sale' And (PartyCode Like '" & Replace(txtPartyCode.Text, "'", "''") & "') And Date=#" & Format(dtpDate.Value, "dd-MMM-yy") & "#", Missing.Value, Missing.Value, Missing.Value)
+        RsAlready = cnDao.OpenRecordset("Select * From Voucher Where TransactionType ='Milk Sale' And (PartyCode Like '" & Replace(txtPartyCode.Text, "'", "''") & "') And Date=#" & Format(dtpDate.Value, "yyyy-MM-dd") & "#", Missing.Value, Missing.Value, Missing.Value)
         If RsAlready.EOF = False Then
 
             lblMsg.Visible = True
@@ -151,9 +151,9 @@ Partial Public Class frmMilkSale
         Dim Rs As DAO.Recordset
         Dim valTextDBNull = System.DBNull.Value
         If cboShift.SelectedIndex = 0 Then
-            Rs = cnDao.OpenRecordset("select Max(VchNo) From [Voucher] Where TransactionType In ('Milk Sale') And Shift='Morning' And Date =#" & Format(dtpDate.Value, "dd-MMM-yy") & "#", Missing.Value, Missing.Value, Missing.Value)
+            Rs = cnDao.OpenRecordset("select Max(VchNo) From [Voucher] Where TransactionType In ('Milk Sale') And Shift='Morning' And Date =#" & Format(dtpDate.Value, "yyyy-MM-dd") & "#", Missing.Value, Missing.Value, Missing.Value)
         Else
-            Rs = cnDao.OpenRecordset("select Max(VchNo) From [Voucher] Where TransactionType In ('Milk Sale') And Shift='Evening' And Date =#" & Format(dtpDate.Value, "dd-MMM-yy") & "#", Missing.Value, Missing.Value, Missing.Value)
+            Rs = cnDao.OpenRecordset("select Max(VchNo) From [Voucher] Where TransactionType In ('Milk Sale') And Shift='Evening' And Date =#" & Format(dtpDate.Value, "yyyy-MM-dd") & "#", Missing.Value, Missing.Value, Missing.Value)
         End If
         If Rs.EOF = False Then
             ' Max returns Null when the shift has no slips yet, so numbering starts at 1. With

@@ -104,7 +104,7 @@ Err_Handler:
         End If
         Dim MyNothing = System.DBNull.Value
         ' The date is passed as a #dd-MMM-yy# literal, and the newest voucher numbers come first.
-        rs = cnDao.OpenRecordset("Select * From Transaction1 Where TransactionType ='Milk Sale' And Date=#" & Format(dtpDate.Value, "dd-MMM-yy") & "# And " & sMsg & " Order By VchNo Desc")
+        rs = cnDao.OpenRecordset("Select * From Transaction1 Where TransactionType ='Milk Sale' And Date=#" & Format(dtpDate.Value, "yyyy-MM-dd") & "# And " & sMsg & " Order By VchNo Desc")
         Lv1.Items.Clear()
         Do While Not rs.EOF
             lList = Lv1.Items.Add(rs.Fields("VoucherID").Value)

@@ -9,7 +9,7 @@ Partial Public Class frmMilkSale
         On Error Resume Next
         Dim CurRs As DAO.Recordset
         ' Group By gives one row per date and shift pair, and only the first row returned is used.
-        CurRs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Milk Sale') And Date >#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift Order By Date")
+        CurRs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Milk Sale') And Date >#" & Format(dtpDate.Value, "yyyy-MM-dd") & "# Group By Date,Shift Order By Date")
         If Not CurRs.EOF Then
             dtpDate.Value = Format(CurRs.Fields("Date").Value, "dd-MMM-yy")
             cboShift.Text = CurRs.Fields("Shift").Value & ""
@@ -23,7 +23,7 @@ Partial Public Class frmMilkSale
         Dim CurRs As DAO.Recordset
         ' Descending order makes the first row the nearest earlier date. Within that date, the
         ' shift taken is whichever row the engine returns first.
-        CurRs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Milk Sale') And Date <#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift Order By Date Desc")
+        CurRs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Milk Sale') And Date <#" & Format(dtpDate.Value, "yyyy-MM-dd") & "# Group By Date,Shift Order By Date Desc")
         If Not CurRs.EOF Then
             dtpDate.Value = Format(CurRs.Fields("Date").Value, "dd-MMM-yy")
             cboShift.Text = CurRs.Fields("Shift").Value & ""

@@ -282,7 +282,7 @@ Public Class frmMilkSaleRegister
         ' Dates use the dd-MMM-yy format so the month is a name inside the Jet # literal, which
         ' keeps day and month from being swapped. Within one date, Shift Desc puts Morning before
         ' Evening, because "M" sorts after "E".
-        rs = cnDao.OpenRecordset("Select * From Transaction1 Where TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And " & x1 & " And " & x2 & " And " & x3 & " And " & x4 & " And " & x5 & " Order By Date,Shift Desc")
+        rs = cnDao.OpenRecordset("Select * From Transaction1 Where TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And " & x1 & " And " & x2 & " And " & x3 & " And " & x4 & " And " & x5 & " Order By Date,Shift Desc")
 
         Lv1.Items.Clear()
         If Not rs.EOF Then rs.MoveLast() : rs.MoveFirst()

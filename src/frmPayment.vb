@@ -331,7 +331,7 @@ Err_Handler:
         Dim itmx As ListViewItem, Rs As DAO.Recordset, Rsx As DAO.Recordset, MyBlank As DBNull : MyBlank = System.DBNull.Value
         ' Lists only payments on the picked date, newest entry number first. Column order must
         ' match the headers added in Load.
-        Rs = cnDao.OpenRecordset("Select * From Voucher Where Date =#" & Format(dtpDate.Value, "dd-MMM-yy") & "# And TransactionType In ('Payment') Order By VchNo Desc")
+        Rs = cnDao.OpenRecordset("Select * From Voucher Where Date =#" & Format(dtpDate.Value, "yyyy-MM-dd") & "# And TransactionType In ('Payment') Order By VchNo Desc")
         Lv1.Items.Clear()
         Do While Not Rs.EOF
             itmx = Lv1.Items.Add(Rs.Fields("VoucherID").Value)
@@ -605,7 +605,7 @@ Err_Handler:
     Private Sub cmdNext_Click(sender As System.Object, e As System.EventArgs) Handles cmdNext.Click
         On Error Resume Next
         Dim Rs As DAO.Recordset
-        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Payment') And Date >#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Order By Date")
+        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Payment') And Date >#" & Format(dtpDate.Value, "yyyy-MM-dd") & "# Order By Date")
         If Rs.EOF = False Then
             dtpDate.Value = Format(Rs.Fields("Date").Value, "dd-MMM-yy")
             Lv1Load()
@@ -616,7 +616,7 @@ Err_Handler:
     Private Sub cmdPrev_Click(sender As System.Object, e As System.EventArgs) Handles cmdPrev.Click
         On Error Resume Next
         Dim Rs As DAO.Recordset
-        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Payment') And Date <#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Order By Date Desc")
+        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Payment') And Date <#" & Format(dtpDate.Value, "yyyy-MM-dd") & "# Order By Date Desc")
         If Rs.EOF = False Then
             dtpDate.Value = Format(Rs.Fields("Date").Value, "dd-MMM-yy")
             Lv1Load()

@@ -182,7 +182,7 @@ Public Class frmPaymentRegister
         ' matches any non-null code; otherwise the text is used as a Like pattern with no added
         ' wildcard. The name box always gets a trailing * so it matches by prefix, and an empty
         ' box matches every non-null name.
-        rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Payment') And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And " & strSql & " And AccountName Like '" & Replace(txtSearch1.Text, "'", "''") & "*' Order By Date,VchNo")
+        rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Payment') And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And " & strSql & " And AccountName Like '" & Replace(txtSearch1.Text, "'", "''") & "*' Order By Date,VchNo")
         Lv1.Items.Clear()
         Do While Not rs.EOF
             ' The item text holds VoucherID in the narrow first column; double-click and bulk

@@ -21,7 +21,7 @@ Public Class frmProfitability
         Dim Rs As DAO.Recordset
         ' An aggregate query with no WHERE match still returns one row whose sums are Null, so the
         ' loop runs once and the IIf turns Null into 0. Between includes both end dates.
-        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And Shift='Morning' And MilkType='Buffalo'")
+        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And Shift='Morning' And MilkType='Buffalo'")
         Do While Not Rs.EOF
             Grid.Rows(sn).Cells(2).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Grid.Rows(sn).Cells(3).Value = Format(IIf(Rs.Fields("b").Value Is NULL, 0, Rs.Fields("b").Value), "0.00")
@@ -29,7 +29,7 @@ Public Class frmProfitability
         Loop
         Rs.Close()
 
-        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And Shift='Morning' And MilkType='Buffalo'")
+        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And Shift='Morning' And MilkType='Buffalo'")
         Do While Not Rs.EOF
             Grid.Rows(sn).Cells(4).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Grid.Rows(sn).Cells(5).Value = Format(IIf(Rs.Fields("b").Value Is NULL, 0, Rs.Fields("b").Value), "0.00")
@@ -44,7 +44,7 @@ Public Class frmProfitability
 
         sn = Grid.Rows.Add()
         Grid.Rows(sn).Cells(1).Value = "Evening"
-        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And Shift='Evening' And MilkType='Buffalo'")
+        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And Shift='Evening' And MilkType='Buffalo'")
         Do While Not Rs.EOF
             Grid.Rows(sn).Cells(2).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Grid.Rows(sn).Cells(3).Value = Format(IIf(Rs.Fields("b").Value Is NULL, 0, Rs.Fields("b").Value), "0.00")
@@ -52,7 +52,7 @@ Public Class frmProfitability
         Loop
         Rs.Close()
 
-        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And Shift='Evening' And MilkType='Buffalo'")
+        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And Shift='Evening' And MilkType='Buffalo'")
         Do While Not Rs.EOF
             Grid.Rows(sn).Cells(4).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Grid.Rows(sn).Cells(5).Value = Format(IIf(Rs.Fields("b").Value Is NULL, 0, Rs.Fields("b").Value), "0.00")
@@ -73,7 +73,7 @@ Public Class frmProfitability
         Grid.Rows(sn).Cells(1).Value = "Total"
         ' The Total row has no Shift filter, so it also counts entries whose shift is neither
         ' Morning nor Evening. It can therefore differ from the sum of the two rows above.
-        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And MilkType='Buffalo'")
+        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And MilkType='Buffalo'")
         Do While Not Rs.EOF
             Grid.Rows(sn).Cells(2).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Grid.Rows(sn).Cells(3).Value = Format(IIf(Rs.Fields("b").Value Is NULL, 0, Rs.Fields("b").Value), "0.00")
@@ -81,7 +81,7 @@ Public Class frmProfitability
         Loop
         Rs.Close()
 
-        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And MilkType='Buffalo'")
+        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And MilkType='Buffalo'")
         Do While Not Rs.EOF
             Grid.Rows(sn).Cells(4).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Grid.Rows(sn).Cells(5).Value = Format(IIf(Rs.Fields("b").Value Is NULL, 0, Rs.Fields("b").Value), "0.00")
@@ -103,7 +103,7 @@ Public Class frmProfitability
         sn = Grid.Rows.Add("Cow")
         Grid.Rows(sn).Cells(1).Value = "Morning"
 
-        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And Shift='Morning' And MilkType='Cow'")
+        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And Shift='Morning' And MilkType='Cow'")
         Do While Not Rs.EOF
             Grid.Rows(sn).Cells(2).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Grid.Rows(sn).Cells(3).Value = Format(IIf(Rs.Fields("b").Value Is NULL, 0, Rs.Fields("b").Value), "0.00")
@@ -111,7 +111,7 @@ Public Class frmProfitability
         Loop
         Rs.Close()
 
-        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And Shift='Morning' And MilkType='Cow'")
+        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And Shift='Morning' And MilkType='Cow'")
         Do While Not Rs.EOF
             Grid.Rows(sn).Cells(4).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Grid.Rows(sn).Cells(5).Value = Format(IIf(Rs.Fields("b").Value Is NULL, 0, Rs.Fields("b").Value), "0.00")
@@ -123,7 +123,7 @@ Public Class frmProfitability
 
         sn = Grid.Rows.Add()
         Grid.Rows(sn).Cells(1).Value = "Evening"
-        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And Shift='Evening' And MilkType='Cow'")
+        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And Shift='Evening' And MilkType='Cow'")
         Do While Not Rs.EOF
             Grid.Rows(sn).Cells(2).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Grid.Rows(sn).Cells(3).Value = Format(IIf(Rs.Fields("b").Value Is NULL, 0, Rs.Fields("b").Value), "0.00")
@@ -131,7 +131,7 @@ Public Class frmProfitability
         Loop
         Rs.Close()
 
-        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And Shift='Evening' And MilkType='Cow'")
+        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And Shift='Evening' And MilkType='Cow'")
         Do While Not Rs.EOF
             Grid.Rows(sn).Cells(4).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Grid.Rows(sn).Cells(5).Value = Format(IIf(Rs.Fields("b").Value Is NULL, 0, Rs.Fields("b").Value), "0.00")
@@ -150,7 +150,7 @@ Public Class frmProfitability
 
         sn = Grid.Rows.Add()
         Grid.Rows(sn).Cells(1).Value = "Total"
-        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "#" & " And  MilkType='Cow'")
+        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#" & " And  MilkType='Cow'")
         Do While Not Rs.EOF
             Grid.Rows(sn).Cells(2).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Grid.Rows(sn).Cells(3).Value = Format(IIf(Rs.Fields("b").Value Is NULL, 0, Rs.Fields("b").Value), "0.00")
@@ -158,7 +158,7 @@ Public Class frmProfitability
         Loop
         Rs.Close()
 
-        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "#" & " And MilkType='Cow'")
+        Rs = cnDao.OpenRecordset("Select Sum(Qty)as a,Sum(SubTotal)as b from Transaction1 Where  TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#" & " And MilkType='Cow'")
         Do While Not Rs.EOF
             Grid.Rows(sn).Cells(4).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Grid.Rows(sn).Cells(5).Value = Format(IIf(Rs.Fields("b").Value Is NULL, 0, Rs.Fields("b").Value), "0.00")
@@ -285,14 +285,14 @@ Public Class frmProfitability
         ' Count(VoucherID) counts purchase entries with a non-null VoucherID, not distinct
         ' suppliers. A supplier with several entries is counted once per entry, and the count is
         ' shown as "12.00" style text.
-        Rs = cnDao.OpenRecordset("Select Count(VoucherID)as a from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+        Rs = cnDao.OpenRecordset("Select Count(VoucherID)as a from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
         Do While Not Rs.EOF
             Grid1.Rows(sn).Cells(1).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Rs.MoveNext()
         Loop
         Rs.Close()
         sn = Grid1.Rows.Add("No. of Customers")
-        Rs = cnDao.OpenRecordset("Select Count(VoucherID)as a from Transaction1 Where  TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+        Rs = cnDao.OpenRecordset("Select Count(VoucherID)as a from Transaction1 Where  TransactionType ='Milk Sale' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
         Do While Not Rs.EOF
             Grid1.Rows(sn).Cells(1).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Rs.MoveNext()
@@ -301,7 +301,7 @@ Public Class frmProfitability
         sn = Grid1.Rows.Add("----------------")
         Grid1.Rows(sn).Cells(1).Value = "----------"
         sn = Grid1.Rows.Add("FAT % (Average)")
-        Rs = cnDao.OpenRecordset("Select Sum(FatKg)as a,Sum(Qty)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+        Rs = cnDao.OpenRecordset("Select Sum(FatKg)as a,Sum(Qty)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
         Do While Not Rs.EOF
             ' Average fat % is total fat kg over total quantity times 100, so 42 kg over 1000
             ' gives "4.20". When quantity is zero the cell stays blank instead of dividing by
@@ -312,7 +312,7 @@ Public Class frmProfitability
         Rs.Close()
 
         sn = Grid1.Rows.Add("Total FAT Kg.")
-        Rs = cnDao.OpenRecordset("Select Sum(FatKg)as a from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+        Rs = cnDao.OpenRecordset("Select Sum(FatKg)as a from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
         Do While Not Rs.EOF
             Grid1.Rows(sn).Cells(1).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Rs.MoveNext()
@@ -321,7 +321,7 @@ Public Class frmProfitability
         sn = Grid1.Rows.Add("----------------")
         Grid1.Rows(sn).Cells(1).Value = "----------"
         sn = Grid1.Rows.Add("Average Purchase Price")
-        Rs = cnDao.OpenRecordset("Select Sum(SubTotal)as a,Sum(Qty)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+        Rs = cnDao.OpenRecordset("Select Sum(SubTotal)as a,Sum(Qty)as b from Transaction1 Where  TransactionType ='Milk Purchase' And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
         Do While Not Rs.EOF
             If IIf(Rs.Fields("b").Value Is NULL, 0, Rs.Fields("b").Value) = 0 Then
             Else
@@ -347,7 +347,7 @@ Public Class frmProfitability
         Dim Rs As DAO.Recordset
         ' Collections are credit-side receipt entries and payments are debit-side payment entries.
         ' Both are summed over the whole chosen range, not a single day.
-        Rs = cnDao.OpenRecordset("Select Sum(Amount) as a From Tran Where TranType IN('Receipt','Combined Receipt') AND (DC = 'C') And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+        Rs = cnDao.OpenRecordset("Select Sum(Amount) as a From Tran Where TranType IN('Receipt','Combined Receipt') AND (DC = 'C') And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
         Do While Not Rs.EOF
             Grid2.Rows(sn).Cells(1).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Rs.MoveNext()
@@ -355,7 +355,7 @@ Public Class frmProfitability
         Rs.Close()
 
         sn = Grid2.Rows.Add("Today's Payments")
-        Rs = cnDao.OpenRecordset("Select Sum(Amount) as a From Tran Where TranType IN('Payment','Combined Payment') AND (DC = 'D') And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+        Rs = cnDao.OpenRecordset("Select Sum(Amount) as a From Tran Where TranType IN('Payment','Combined Payment') AND (DC = 'D') And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
         Do While Not Rs.EOF
             Grid2.Rows(sn).Cells(1).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Rs.MoveNext()
@@ -375,7 +375,7 @@ Public Class frmProfitability
         Dim Rs As DAO.Recordset
         ' Stock figures come from the Transaction table, while milk figures come from
         ' Transaction1.
-        Rs = cnDao.OpenRecordset("Select Sum(Subtotal) as a From Transaction Where TransactionType IN('Sale') And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+        Rs = cnDao.OpenRecordset("Select Sum(Subtotal) as a From Transaction Where TransactionType IN('Sale') And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
         Do While Not Rs.EOF
             Grid3.Rows(sn).Cells(1).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             ' The formatted text is converted back to Double, so B carries the two-decimal rounded
@@ -386,7 +386,7 @@ Public Class frmProfitability
         Rs.Close()
 
         sn = Grid3.Rows.Add("Milk Sales")
-        Rs = cnDao.OpenRecordset("Select Sum(Subtotal) as a From Transaction1 Where TransactionType IN('Milk Sale') And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+        Rs = cnDao.OpenRecordset("Select Sum(Subtotal) as a From Transaction1 Where TransactionType IN('Milk Sale') And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
         Do While Not Rs.EOF
             Grid3.Rows(sn).Cells(1).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Rs.MoveNext()
@@ -396,7 +396,7 @@ Public Class frmProfitability
         Grid3.Rows(sn).Cells(1).Value = "----------"
 
         sn = Grid3.Rows.Add("Stock Purchase")
-        Rs = cnDao.OpenRecordset("Select Sum(Subtotal) as a From Transaction Where TransactionType IN('Purchase') And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+        Rs = cnDao.OpenRecordset("Select Sum(Subtotal) as a From Transaction Where TransactionType IN('Purchase') And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
         Do While Not Rs.EOF
             Grid3.Rows(sn).Cells(1).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             A = Format((IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value)), "0.00")
@@ -405,7 +405,7 @@ Public Class frmProfitability
         Rs.Close()
 
         sn = Grid3.Rows.Add("Milk Purchase")
-        Rs = cnDao.OpenRecordset("Select Sum(Subtotal) as a From Transaction1 Where TransactionType IN('Milk Purchase') And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And #" & Format(dtpToDate.Value, "dd-MMM-yy") & "#")
+        Rs = cnDao.OpenRecordset("Select Sum(Subtotal) as a From Transaction1 Where TransactionType IN('Milk Purchase') And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And #" & Format(dtpToDate.Value, "yyyy-MM-dd") & "#")
         Do While Not Rs.EOF
             Grid3.Rows(sn).Cells(1).Value = Format(IIf(Rs.Fields("a").Value Is NULL, 0, Rs.Fields("a").Value), "0.00")
             Rs.MoveNext()

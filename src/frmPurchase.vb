@@ -324,7 +324,7 @@ L0:
         End If
         ' Lists purchases for the picked date and shift, newest entry number first.
         rs = cnDao.OpenRecordset("Select * From Transaction Where TransactionType='Purchase' And Date =#" _
-                                 & Format(dtpDate.Value, "dd-MMM-yy") & "# And " _
+                                 & Format(dtpDate.Value, "yyyy-MM-dd") & "# And " _
                                    & Shift & " Order By VchNo Desc", , , )
         Lv1.Items.Clear()
         Do While rs.EOF = False
@@ -918,7 +918,7 @@ L0:
         Dim rsVoucher As DAO.Recordset
         ' Moves to a later date that has purchases.
         rsVoucher = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Purchase') And Date >#" _
-                                        & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift Order By Date", , , )
+                                        & Format(dtpDate.Value, "yyyy-MM-dd") & "# Group By Date,Shift Order By Date", , , )
         If rsVoucher.EOF = False Then
             dtpDate.Value = Format(rsVoucher.Fields("Date").Value, "dd-MMM-yy")
             cboShift.Text = rsVoucher.Fields("Shift").Value & ""
@@ -932,7 +932,7 @@ L0:
         Dim rsVoucher As DAO.Recordset
         ' Sorted by date descending, so the first row is the latest earlier date.
         rsVoucher = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Purchase') And Date <#" _
-                                         & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift Order By Date Desc", , , )
+                                         & Format(dtpDate.Value, "yyyy-MM-dd") & "# Group By Date,Shift Order By Date Desc", , , )
         If rsVoucher.EOF = False Then
             dtpDate.Value = Format(rsVoucher.Fields("Date").Value, "dd-MMM-yy")
             cboShift.Text = rsVoucher.Fields("Shift").Value & ""

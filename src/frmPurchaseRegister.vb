@@ -212,7 +212,7 @@ Public Class frmPurchaseRegister
         ' Name and item get a trailing *, so they are prefix matches and an empty box matches
         ' every non-null value. Dates go in as # literals with a month name so day and month
         ' cannot be swapped.
-        reload1 = cnDao.OpenRecordset("Select * From Transaction Where TransactionType In ('Purchase') And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And " & strcrObj & " And AccountName Like '" & Replace(txtSearch1.Text, "'", "''") & "*' And ItemName Like '" & Replace(txtSearch2.Text, "'", "''") & "*'  Order By Date,VchNo")
+        reload1 = cnDao.OpenRecordset("Select * From Transaction Where TransactionType In ('Purchase') And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And " & strcrObj & " And AccountName Like '" & Replace(txtSearch1.Text, "'", "''") & "*' And ItemName Like '" & Replace(txtSearch2.Text, "'", "''") & "*'  Order By Date,VchNo")
 
         Lv1.Items.Clear()
 

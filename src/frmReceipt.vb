@@ -345,7 +345,7 @@ ErrHandler:
         Dim itmX As ListViewItem
         ' Lists only receipts on the picked date, highest entry number first. The party code and
         ' amount are looked up per row from Account and Tran.
-        Rs1 = cnDao.OpenRecordset("Select * From Voucher Where Date =#" & Format(dtpDate.Value, "dd-MMM-yy") & "# And TransactionType In ('Receipt') Order By VchNo Desc")
+        Rs1 = cnDao.OpenRecordset("Select * From Voucher Where Date =#" & Format(dtpDate.Value, "yyyy-MM-dd") & "# And TransactionType In ('Receipt') Order By VchNo Desc")
         Lv1.Items.Clear()
         Do While Not Rs1.EOF
             itmX = Lv1.Items.Add(Rs1("VoucherID").Value)
@@ -602,7 +602,7 @@ ErrHandler:
     Private Sub cmdNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNext.Click
         On Error Resume Next
         Dim Rs As DAO.Recordset
-        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Receipt') And Date >#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Order By Date")
+        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Receipt') And Date >#" & Format(dtpDate.Value, "yyyy-MM-dd") & "# Order By Date")
         If Rs.EOF = False Then
             dtpDate.Value = Format(Rs("Date").Value, "dd-MMM-yy")
             Lv1Load()
@@ -613,7 +613,7 @@ ErrHandler:
     Private Sub cmdPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrev.Click
         On Error Resume Next
         Dim Rs As DAO.Recordset
-        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Receipt') And Date <#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Order By Date Desc")
+        Rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Receipt') And Date <#" & Format(dtpDate.Value, "yyyy-MM-dd") & "# Order By Date Desc")
         If Rs.EOF = False Then
             dtpDate.Value = Format(Rs("Date").Value, "dd-MMM-yy")
             Lv1Load()

@@ -103,7 +103,7 @@ Public Class frmReceiptRegister
         ' PartyCode. Otherwise a null code is compared as 0. Names match by prefix through the
         ' trailing '*', so an empty name box matches every name. Quotes are doubled before being
         ' embedded.
-        rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Receipt') And Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And " & strSubItem2 & " And AccountName Like '" & Replace(txtSearch1.Text, "'", "''") & "*' Order By Date,VchNo")
+        rs = cnDao.OpenRecordset("Select * From Voucher Where TransactionType In ('Receipt') And Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And " & strSubItem2 & " And AccountName Like '" & Replace(txtSearch1.Text, "'", "''") & "*' Order By Date,VchNo")
         Lv1.Items.Clear()
         While rs.EOF = False
             ' The item's own text is the VoucherID. Double-click and bulk delete read it back from

@@ -394,7 +394,7 @@ Label:
             ShiftType = "Shift In ('Evening')"
         End If
 
-        rs = cnDao.OpenRecordset("Select * From Transaction Where TransactionType='Sale' And Date =#" & Format(dtpDate.Value, "dd-MMM-yy") & "# And " & ShiftType & " Order By VchNo Desc")
+        rs = cnDao.OpenRecordset("Select * From Transaction Where TransactionType='Sale' And Date =#" & Format(dtpDate.Value, "yyyy-MM-dd") & "# And " & ShiftType & " Order By VchNo Desc")
 
         Lv1.Items.Clear()
 
@@ -871,7 +871,7 @@ Label:
         On Error Resume Next
         Dim rs As DAO.Recordset
         ' Takes the first pair returned with a date after the one shown.
-        rs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Sale') And Date >#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift Order By Date")
+        rs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Sale') And Date >#" & Format(dtpDate.Value, "yyyy-MM-dd") & "# Group By Date,Shift Order By Date")
         If rs.EOF = False Then
             dtpDate.Value = Format(rs.Fields("Date").Value, "dd-MMM-yy")
             cboShift.Text = rs.Fields("Shift").Value & ""
@@ -883,7 +883,7 @@ Label:
         On Error Resume Next
         Dim rs As DAO.Recordset
         ' Takes the latest date before the one shown.
-        rs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Sale') And Date <#" & Format(dtpDate.Value, "dd-MMM-yy") & "# Group By Date,Shift Order By Date Desc")
+        rs = cnDao.OpenRecordset("Select Date,Shift From Voucher Where TransactionType In ('Sale') And Date <#" & Format(dtpDate.Value, "yyyy-MM-dd") & "# Group By Date,Shift Order By Date Desc")
         If rs.EOF = False Then
             dtpDate.Value = Format(rs.Fields("Date").Value, "dd-MMM-yy")
             cboShift.Text = rs.Fields("Shift").Value & ""

@@ -133,7 +133,7 @@ Public Class frmSaleRegister
         ' Dates go into the Jet literal as dd-MMM-yy, so the month is a name and cannot be read as
         ' the day. Between includes both end dates. Quotes in the search text are doubled.
         Mydata = cnDao.OpenRecordset("Select * From Transaction Where TransactionType In ('Sale') And Date Between #" & _
-        Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And " & CodeFilter & _
+        Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And " & CodeFilter & _
         " And AccountName Like '" & Replace(txtSearch1.Text, "'", "''") & "*' And ItemName Like '" & Replace(txtSearch2.Text, "'", "''") & "*'  Order By Date,VchNo")
 
         Lv1.Items.Clear()

@@ -25,13 +25,13 @@ Public Class frmStockReport
             Sale = 0
             ' The opening balance is all purchases before the From date minus all sales before it.
             ' The date is formatted inside '#' delimiters for the query.
-            S = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction Where Date < #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And ItemID=" & P.Fields("ItemID").Value & " And TransactionType ='Purchase'")
+            S = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction Where Date < #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And ItemID=" & P.Fields("ItemID").Value & " And TransactionType ='Purchase'")
 
             ' Sum over no matching rows returns Null. It is compared by reference with
             ' DBNull.Value (held in Date1) and counted as 0.
             Op = IIf(S.Fields("a").Value Is Date1, 0, S.Fields("a").Value)
             S.Close()
-            S = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction Where Date < #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "# And ItemID=" & P.Fields("ItemID").Value & " And TransactionType ='Sale'")
+            S = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction Where Date < #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "# And ItemID=" & P.Fields("ItemID").Value & " And TransactionType ='Sale'")
 
             ' For example, 120 purchased and 45 sold before the From date give an opening balance
             ' of 75.
@@ -41,11 +41,11 @@ Public Class frmStockReport
             lb.SubItems.Add(Format(Val(Op), "0.00"))
             ' Between includes both end dates. Formatting drops the time of day, so whole days are
             ' compared.
-            S = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction Where Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And ItemID=" & P.Fields("ItemID").Value & " And TransactionType ='Purchase'")
+            S = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction Where Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And ItemID=" & P.Fields("ItemID").Value & " And TransactionType ='Purchase'")
             lb.SubItems.Add(Format(IIf(S.Fields("a").Value Is Date1, 0, S.Fields("a").Value), "0.00"))
             Purchase = IIf(S.Fields("a").Value Is Date1, 0, S.Fields("a").Value)
             S.Close()
-            S = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction Where Date Between #" & Format(dtpFromDate.Value, "dd-MMM-yy") & "#And#" & Format(dtpToDate.Value, "dd-MMM-yy") & "# And ItemID=" & P.Fields("ItemID").Value & " And TransactionType ='Sale'")
+            S = cnDao.OpenRecordset("Select Sum(Qty)as a From Transaction Where Date Between #" & Format(dtpFromDate.Value, "yyyy-MM-dd") & "#And#" & Format(dtpToDate.Value, "yyyy-MM-dd") & "# And ItemID=" & P.Fields("ItemID").Value & " And TransactionType ='Sale'")
             lb.SubItems.Add(Format(IIf(S.Fields("a").Value Is Date1, 0, S.Fields("a").Value), "0.00"))
             Sale = IIf(S.Fields("a").Value Is Date1, 0, S.Fields("a").Value)
             S.Close()

@@ -264,7 +264,7 @@ Err1:   MsgBox("Error " & Err.Number & Chr(13) & " " & Err.Description, MsgBoxSt
         ' Balance as of vDate is the opening balance plus the sum of Tran.Amount1 for this account
         ' on or before that date. For example, OpBal 1000 with Amount1 rows of 250 and -400 up to
         ' the date gives 850.
-        Qry1 = "Select AccountID,OpBal,DC,(Select Sum(Amount1) From Tran Where Date <=#" & Format(vDate, "dd-MMM-yy") & "# And Tran.AccountID=Account.AccountID)as AccBal from Account Where AccountID=" & Val(vAccountID) & ""
+        Qry1 = "Select AccountID,OpBal,DC,(Select Sum(Amount1) From Tran Where Date <=#" & Format(vDate, "yyyy-MM-dd") & "# And Tran.AccountID=Account.AccountID)as AccBal from Account Where AccountID=" & Val(vAccountID) & ""
         DBal = cnDao.OpenRecordset(Qry1)
         Do While DBal.EOF = False
             ' A null OpBal counts as 0. So does an account with no Tran rows up to the date, since

@@ -1,4 +1,0 @@
-Partial Class frmMilkPurchase
-    Inherits System.Windows.Forms.Form
-
-End Class

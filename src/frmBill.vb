@@ -8,7 +8,7 @@ Public Class frmBill
     End Sub
 
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
-        If MsgBox("Are you sure to delete this entry", 36, "Confirm Delete") = MsgBoxResult.Yes Then
+        If MsgBox("Are you sure to delete this entry", vbQuestion + vbYesNo, "Confirm Delete") = MsgBoxResult.Yes Then
             ' Deletes the bill's rows from Tran, Voucher and Transaction by the hidden
             ' txtVoucherID; Val gives 0 for empty text.
             cnDao.Execute("Delete * From [Tran] Where [VoucherID]=" & Val(txtVoucherID.Text) & "")

@@ -187,7 +187,7 @@ err:
 
     Private Sub dtpFromDate_KeyDown(sender As Object, e As KeyEventArgs) Handles dtpFromDate.KeyDown
         ' Enter (key code 13) moves focus From date, To date, OK.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Return Then
             dtpToDate.Focus()
         End If
     End Sub
@@ -200,7 +200,7 @@ err:
     
 
     Private Sub dtpToDate_KeyDown(sender As Object, e As KeyEventArgs) Handles dtpToDate.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Return Then
             cmdOK.Focus()
         End If
     End Sub
@@ -267,7 +267,7 @@ err:
     End Sub
 
     Private Sub txtSearch_KeyDown(sender As Object, e As KeyEventArgs) Handles txtSearch.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Return Then
             txtSearch1.Focus()
         End If
     End Sub
@@ -277,7 +277,7 @@ err:
     End Sub
 
     Private Sub txtSearch1_KeyDown(sender As Object, e As KeyEventArgs) Handles txtSearch1.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Return Then
             cmdOK.Focus()
         End If
     End Sub

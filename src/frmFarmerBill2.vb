@@ -100,13 +100,13 @@ Public Class frmFarmerBill2
 
     Private Sub dtpFromDate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dtpFromDate.KeyDown
         ' Key code 13 is Enter. It moves focus from the from-date to the to-date and then to OK.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Return Then
             dtpToDate.Focus()
         End If
     End Sub
 
     Private Sub dtpToDate_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dtpToDate.KeyDown
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Return Then
             cmdOK.Focus()
         End If
     End Sub

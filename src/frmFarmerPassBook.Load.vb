@@ -46,7 +46,7 @@ Partial Public Class frmFarmerPassBook
     Private Sub frmFarmerPassBook_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' 27 is the Escape key code. Keys pressed while a child control has focus reach this
         ' handler only when the form's KeyPreview is set.
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             Me.Close()
         End If
     End Sub

@@ -90,7 +90,7 @@ ErrHandle:
 
     Private Sub txtSubtotal_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSubtotal.KeyDown
         ' Enter only moves focus to Save. It does not save.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Return Then
             cmdSave.Focus()
         End If
     End Sub

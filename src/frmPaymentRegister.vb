@@ -352,7 +352,7 @@ SecondLable:
                         cnDao.Execute("Delete * From [Voucher] Where [VoucherID]=" & Val(Lv1.Items.Item(J).Text) & "")
                     End If
                 Next
-                MsgBox("Selected Entries are Deleted Sucessfully", 64)
+                MsgBox("Selected Entries are Deleted Sucessfully", vbInformation)
                 ' Reloading drops the deleted rows from the list and recomputes the total.
                 Lv1Load()
             End If

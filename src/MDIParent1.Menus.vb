@@ -78,7 +78,7 @@ Partial Public Class MDIParent1
             Dim rs As DAO.Recordset
             ' Quotes in the language name are doubled so an apostrophe stays part of the literal
             ' instead of ending it.
-            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
 
 
             ' Rows are matched by LabelText, and rows with no matching label are ignored. If two

@@ -14,7 +14,7 @@ Public Class MDIParent1
         ' The designer captions are English. Only other languages are read from the language
         ' table, and the ignored result means a failed lookup leaves the English captions in
         ' place.
-        If GetLaguageName <> "English" Then GetlblUnicode()
+        If GetLanguageName <> "English" Then GetlblUnicode()
         ' Set at load, so it overrides the Blue theme chosen in the designer.
         Ribbon1.ThemeColor = RibbonTheme.Blue_2010
     End Sub

@@ -156,7 +156,7 @@ err:
         lv.BackgroundImageTiled = True
     End Sub
 #End Region
-    Public GetLaguageName As String
+    Public GetLanguageName As String
     Public GetProductName As String
     Public CompanyEmail As String
     Public CompanyEmailPassword As String

@@ -27,7 +27,7 @@ Public Class frmAddressBook
             Dim RsGetLaguage As DAO.Recordset
             ' Doubling single quotes keeps the language name inside the SQL string literal.
             RsGetLaguage = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where " & _
-                    " LanguageName='" & Replace(GetLaguageName, "'", "''") & "'", , )
+                    " LanguageName='" & Replace(GetLanguageName, "'", "''") & "'", , )
             Do While RsGetLaguage.EOF = False
                 ' Appending "" turns a Null LanguageText into an empty caption. The translated
                 ' text replaces the whole caption, including any & access key.
@@ -74,7 +74,7 @@ Public Class frmAddressBook
         End With
         Lv1Load()
         ' Captions are replaced only for a language other than English.
-        If GetLaguageName <> "English" Then GetlblUnicode()
+        If GetLanguageName <> "English" Then GetlblUnicode()
     End Sub
     Private Sub Lv1Load()
         Dim Rs As DAO.Recordset

@@ -20,7 +20,7 @@ Public Class frmBounsRegister
         End With
         datepickaa()
         maxdaterecord()
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
             GetlblUnicode()
         End If
     End Sub
@@ -31,7 +31,7 @@ Public Class frmBounsRegister
             Dim Rs1 As DAO.Recordset
             ' Single quotes in the language name are doubled for the SQL string. One LabelText can
             ' set several controls; "Code" sets both the label and column 2.
-            Rs1 = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            Rs1 = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
             Do While Not Rs1.EOF
                 ' Appending "" turns a Null LanguageText into an empty string.
                 If Rs1.Fields("LabelText").Value = "Bouns Register" Then lblHeader.Text = Rs1.Fields("LanguageText").Value & ""
@@ -79,17 +79,17 @@ Public Class frmBounsRegister
     End Function
     Function maxdaterecord()
         On Error Resume Next
-        Dim nulldateNothing As DBNull = DBNull.Value
+        Dim nullValue As DBNull = DBNull.Value
         Dim rsFinMax As DAO.Recordset
         rsFinMax = cnDao.OpenRecordset("Select Max(Date) From [Voucher] Where TransactionType In ('Milk Purchase')")
         With rsFinMax
-            If rsFinMax.Fields(0).Value Is nulldateNothing Then
+            If rsFinMax.Fields(0).Value Is nullValue Then
                 dtpFromDate.Value = Today
                 dtpToDate.Value = Today
             Else
-                dtpFromDate.Value = IIf(rsFinMax.Fields(0).Value Is nulldateNothing, 0, rsFinMax.Fields(0).Value)
+                dtpFromDate.Value = IIf(rsFinMax.Fields(0).Value Is nullValue, 0, rsFinMax.Fields(0).Value)
 
-                dtpToDate.Value = IIf(rsFinMax.Fields(0).Value Is nulldateNothing, 0, rsFinMax.Fields(0).Value)
+                dtpToDate.Value = IIf(rsFinMax.Fields(0).Value Is nullValue, 0, rsFinMax.Fields(0).Value)
 
             End If
         End With
@@ -121,7 +121,7 @@ Public Class frmBounsRegister
     Function Lv1Load()
         On Error GoTo Err
         Dim Lsn As ListViewItem
-        Dim nulldateNothing As DBNull = DBNull.Value
+        Dim nullValue As DBNull = DBNull.Value
         Dim Rs1, Rs2 As DAO.Recordset
         Dim Filt As String
         If txtSearch.Text = "" Then
@@ -151,7 +151,7 @@ Public Class frmBounsRegister
             Rs2.Close()
             Lsn.SubItems.Add(Rs1.Fields("AccountName").Value & "")
             Lsn.SubItems.Add(Rs1.Fields("LongNarration").Value & "")
-            Lsn.SubItems.Add(Format(IIf(Rs1.Fields("TotalAmount").Value Is nulldateNothing, 0, Rs1.Fields("TotalAmount").Value), "0.00"))
+            Lsn.SubItems.Add(Format(IIf(Rs1.Fields("TotalAmount").Value Is nullValue, 0, Rs1.Fields("TotalAmount").Value), "0.00"))
 
             Rs1.MoveNext()
         Loop

@@ -29,7 +29,7 @@ Public Class frmCompanyMaster
                 .Add("", 0)
             End With
         End With
-        If GetLaguageName <> "English" Then GetlblUnicode()
+        If GetLanguageName <> "English" Then GetlblUnicode()
         GetPathLoad()
         GetLoadCompany()
     End Sub
@@ -126,7 +126,7 @@ Public Class frmCompanyMaster
     Private Function GetlblUnicode()
         Try
             Dim Rs As DAO.Recordset
-            Rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            Rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
             Do Until Rs.EOF
                 If Rs.Fields("LabelText").Value = "Select Company" Then lblHeader.Text = "" & Rs.Fields("LanguageText").Value & ""
                 If Rs.Fields("LabelText").Value = "Look in Data Path" Then lblLookPath.Text = "" & Rs.Fields("LanguageText").Value & ""
@@ -153,7 +153,7 @@ Public Class frmCompanyMaster
         Dim RcptNoVal As Integer
         filepath = Lv1.SelectedItems(0).SubItems(2).Text
         cnDao = de.OpenDatabase(filepath & "\Accountant12.accdb")
-        Call DatabseUpdate()
+        Call DatabaseUpdate()
         GetCheckAMCRecord()
         Dim Rs As DAO.Recordset
         Dim RVal As String

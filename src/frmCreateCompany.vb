@@ -29,7 +29,7 @@ Public Class frmCreateCompany
         End If
 
         Err.Clear()
-        If GetLaguageName <> "English" Then GetlblUnicode()
+        If GetLanguageName <> "English" Then GetlblUnicode()
         GetDataPath()
         LoadAllState()
         cboState.SelectedIndex = 0
@@ -330,7 +330,7 @@ Err:
         Dim rlblUnicode As DAO.Recordset
         Try
             Dim qdLanguage = cnDaoLanguage.CreateQueryDef("", "PARAMETERS pLanguageName Text ( 255 ); Select * From LanguagePack Where  LanguageName=[pLanguageName]")
-            qdLanguage.Parameters("pLanguageName").Value = GetLaguageName
+            qdLanguage.Parameters("pLanguageName").Value = GetLanguageName
             rlblUnicode = qdLanguage.OpenRecordset()
             While Not rlblUnicode.EOF
                 If rlblUnicode("LabelText").Value = "Enter Name of Company / Firm / Organization" Then

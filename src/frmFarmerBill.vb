@@ -35,7 +35,7 @@ Public Class frmFarmerBill
             End If
         Next
 
-        If GetLaguageName <> "English" Then GetlblUnicode()
+        If GetLanguageName <> "English" Then GetlblUnicode()
 
         ' The bounds must be set before the values. A value outside MinDate or MaxDate raises an
         ' error, which On Error Resume Next then skips.
@@ -51,7 +51,7 @@ Public Class frmFarmerBill
         Dim rs As DAO.Recordset
 
         Try
-            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & GetLaguageName & "'")
+            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & GetLanguageName & "'")
             While Not rs.EOF
                 If rs.Fields("LabelText").Value = "Farmer Bill" Then lblHeader.Text = rs.Fields("LanguageText").Value & ""
 

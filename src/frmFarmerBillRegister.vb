@@ -41,7 +41,7 @@ Public Class frmFarmerBillRegister
         ' raises an error, which On Error Resume Next then skips, leaving the old value in place.
         datepickaa()
         maxdaterecord()
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
             GetlblUnicode()
         End If
     End Sub
@@ -54,7 +54,7 @@ Public Class frmFarmerBillRegister
     Private Function GetlblUnicode()
         Try
             Dim rsLanguage As DAO.Recordset
-            rsLanguage = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            rsLanguage = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
             While rsLanguage.EOF = False
                 If rsLanguage.Fields("LabelText").Value = "Bill Book" Then
                     lblHeader.Text = (rsLanguage.Fields("LanguageText").Value)

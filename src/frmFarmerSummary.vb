@@ -42,7 +42,7 @@ Public Class frmFarmerSummary
         Next
         datepickaa()
         maxdaterecord()
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
             GetlblUnicode()
         End If
     End Sub
@@ -56,7 +56,7 @@ Public Class frmFarmerSummary
             Dim Rs As DAO.Recordset
             ' Doubling single quotes keeps a language name containing an apostrophe from breaking
             ' the SQL string.
-            Rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            Rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
             While Rs.EOF = False
                 If Rs.Fields("LabelText").Value = "Summary" Then
                     Me.lblHeader.Text = Rs.Fields("LanguageText").Value & ""

@@ -55,7 +55,7 @@ Public Class frmItemWiseStock
 
         End With
 
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
 
             GetlblUnicode()
 
@@ -380,7 +380,7 @@ L0:
 
             Dim rs As DAO.Recordset
             ' Quotes in the language name are doubled to keep the SQL literal intact.
-            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where " & " LanguageName=" & "'" & Replace(GetLaguageName, "'", "''") & "'")
+            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where " & " LanguageName=" & "'" & Replace(GetLanguageName, "'", "''") & "'")
 
             Do Until rs.EOF
 

@@ -29,7 +29,7 @@ Public Class frmItemsBook
             .Add("Prch Price", 150, HorizontalAlignment.Right)
             .Add("Sale Price", 150, HorizontalAlignment.Right)
         End With
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
             GetlblUnicode()
         End If
 
@@ -41,7 +41,7 @@ Public Class frmItemsBook
             ' Rows are matched on LabelText. "Item Name" sets both the label and column 1, and
             ' "Rate" sets column 2. Any error returns "Catch" and leaves the English designer
             ' texts.
-            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
             While Not rs.EOF
                 If rs.Fields("LabelText").Value = "Item List" Then lblHeader.Text = rs.Fields("LanguageText").Value & ""
                 If rs.Fields("LabelText").Value = "Item Name" Then lblItemName.Text = rs.Fields("LanguageText").Value & ""

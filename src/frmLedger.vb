@@ -63,7 +63,7 @@ Public Class frmLedger
         lblBackColor()
         SetListViewAlternateColors(Lv1, Color.White, Color.AliceBlue, 44)
         ' Labels keep their designer text when the language is English.
-        If Not GetLaguageName = "English" Then GetlblUnicode()
+        If Not GetLanguageName = "English" Then GetlblUnicode()
         datepickaa()
         maxdaterecord()
     End Sub
@@ -346,7 +346,7 @@ Public Class frmLedger
     Private Function GetlblUnicode()
         Try
             Dim rs As DAO.Recordset
-            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
             Do While Not rs.EOF
                 If rs.Fields("LabelText").Value = "Ledger" Then lblHeader.Text = rs.Fields("LanguageText").Value & ""
                 If rs.Fields("LabelText").Value = "Code" Then lblPartyCode.Text = rs.Fields("LanguageText").Value & ""

@@ -79,7 +79,7 @@ Partial Public Class frmMilkPurchase
 
         GetOptions()
         GetSMSEntryOptions()
-        If GetLaguageName <> "English" Then GetlblUnicode()
+        If GetLanguageName <> "English" Then GetlblUnicode()
         cboShift.SelectedIndex = 0
         cboMilkType.SelectedIndex = 0
 

@@ -35,7 +35,7 @@ Partial Public Class frmMilkPurchase
             cboMilkType.Focus()
             ' Enter always moves on to the milk type, but FAT/SNF is recalculated only when option
             ' OT6 is "Y".
-            If GetCalculateSNFToCLR = "Y" Then
+            If GetCalculateSNFFromCLR = "Y" Then
                 CalculateFATSNF()
             End If
         End If
@@ -237,7 +237,7 @@ Partial Public Class frmMilkPurchase
     ''' </summary>
     Private Function GetlblUnicode()
         Dim rs7 As DAO.Recordset
-        rs7 = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" + Replace(GetLaguageName, "'", "''") + "'")
+        rs7 = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" + Replace(GetLanguageName, "'", "''") + "'")
         While Not rs7.EOF
             If rs7.Fields("LabelText").Value = "Milk Purchase" Then
                 lblHeader.Text = rs7.Fields("LanguageText").Value
@@ -365,7 +365,7 @@ Partial Public Class frmMilkPurchase
                 Lv1.Columns(4).Width = 60
 
             End If
-            GetCalculateSNFToCLR = rs.Fields("OT6").Value & ""
+            GetCalculateSNFFromCLR = rs.Fields("OT6").Value & ""
             GetMilkRateFromOptions = rs.Fields("GetMilkRates").Value & ""
             GetMilkRateBuffaloFromOptions = rs.Fields("OT11").Value & ""
             GetMilkRateCowFromOptions = rs.Fields("OT12").Value & ""

@@ -96,7 +96,7 @@ ErrHandle:
     End Sub
 
     Function CalculateFATSNF()
-        If GetCalculateSNFToCLR = "Y" Then
+        If GetCalculateSNFFromCLR = "Y" Then
             If cboMilkType.SelectedIndex = 0 Then
                 ' SNF = fat x 0.2 + CLR / 4 + addition, as the option "Calculate S.N.F. From C.L.R." says.
                 txtSNFPercentage.Text = Format(Val(Val(txtFatPercentage.Text) * 0.2#) + Val(Val(txtCLRPercentage.Text) / 4# + Val(GetSNFAddBuffalo)), "0.0")
@@ -241,11 +241,11 @@ ErrHandle:
     Function GetCowFormulaListWise()
 
         GetCowListRate()
-        GetCalulcateAmt()
+        GetCalculateAmt()
 
     End Function
 
-    Function GetCalulcateAmt()
+    Function GetCalculateAmt()
         ' Amount = quantity x milk rate.
         txtSubtotal.Text = Format((Val(txtQty.Text) * Val(txtMilkRate.Text)), "0.00")
         If Val(GetAutoRoundOff) = 1 Then

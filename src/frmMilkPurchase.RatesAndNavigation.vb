@@ -123,9 +123,9 @@ Partial Public Class frmMilkPurchase
         End If
     End Function
     Public Function GetBuffaloFormulaListWise()
-        ' txtMilkRate is filled from the list before GetCalulcateAmt runs.
+        ' txtMilkRate is filled from the list before GetCalculateAmt runs.
         GetBMListRate()
-        GetCalulcateAmt()
+        GetCalculateAmt()
     End Function
     Public Function GetBMListRate()
         Dim Ord As DBNull
@@ -147,7 +147,7 @@ Partial Public Class frmMilkPurchase
     Private Sub txtCLRPercentage_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtCLRPercentage.KeyDown
         If e.KeyCode = Keys.Enter Then
             cboMilkType.Focus()
-            If GetCalculateSNFToCLR = "Y" Then
+            If GetCalculateSNFFromCLR = "Y" Then
                 CalculateFATSNF()
             End If
         End If

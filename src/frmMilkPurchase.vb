@@ -7,7 +7,7 @@ Partial Public Class frmMilkPurchase
     ''' <summary>
     ''' Each option below is held as a String and is Nothing until assigned.
     ''' </summary>
-    Dim GetSNFAddBuffalo, GetSNFAddCow, GetCalculateSNFToCLR As String
+    Dim GetSNFAddBuffalo, GetSNFAddCow, GetCalculateSNFFromCLR As String
     Dim GetMilkRateFromOptions As String
     Dim GetInputMethod As String
     Dim GetMilkRateBuffaloFromOptions As String

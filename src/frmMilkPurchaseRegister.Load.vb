@@ -52,7 +52,7 @@ Partial Public Class frmMilkPurchaseRegister
         ' limits are set. If today falls outside them, the assignment error is skipped.
         datepickaa()
         maxdaterecord()
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
             GetlblUnicode()
         End If
         ' This assumes the designer filled both combo boxes, because index 0 throws on an empty
@@ -98,7 +98,7 @@ Err:
             Dim rs As DAO.Recordset
             ' Single quotes in the language name are doubled so that a name with an apostrophe
             ' still forms valid SQL.
-            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
 
             While Not rs.EOF
                 ' Every row is tested against every key, so one key can set several controls.

@@ -31,7 +31,7 @@ Public Class frmMilkRates
         ' SelectedIndexChanged is empty, so this does not load the grid; FillGridMilkType below
         ' does.
         cboMilkType.SelectedIndex = 0
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
             GetlblUnicode()
         End If
         FillGridMilkType()
@@ -314,7 +314,7 @@ PROC_ERR:
 
             Dim Rst As DAO.Recordset
             Rst = cnDaoLanguage.OpenRecordset("Select * From LanguagePack " &
-                                                    "Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+                                                    "Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
             Do While Rst.EOF = False
 
                 ' Only these two labels are translated, matched by their English text.

@@ -57,7 +57,7 @@ Partial Public Class frmMilkSale
     Function GetCowFormulaListWise()
         If Val(GetAccountCMRate) = 0 Then
             GetCowListRate()
-            GetCalulcateAmt()
+            GetCalculateAmt()
         Else
             If GetAccountCowRateType = "Fat" Then
                 txtSubtotal.Text = Format(Val(Val(txtQty.Text) * Val(txtFatPercentage.Text)) * Val(txtMilkRate.Text), "0.00")
@@ -69,7 +69,7 @@ Partial Public Class frmMilkSale
             End If
         End If
     End Function
-    Function GetCalulcateAmt()
+    Function GetCalculateAmt()
         txtSubtotal.Text = Format(Val(txtQty.Text) * Val(txtMilkRate.Text), "0.00")
         If Val(GetAutoRoundOff) = 1 Then
             txtSubtotal.Text = Round(Val(txtSubtotal.Text), 0)
@@ -135,7 +135,7 @@ Partial Public Class frmMilkSale
     Function GetBuffaloFormulaListWise()
         If Val(GetAccountBMRate) = 0 Then
             GetBMListRate()
-            GetCalulcateAmt()
+            GetCalculateAmt()
         Else
             If GetAccountBMRateType = "Fat" Then
                 txtSubtotal.Text = Format(Val(Val(txtQty.Text) * Val(txtFatPercentage.Text)) * Val(txtMilkRate.Text), "0.00")

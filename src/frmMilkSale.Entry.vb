@@ -72,7 +72,7 @@ Partial Public Class frmMilkSale
 		GetSMSEntryOptions()
 		
 		Call GetOptions()
-		If GetLaguageName <> "English" Then Call GetlblUnicode()
+		If GetLanguageName <> "English" Then Call GetlblUnicode()
 		
 		cboShift.SelectedIndex = 0
 		cboMilkType.SelectedIndex = 0

@@ -63,7 +63,7 @@ Partial Public Class frmMilkSale
     Private Function GetlblUnicode()
         Try
             Dim Rs As DAO.Recordset
-            Rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'", Missing.Value, Missing.Value, Missing.Value)
+            Rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'", Missing.Value, Missing.Value, Missing.Value)
             While Not Rs.EOF
                 If Rs.Fields("LabelText").Value = "Milk Sale" Then
                     lblHeader.Text = Rs.Fields("LanguageText").Value
@@ -188,7 +188,7 @@ Partial Public Class frmMilkSale
                 Lv1.Columns(8).Width = 60
                 Lv1.Columns(3).Width = 40 'Code
             End If
-            GetCalculateSNFToCLR = Rs.Fields("OT6").Value & ""
+            GetCalculateSNFFromCLR = Rs.Fields("OT6").Value & ""
             GetMilkRateFromOptions = Rs.Fields("GetMilkRates").Value & ""
             GetMilkRateBuffaloFromOptions = Rs.Fields("OT11").Value & ""
             GetMilkRateCowFromOptions = Rs.Fields("OT12").Value & ""

@@ -61,7 +61,7 @@ Partial Public Class frmMilkSale
     Private GetSNFAddBuffalo As String
     Private GetSNFAddCow As String
 
-    Private GetCalculateSNFToCLR As String
+    Private GetCalculateSNFFromCLR As String
 
     '=================For Selection Milk Rate===================
     Private GetMilkRateFromOptions As String

@@ -37,7 +37,7 @@ Public Class frmMilkSaleRegister
         Next
         datepickaa()
         maxdaterecord()
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
             GetlblUnicode()
         End If
         ' Lv1Load reads these indices to build its filters. No filter string is set while an index
@@ -55,7 +55,7 @@ Public Class frmMilkSaleRegister
 
         Try
             Dim rs1 As Recordset
-            rs1 = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            rs1 = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
             While rs1.EOF <> True
 
 

@@ -19,7 +19,7 @@ Public Class frmOutstandingRecievable
         End With
         datepickaa()
         maxdaterecord()
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
             GetlblUnicode()
         End If
     End Sub
@@ -28,7 +28,7 @@ Public Class frmOutstandingRecievable
             Dim rs As DAO.Recordset
 
             ' Single quotes in the language name are doubled so the SQL literal stays intact.
-            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
             While rs.EOF = False
 
                 If rs.Fields("LabelText").Value = "Balance List" Then lblHeader.Text = rs.Fields("LanguageText").Value & ""

@@ -52,7 +52,7 @@ Public Class frmPayment
         datepickaa()
         maxdaterecord()
         LoadAllRemaks()
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
             GetlblUnicode()
         End If
     End Sub
@@ -104,7 +104,7 @@ Public Class frmPayment
     Private Function GetlblUnicode()
         Try
             Dim Rs As DAO.Recordset
-            Rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            Rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
             Do While Not Rs.EOF
                 If Rs.Fields("LabelText").Value = "Payment" Then
                     lblHeader.Text = Rs.Fields("LanguageText").Value & ""

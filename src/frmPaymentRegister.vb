@@ -31,7 +31,7 @@ Public Class frmPaymentRegister
         maxdaterecord()
 
         'Add Language Pack Compatibility
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
             ' Runs after the columns exist because it renames columns 1 to 5.
             GetlblUnicode()
         End If
@@ -41,7 +41,7 @@ Public Class frmPaymentRegister
         Try
             Dim cn As DAO.Recordset
             ' Quotes in the language name are doubled so the SQL literal stays intact.
-            cn = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            cn = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
             Do While Not cn.EOF
                 ' Every row is tested against every label, so a later row with the same LabelText
                 ' overrides an earlier one.

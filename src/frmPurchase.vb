@@ -392,7 +392,7 @@ L0:
         datepickaa()
         maxdaterecord()
         ' For English, labels keep their designer text.
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
             Call GetlblUnicode()
         End If
         Call lblBackColor()
@@ -664,7 +664,7 @@ L0:
     Private Function GetlblUnicode()
         Try
             Dim rs2 As DAO.Recordset
-            rs2 = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'", , , )
+            rs2 = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'", , , )
             Do While rs2.EOF = False
                 ' Rows are matched on the English LabelText. A key such as Code sets both a label
                 ' and a grid column, and unmatched labels keep their text.

@@ -41,7 +41,7 @@ Public Class frmPurchaseRegister
         ' Runs after datepickaa, so the pickers already carry the financial year bounds when their
         ' values are set.
         maxdaterecord()
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
             GetlblUnicode()
         End If
 
@@ -53,7 +53,7 @@ Public Class frmPurchaseRegister
     Private Function GetlblUnicode()
         Dim cmnd As Recordset = Nothing
         Try
-            cmnd = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            cmnd = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
             Do While cmnd.EOF <> True
 
                 If cmnd.Fields("LabelText").Value = "Purchase Register" Then

@@ -65,7 +65,7 @@ Public Class frmReceipt
         LoadAllRemaks()
         ' GetlblUnicode must run after the columns above exist, or Columns.Item throws. The catch
         ' then leaves the remaining labels untranslated.
-        If GetLaguageName = "English" Then
+        If GetLanguageName = "English" Then
 
         Else
             GetlblUnicode()
@@ -120,7 +120,7 @@ Public Class frmReceipt
     Private Function GetlblUnicode()
         Try
             Dim RsEntry As DAO.Recordset
-            RsEntry = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & GetLaguageName & "'")
+            RsEntry = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & GetLanguageName & "'")
             Do While Not RsEntry.EOF
                 If RsEntry!LabelText.Value = "Payment" Then
                     lblHeader.Text = RsEntry!LanguageText.Value & ""

@@ -25,14 +25,14 @@ Public Class frmReceiptRegister
         End With
         datepickaa()
         ' Labels are replaced only for languages other than English.
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
             GetlblUnicode()
         End If
     End Sub
     Private Function GetlblUnicode()
         Dim rs As Recordset
         Try
-            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & GetLaguageName & "'")
+            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & GetLanguageName & "'")
             While Not rs.EOF
                 If (rs.Fields!LabelText.Value = "Receipt Book") Then lblHeader.Text = rs.Fields!LanguageText.Value & ""
                 ' "Code" sets both the filter label and the Code column header.

@@ -473,7 +473,7 @@ Label:
         maxdaterecord()
         GetSMSEntryOptions()
         ' Must run after the Lv1 columns exist, since it renames Columns(2) to Columns(8).
-        If GetLaguageName <> "English" Then GetlblUnicode()
+        If GetLanguageName <> "English" Then GetlblUnicode()
         lblBackColor()
         LoadAllItem()
         Lv1Load()
@@ -485,7 +485,7 @@ Label:
     Private Function GetlblUnicode()
         Try
             Dim rs As DAO.Recordset
-            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            rs = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
             Do While rs.EOF = False
                 If rs.Fields("LabelText").Value = "Sale" Then
                     lblHeader.Text = rs.Fields("LanguageText").Value & ""

@@ -41,7 +41,7 @@ Public Class frmSaleRegister
         datepickaa()
 
         maxdaterecord()
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
             GetlblUnicode()
 
         End If
@@ -287,7 +287,7 @@ Lv1Load_Error:
     Private Function GetlblUnicode()
         Try
             Dim rsl As Recordset
-            rsl = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            rsl = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
 
             Do While Not rsl.EOF
                 If rsl.Fields("LabelText").Value = "Sale Register" Then

@@ -22,7 +22,7 @@ Public Class frmSplash
         cnDaoLanguage.Execute("Update [LastChoice] Set LastChoiceID=" & Val(cboLanguage.SelectedIndex) & "")
 
 
-        GetLaguageName = cboLanguage.Text
+        GetLanguageName = cboLanguage.Text
 
 
         Me.Hide()

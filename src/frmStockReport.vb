@@ -133,7 +133,7 @@ closeRs:
         End With
         datepickaa()
         maxdaterecord()
-        If GetLaguageName <> "English" Then
+        If GetLanguageName <> "English" Then
             GetlblUnicode()
         End If
     End Sub
@@ -232,7 +232,7 @@ closeRs:
         Dim LabelChange As DAO.Recordset
         Try
             'LanguagePack
-            LabelChange = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLaguageName, "'", "''") & "'")
+            LabelChange = cnDaoLanguage.OpenRecordset("Select * From LanguagePack Where  LanguageName='" & Replace(GetLanguageName, "'", "''") & "'")
             While Not LabelChange.EOF
 
                 If LabelChange.Fields("LabelText").Value = "Stock Report" Then

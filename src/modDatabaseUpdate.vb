@@ -1,6 +1,6 @@
 Module modDatabaseUpdate
     ' Brings the opened company database up to the template's tables and columns.
-    Public Sub DatabseUpdate()
+    Public Sub DatabaseUpdate()
         Dim dbTemplate As Database = de.OpenDatabase(Application.StartupPath & "\DB\Accountant12_Backup.accdb")
         Dim rs As DAO.Recordset, Columns As String
         For Each TableName As String In New String() {"Voucher", "Transaction1", "[Transaction]", "Tran", "Account", "Company", "FinancialYear", "Options", "VatJournal", "MilkRates", "Items", "Ledger", "Users"}

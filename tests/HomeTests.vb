@@ -131,7 +131,7 @@ Public Class HomeTests
 
     <Fact>
     Public Sub ChosenLanguageGivesCaptions()
-        Dim F = MyProject.Forms, Was = GetLaguageName, Choice = cnDaoLanguage.OpenRecordset("Select LastChoiceID From LastChoice").Fields(0).Value
+        Dim F = MyProject.Forms, Was = GetLanguageName, Choice = cnDaoLanguage.OpenRecordset("Select LastChoiceID From LastChoice").Fields(0).Value
         cnDaoLanguage.Execute("Insert Into LanguageMaster (LanguageID, LanguageName) Values (9, 'Marathi')")
         For Each r In {"Select Company', 'कंपनी निवडा", "Farmer Book', 'शेतकरी पुस्तक"}
             cnDaoLanguage.Execute("Insert Into LanguagePack (LanguageID, LanguageName, LabelText, LanguageText) Values (9, 'Marathi', '" & r & "')")
@@ -151,7 +151,7 @@ Public Class HomeTests
             cnDaoLanguage.Execute("Delete From LanguagePack Where LanguageID=9")
             cnDaoLanguage.Execute("Delete From LanguageMaster Where LanguageID=9")
             cnDaoLanguage.Execute("Update LastChoice Set LastChoiceID=" & Choice)
-            GetLaguageName = Was
+            GetLanguageName = Was
             F.frmSplash.Close()
             F.MDIParent1.Dispose()
         End Try

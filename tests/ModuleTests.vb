@@ -29,7 +29,7 @@ Public Class ModuleTests
         NewCompany()
         cnDao.Execute("Alter Table Account Drop Column DC")
         cnDao.Execute("Drop Table Ledger")
-        DatabseUpdate()
+        DatabaseUpdate()
         Assert.True(cnDao.OpenRecordset("Select DC From Account").EOF)
         Assert.True(cnDao.OpenRecordset("Select Op1, OT1 From Ledger").EOF)
     End Sub

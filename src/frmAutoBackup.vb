@@ -73,7 +73,7 @@ Err_Handler:
     End Function
     Private Function IsRarRunning(ByVal pid As Integer) As Boolean
         Try
-            Return Not System.Diagnostics.Process.GetProcessById(pid).HasExited
+            Return Not Process.GetProcessById(pid).HasExited
         Catch ex As ArgumentException
             Return False
         End Try

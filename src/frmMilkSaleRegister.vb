@@ -302,7 +302,7 @@ Public Class frmMilkSaleRegister
             Else
                 lvItem.SubItems.Add("CM")
             End If
-            lvItem.SubItems.Add("" & rs.Fields("PartyCode").Value & "")
+            lvItem.SubItems.Add(rs.Fields("PartyCode").Value & "")
             lvItem.SubItems.Add(rs.Fields("AccountName").Value)
             lvItem.SubItems.Add(Format(IIf(rs.Fields("Qty").Value Is aa, 0, rs.Fields("Qty").Value), "0.00"))
             lvItem.SubItems.Add(Format(IIf(rs.Fields("FatPercentage").Value Is aa, 0, rs.Fields("FatPercentage").Value), "0.00"))

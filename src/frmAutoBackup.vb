@@ -61,16 +61,6 @@ Public Class frmAutoBackup
 Err_Handler:
         MsgBox("Error " & Err.Number & Chr(13) & " " & Err.Description, MsgBoxStyle.Information, "")
     End Sub
-    Public Function IsProcessRunning() As Boolean
-        Dim x As Object
-        Dim y As Object
-        ' Any running WinRAR.exe counts, not only the one started by this form.
-        For Each x In Process.GetProcessesByName("WinRAR")
-            y = x
-            Return True
-        Next
-        Return False
-    End Function
     Private Function IsRarRunning(ByVal pid As Integer) As Boolean
         Try
             Return Not Process.GetProcessById(pid).HasExited

@@ -46,6 +46,10 @@ Public Class frmCompany
             txtSubName.Text = rs.Fields("StateCode").Value & ""
             txtPinCode.Text = rs.Fields("PinCode").Value & ""
             cboDistt.Text = rs.Fields("Distt").Value & ""
+            txtArea.Text = rs.Fields("Area").Value & ""
+            cboTaxSystem.Text = rs.Fields("TaxSystem").Value & ""
+            txtGSTNo.Text = rs.Fields("GSTNo").Value & ""
+            txtDealsIn.Text = rs.Fields("DealsIn").Value & ""
             ' Unlike the fields above there is no & "" here, so a Null ISDCode raises an error and
             ' this line is skipped.
             cboCountry.Text = rs.Fields("ISDCode").Value
@@ -85,6 +89,10 @@ Public Class frmCompany
         rs.Fields("StateCode").Value = txtSubName.Text
         rs.Fields("PinCode").Value = txtPinCode.Text
         rs.Fields("Distt").Value = cboDistt.Text
+        rs.Fields("Area").Value = txtArea.Text
+        rs.Fields("TaxSystem").Value = cboTaxSystem.Text
+        rs.Fields("GSTNo").Value = txtGSTNo.Text
+        rs.Fields("DealsIn").Value = txtDealsIn.Text
         rs.Fields("ISDCode").Value = cboCountry.Text
         ' With no country selected this stores -1, and on the next load that clears the country
         ' box.

@@ -154,6 +154,7 @@ Public Class SettingsTests
         Dim f = MyProject.Forms.frmCompany
         Assert.Equal("Gopal Dairy Pune", f.txtCompanyName.Text & " " & f.txtCity.Text)
         f.txtCity.Text = "Nashik" : f.txtEmail.Text = "a@b.c" : f.cboCountry.SelectedIndex = 3
+        f.txtArea.Text = "East" : f.cboTaxSystem.Text = "VAT" : f.txtGSTNo.Text = "27AB" : f.txtDealsIn.Text = "Bank"
         Answer("OK")
         f.cmdApply.PerformClick()
         Assert.Equal("Company Updated", Said.Single())
@@ -161,7 +162,7 @@ Public Class SettingsTests
         f.Close()
         m.mnuCompanyInfo.PerformClick()
         f = MyProject.Forms.frmCompany
-        Assert.Equal("Nashik a@b.c 3", String.Join(" ", f.txtCity.Text, f.txtEmail.Text, f.cboCountry.SelectedIndex))
+        Assert.Equal("Nashik a@b.c 3 East VAT 27AB Bank", String.Join(" ", f.txtCity.Text, f.txtEmail.Text, f.cboCountry.SelectedIndex, f.txtArea.Text, f.cboTaxSystem.Text, f.txtGSTNo.Text, f.txtDealsIn.Text))
         f.txtCompanyName.Text = "" : f.txtCity.Text = "Pune"
         Answer("OK")
         f.cmdApply.PerformClick()

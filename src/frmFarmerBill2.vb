@@ -369,8 +369,8 @@ Err_:
                 rs.Fields("MilkType").Value = Lv1.Items(I).SubItems(4).Text
                 rs.Fields("ON1").Value = Val(Lv1.Items(I).SubItems(5).Text)
                 rs.Fields("ON2").Value = Val(Lv1.Items(I).SubItems(6).Text)
-                rs.Fields("ON2").Value = Val(Lv1.Items(I).SubItems(7).Text)
-                rs.Fields("ON2").Value = Val(Lv1.Items(I).SubItems(8).Text)
+                rs.Fields("ON3").Value = Val(Lv1.Items(I).SubItems(7).Text)
+                rs.Fields("ON4").Value = Val(Lv1.Items(I).SubItems(8).Text)
                 rs.Fields("TotalAmount").Value = Val(Lv1.Items(I).SubItems(9).Text)
                 rs.Fields("LongNarration").Value = Lv1.Items(I).SubItems(4).Text & " Qty : " & Val(Lv1.Items(I).SubItems(7).Text) & ", Avg Fat : " & Val(Lv1.Items(I).SubItems(8).Text)
                 rs.Update(1, 0)

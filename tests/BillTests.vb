@@ -179,7 +179,7 @@ Public Class BillTests
         Answer("OK")
         f.cmdPOST.PerformClick()
         Assert.Equal({"All Selected Post Entries Sucessfully"}, Said)
-        Assert.Equal("5|1|BM|456|31/12/2026|BM Qty : 10, Avg Fat : 6;6|2|BM|266|31/12/2026|BM Qty : 5, Avg Fat : 7", Rows("Select VoucherID, AccountID, MilkType, TotalAmount, Date, LongNarration From Voucher Where TransactionType='Farmer Bill'"))
+        Assert.Equal("5|1|BM|10|0|10|6|456|31/12/2026|BM Qty : 10, Avg Fat : 6;6|2|BM|5|0|5|7|266|31/12/2026|BM Qty : 5, Avg Fat : 7", Rows("Select VoucherID, AccountID, MilkType, ON1, ON2, ON3, ON4, TotalAmount, Date, LongNarration From Voucher Where TransactionType='Farmer Bill'"))
         Assert.Equal("5|1|456|-456|C|Farmer Bill;6|2|266|-266|C|Farmer Bill", Rows("Select VoucherID, AccountID, Amount, Amount1, DC, TranType From Tran"))
         f.cmdPrint.PerformClick()
         Handed("\FarmerSummary.rpt", "T1=1	T2=Ram	T4=BM	T5=10.00	T6=456.00	T11=3", "T1=2	T2=Shyam")

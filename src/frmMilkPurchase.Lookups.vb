@@ -419,7 +419,7 @@ Err:
     ''' </summary>
     Public Function GetSMSTempEntryWise()
         Dim rs As DAO.Recordset
-        rs = cnDao.OpenRecordset("Select * From VatJournal Where Tax In ('Milk Purchase')")
+        rs = cnDao.OpenRecordset("Select * From VatJournal Where Tax In ('Milk Purchase') And (OT2 Is Null OR OT2='SMS')")
         While Not rs.EOF
             If IIf(rs.Fields("ON2").Value Is NULL, 0, rs.Fields("ON2").Value) = 1 Then
                 GetMessageTemplate = rs.Fields("OM1").Value & ""

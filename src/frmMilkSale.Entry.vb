@@ -82,7 +82,7 @@ Partial Public Class frmMilkSale
 
     Public Function GetSMSTempEntryWise()
         Dim Rs As DAO.Recordset
-        Rs = cnDao.OpenRecordset("Select * From VatJournal Where Tax In ('Milk Sale')")
+        Rs = cnDao.OpenRecordset("Select * From VatJournal Where Tax In ('Milk Sale') And (OT2 Is Null OR OT2='SMS')")
         Do While Rs.EOF = False
             ' GetMessageTemplate takes OM1 from the last row whose ON2 is 1. If no row has ON2 =
             ' 1, the previous value is left untouched.

@@ -59,10 +59,10 @@ Public Class frmPayment
 
     Public Function GetSMSTempEntryWise()
         Dim Rs1 As DAO.Recordset
-        Rs1 = cnDao.OpenRecordset("Select * From VatJournal Where Tax In ('Payment')")
+        Rs1 = cnDao.OpenRecordset("Select * From VatJournal Where Tax In ('Payment') And (OT2 Is Null OR OT2='SMS')")
         Do While Not Rs1.EOF
-            ' Every Payment row is read whatever its OT2, and the last one with ON2 = 1 wins. If
-            ' none matches, the template left by an earlier call is kept.
+            ' Of the SMS rows, the last one with ON2 = 1 wins. If none matches, the template left
+            ' by an earlier call is kept.
             If IIf(Rs1.Fields("ON2").Value Is NULL, 0, Rs1.Fields("ON2").Value) = 1 Then
                 GetMessageTemplate = Rs1.Fields("OM1").Value & ""
             End If

@@ -860,7 +860,7 @@ L0:
     Public Function GetSMSTempEntryWise()
         Dim rs As DAO.Recordset
 
-        rs = cnDao.OpenRecordset("Select * From VatJournal Where Tax In ('Stock Purchase')", , , )
+        rs = cnDao.OpenRecordset("Select * From VatJournal Where Tax In ('Stock Purchase') And (OT2 Is Null OR OT2='SMS')", , , )
         Do While rs.EOF = False
             ' Only rows with ON2 = 1 set the template, and the last such row wins. With none, the
             ' previous template stays.

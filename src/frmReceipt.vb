@@ -19,10 +19,10 @@ Public Class frmReceipt
 
     Public Function GetSMSEntryOptions()
         Dim RsEntry As DAO.Recordset
-        RsEntry = cnDao.OpenRecordset("Select * From VatJournal Where Tax In ('Receipt')")
+        RsEntry = cnDao.OpenRecordset("Select * From VatJournal Where Tax In ('Receipt') And (OT2 Is Null OR OT2='SMS')")
         Do While Not RsEntry.EOF
-            ' A null ON2 becomes 0. Every Receipt row is read, so the last row returned sets the
-            ' flag. The second query does the same for the WhatsApp rows only.
+            ' A null ON2 becomes 0. Of the SMS rows, the last one returned sets the flag. The
+            ' second query does the same for the WhatsApp rows only.
             GetSMSTemp = IIf(RsEntry!ON2.Value Is NULL, 0, RsEntry!ON2.Value)
             RsEntry.MoveNext()
         Loop
@@ -73,7 +73,7 @@ Public Class frmReceipt
     End Sub
     Public Function GetSMSTempEntryWise()
         Dim RsEntry As DAO.Recordset
-        RsEntry = cnDao.OpenRecordset("Select * From VatJournal Where Tax In ('Receipt')")
+        RsEntry = cnDao.OpenRecordset("Select * From VatJournal Where Tax In ('Receipt') And (OT2 Is Null OR OT2='SMS')")
         Do While Not RsEntry.EOF
             ' The template is OM1 of the last row with ON2 = 1. If no row has it,
             ' GetMessageTemplate keeps its earlier value.

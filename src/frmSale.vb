@@ -294,7 +294,7 @@ Label:
     Function GetSMSTempEntryWise()
         Dim rs As DAO.Recordset
 
-        rs = cnDao.OpenRecordset("Select * From VatJournal Where Tax In ('Stock Sale')")
+        rs = cnDao.OpenRecordset("Select * From VatJournal Where Tax In ('Stock Sale') And (OT2 Is Null OR OT2='SMS')")
         Do While rs.EOF = False
             If IIf(rs.Fields("ON2").Value Is NULL, 0, rs.Fields("ON2").Value) = 1 Then
                 GetMessageTemplate = rs.Fields("OM1").Value & ""

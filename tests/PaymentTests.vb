@@ -60,7 +60,7 @@ Public Class PaymentTests
     Public Sub PaymentIsSavedListedAndSent()
         Dim m = Open()
         cnDao.Execute("Insert Into VatJournal (Tax, OM1, OT2, ON2) Values ('Payment', 'Paid {Receipt Amount} to {Party Name}', 'SMS', 1)")
-        cnDao.Execute("Insert Into VatJournal (Tax, OM1, OT2, ON2) Values ('Payment', 'Paid {Receipt Amount} to {Party Name}', 'Whatsapp', 1)")
+        cnDao.Execute("Insert Into VatJournal (Tax, OM1, OT2, ON2) Values ('Payment', 'WA {Receipt Amount}', 'Whatsapp', 1)")
         StartGateway()
         Dim sent = Dir & "/wa/sent.txt"
         File.Delete(sent)
@@ -71,10 +71,10 @@ Public Class PaymentTests
         Assert.Equal("1|Payment|1|50|50|D|advance|1|Payment", Rows(T))
         Assert.Equal({"1|R1|Ram|50.00|advance", "50", "2", "(Bal. = 150.00 Dr.)"}, {Items(f.Lv1), f.txtTotalReceiptAmt.Text, f.txtVchNo.Text, f.lblBalance.Text})
         Assert.Equal({"/sms?key=k&to=98765&text=Paid 50 to Ram"}, Requests)
-        Dim wa = WaitFor(sent, "Paid 50 to Ram")
+        Dim wa = WaitFor(sent, "WA 50")
         de.OpenDatabase(Dir & "\wa\WaDB.mdb").Execute("Delete * From wa")
         Assert.StartsWith("To 9198765", wa)
-        Assert.Contains("Paid 50 to Ram", wa)
+        Assert.Contains("WA 50", wa)
     End Sub
 
     <Fact>
@@ -120,6 +120,7 @@ Public Class PaymentTests
     Public Sub ReceiptIsSavedAsCreditButNotForNothing()
         Dim m = Open()
         cnDao.Execute("Insert Into VatJournal (Tax, OM1, OT2, ON2) Values ('Receipt', 'Got {Receipt Amount} from {Party Name}', 'SMS', 1)")
+        cnDao.Execute("Insert Into VatJournal (Tax, OM1, OT2, ON2) Values ('Receipt', 'WA', 'Whatsapp', 0)")
         StartGateway()
         m.mnuReceipt.PerformClick()
         Dim f = MyProject.Forms.frmReceipt

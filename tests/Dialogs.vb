@@ -4,6 +4,7 @@ Module Dialogs
     Private Answers As New Queue(Of String)
     Private Poller As Threading.Timer
     Private Busy As Integer
+    Private Replied As Form
     ' While Hold() is true, boxes wait unanswered (a user still reading them).
     Public Hold As Func(Of Boolean)
 
@@ -32,8 +33,10 @@ Module Dialogs
         End Try
     End Sub
 
+    ' A poll queued while the last box was closing could otherwise answer it again with the next test step's reply.
     Private Sub Reply(ByVal f As Form)
-        If Not f.Visible Then Exit Sub
+        If Not f.Visible OrElse f Is Replied Then Exit Sub
+        Replied = f
         Dim text = f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(x) x.Name = "msgbox_text").Select(Function(x) CStr(x.GetValue(f))).FirstOrDefault()
         Dim all = Controls(f).ToList()
         If text Is Nothing Then text = String.Join(" ", all.OfType(Of Label)().Select(Function(l) l.Text))
